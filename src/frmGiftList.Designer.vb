@@ -1,0 +1,1137 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmGiftList
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmGiftList))
+        Me.Panel1 = New System.Windows.Forms.Panel
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox
+        Me.picBoxHELP = New System.Windows.Forms.PictureBox
+        Me.lblWeddingDate = New System.Windows.Forms.Label
+        Me.lblBrideGroom = New System.Windows.Forms.Label
+        Me.btnMainMenu2 = New System.Windows.Forms.Button
+        Me.btnPrint = New System.Windows.Forms.Button
+        Me.btnBack = New System.Windows.Forms.Button
+        Me.btnMainMenu4 = New System.Windows.Forms.Button
+        Me.txtNotes = New System.Windows.Forms.TextBox
+        Me.btnSaveNotes = New System.Windows.Forms.Button
+        Me.btnBack3 = New System.Windows.Forms.Button
+        Me.btnPrintNotes = New System.Windows.Forms.Button
+        Me.btnMainMenu5 = New System.Windows.Forms.Button
+        Me.btnBack4 = New System.Windows.Forms.Button
+        Me.txtDocDes = New System.Windows.Forms.TextBox
+        Me.txtFilePath = New System.Windows.Forms.TextBox
+        Me.btnSaveDoc = New System.Windows.Forms.Button
+        Me.btnDeleteDoc = New System.Windows.Forms.Button
+        Me.btnViewDoc = New System.Windows.Forms.Button
+        Me.btnMainMenu = New System.Windows.Forms.Button
+        Me.btnReports = New System.Windows.Forms.Button
+        Me.btnAttFil = New System.Windows.Forms.Button
+        Me.btnSuppliers = New System.Windows.Forms.Button
+        Me.btnCosts = New System.Windows.Forms.Button
+        Me.btnNot = New System.Windows.Forms.Button
+        Me.btnSave = New System.Windows.Forms.Button
+        Me.cboSupplier = New System.Windows.Forms.ComboBox
+        Me.pnlReports = New System.Windows.Forms.Panel
+        Me.rad3 = New System.Windows.Forms.RadioButton
+        Me.Label23 = New System.Windows.Forms.Label
+        Me.rad1 = New System.Windows.Forms.RadioButton
+        Me.rad2 = New System.Windows.Forms.RadioButton
+        Me.Label8 = New System.Windows.Forms.Label
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.pnlNotes = New System.Windows.Forms.Panel
+        Me.lblSupNam = New System.Windows.Forms.Label
+        Me.Label29 = New System.Windows.Forms.Label
+        Me.Label30 = New System.Windows.Forms.Label
+        Me.pnlAttach = New System.Windows.Forms.Panel
+        Me.btnSelectFile = New System.Windows.Forms.Button
+        Me.Label20 = New System.Windows.Forms.Label
+        Me.Label21 = New System.Windows.Forms.Label
+        Me.grdDocs = New System.Windows.Forms.DataGridView
+        Me.lblSupNam2 = New System.Windows.Forms.Label
+        Me.Label22 = New System.Windows.Forms.Label
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog
+        Me.HelpProvider1 = New System.Windows.Forms.HelpProvider
+        Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.pnlToDoItem = New System.Windows.Forms.Panel
+        Me.txtListRef = New System.Windows.Forms.TextBox
+        Me.Label14 = New System.Windows.Forms.Label
+        Me.datDelDat = New System.Windows.Forms.DateTimePicker
+        Me.chkDelDat = New System.Windows.Forms.CheckBox
+        Me.Label17 = New System.Windows.Forms.Label
+        Me.chkMonVou = New System.Windows.Forms.CheckBox
+        Me.btnSeatingPlan = New System.Windows.Forms.Button
+        Me.datConDat = New System.Windows.Forms.DateTimePicker
+        Me.chkConDat = New System.Windows.Forms.CheckBox
+        Me.Label13 = New System.Windows.Forms.Label
+        Me.datAvailDat = New System.Windows.Forms.DateTimePicker
+        Me.chkAvailDat = New System.Windows.Forms.CheckBox
+        Me.Label12 = New System.Windows.Forms.Label
+        Me.datOrdDat = New System.Windows.Forms.DateTimePicker
+        Me.chkOrdDat = New System.Windows.Forms.CheckBox
+        Me.Label11 = New System.Windows.Forms.Label
+        Me.Label10 = New System.Windows.Forms.Label
+        Me.Label19 = New System.Windows.Forms.Label
+        Me.btnUpdate = New System.Windows.Forms.Button
+        Me.btnDelete = New System.Windows.Forms.Button
+        Me.btnCancel = New System.Windows.Forms.Button
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.pnlSeatingPlan = New System.Windows.Forms.Panel
+        Me.btnUpdateSeatingPlan = New System.Windows.Forms.Button
+        Me.btnSaverSeatPlan = New System.Windows.Forms.Button
+        Me.btnPrintGifts = New System.Windows.Forms.Button
+        Me.grdSeatingPlan = New System.Windows.Forms.DataGridView
+        Me.Label46 = New System.Windows.Forms.Label
+        Me.Button1 = New System.Windows.Forms.Button
+        Me.btnMainMenu7 = New System.Windows.Forms.Button
+        Me.Panel1.SuspendLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picBoxHELP, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.pnlReports.SuspendLayout()
+        Me.pnlNotes.SuspendLayout()
+        Me.pnlAttach.SuspendLayout()
+        CType(Me.grdDocs, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.pnlToDoItem.SuspendLayout()
+        Me.pnlSeatingPlan.SuspendLayout()
+        CType(Me.grdSeatingPlan, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Panel1
+        '
+        Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel1.Controls.Add(Me.PictureBox1)
+        Me.Panel1.Controls.Add(Me.picBoxHELP)
+        Me.Panel1.Controls.Add(Me.lblWeddingDate)
+        Me.Panel1.Controls.Add(Me.lblBrideGroom)
+        Me.Panel1.Location = New System.Drawing.Point(0, 0)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(984, 80)
+        Me.Panel1.TabIndex = 26
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = My.Resources.Resources.PROlogotr
+        Me.PictureBox1.Location = New System.Drawing.Point(3, 1)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(249, 70)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox1.TabIndex = 25
+        Me.PictureBox1.TabStop = False
+        '
+        'picBoxHELP
+        '
+        Me.picBoxHELP.Image = My.Resources.Resources.helpicon
+        Me.picBoxHELP.Location = New System.Drawing.Point(926, 11)
+        Me.picBoxHELP.Name = "picBoxHELP"
+        Me.picBoxHELP.Size = New System.Drawing.Size(57, 60)
+        Me.picBoxHELP.TabIndex = 0
+        Me.picBoxHELP.TabStop = False
+        Me.ToolTip1.SetToolTip(Me.picBoxHELP, "Click here for help")
+        '
+        'lblWeddingDate
+        '
+        Me.lblWeddingDate.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblWeddingDate.Location = New System.Drawing.Point(9, 52)
+        Me.lblWeddingDate.Name = "lblWeddingDate"
+        Me.lblWeddingDate.Size = New System.Drawing.Size(0, 0)
+        Me.lblWeddingDate.TabIndex = 29
+        Me.lblWeddingDate.Text = ""
+        Me.lblWeddingDate.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'lblBrideGroom
+        '
+        Me.lblBrideGroom.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblBrideGroom.Location = New System.Drawing.Point(10, 4)
+        Me.lblBrideGroom.Name = "lblBrideGroom"
+        Me.lblBrideGroom.Size = New System.Drawing.Size(979, 85)
+        Me.lblBrideGroom.TabIndex = 28
+        Me.lblBrideGroom.Text = "lblBrideGroom"
+        Me.lblBrideGroom.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'btnMainMenu2
+        '
+        Me.btnMainMenu2.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnMainMenu2.Location = New System.Drawing.Point(3, 3)
+        Me.btnMainMenu2.Name = "btnMainMenu2"
+        Me.btnMainMenu2.Size = New System.Drawing.Size(200, 25)
+        Me.btnMainMenu2.TabIndex = 47
+        Me.btnMainMenu2.Text = "Return to To List"
+        Me.btnMainMenu2.UseVisualStyleBackColor = True
+        '
+        'btnPrint
+        '
+        Me.btnPrint.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnPrint.Location = New System.Drawing.Point(667, 500)
+        Me.btnPrint.Name = "btnPrint"
+        Me.btnPrint.Size = New System.Drawing.Size(150, 50)
+        Me.btnPrint.TabIndex = 48
+        Me.btnPrint.Text = "Print"
+        Me.btnPrint.UseVisualStyleBackColor = True
+        '
+        'btnBack
+        '
+        Me.btnBack.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnBack.Location = New System.Drawing.Point(823, 500)
+        Me.btnBack.Name = "btnBack"
+        Me.btnBack.Size = New System.Drawing.Size(150, 50)
+        Me.btnBack.TabIndex = 49
+        Me.btnBack.Text = "Back"
+        Me.btnBack.UseVisualStyleBackColor = True
+        '
+        'btnMainMenu4
+        '
+        Me.btnMainMenu4.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnMainMenu4.Location = New System.Drawing.Point(3, 3)
+        Me.btnMainMenu4.Name = "btnMainMenu4"
+        Me.btnMainMenu4.Size = New System.Drawing.Size(200, 25)
+        Me.btnMainMenu4.TabIndex = 87
+        Me.btnMainMenu4.Text = "Return to To Do List"
+        Me.btnMainMenu4.UseVisualStyleBackColor = True
+        '
+        'txtNotes
+        '
+        Me.txtNotes.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtNotes.Location = New System.Drawing.Point(137, 128)
+        Me.txtNotes.MaxLength = 65000
+        Me.txtNotes.Multiline = True
+        Me.txtNotes.Name = "txtNotes"
+        Me.txtNotes.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.txtNotes.Size = New System.Drawing.Size(705, 326)
+        Me.txtNotes.TabIndex = 79
+        '
+        'btnSaveNotes
+        '
+        Me.btnSaveNotes.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSaveNotes.ForeColor = System.Drawing.Color.Purple
+        Me.btnSaveNotes.Image = My.Resources.Resources._1save
+        Me.btnSaveNotes.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnSaveNotes.Location = New System.Drawing.Point(667, 500)
+        Me.btnSaveNotes.Name = "btnSaveNotes"
+        Me.btnSaveNotes.Size = New System.Drawing.Size(150, 45)
+        Me.btnSaveNotes.TabIndex = 57
+        Me.btnSaveNotes.Text = "Save"
+        Me.btnSaveNotes.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnSaveNotes.UseVisualStyleBackColor = True
+        '
+        'btnBack3
+        '
+        Me.btnBack3.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnBack3.Location = New System.Drawing.Point(823, 500)
+        Me.btnBack3.Name = "btnBack3"
+        Me.btnBack3.Size = New System.Drawing.Size(150, 45)
+        Me.btnBack3.TabIndex = 53
+        Me.btnBack3.Text = "Back"
+        Me.btnBack3.UseVisualStyleBackColor = True
+        '
+        'btnPrintNotes
+        '
+        Me.btnPrintNotes.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnPrintNotes.Location = New System.Drawing.Point(511, 500)
+        Me.btnPrintNotes.Name = "btnPrintNotes"
+        Me.btnPrintNotes.Size = New System.Drawing.Size(150, 45)
+        Me.btnPrintNotes.TabIndex = 88
+        Me.btnPrintNotes.Text = "Print"
+        Me.btnPrintNotes.UseVisualStyleBackColor = True
+        '
+        'btnMainMenu5
+        '
+        Me.btnMainMenu5.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnMainMenu5.Location = New System.Drawing.Point(3, 3)
+        Me.btnMainMenu5.Name = "btnMainMenu5"
+        Me.btnMainMenu5.Size = New System.Drawing.Size(200, 25)
+        Me.btnMainMenu5.TabIndex = 87
+        Me.btnMainMenu5.Text = "Return to To Do List"
+        Me.btnMainMenu5.UseVisualStyleBackColor = True
+        '
+        'btnBack4
+        '
+        Me.btnBack4.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnBack4.Location = New System.Drawing.Point(823, 500)
+        Me.btnBack4.Name = "btnBack4"
+        Me.btnBack4.Size = New System.Drawing.Size(150, 50)
+        Me.btnBack4.TabIndex = 53
+        Me.btnBack4.Text = "Back"
+        Me.btnBack4.UseVisualStyleBackColor = True
+        '
+        'txtDocDes
+        '
+        Me.txtDocDes.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDocDes.Location = New System.Drawing.Point(176, 163)
+        Me.txtDocDes.MaxLength = 255
+        Me.txtDocDes.Multiline = True
+        Me.txtDocDes.Name = "txtDocDes"
+        Me.txtDocDes.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.txtDocDes.Size = New System.Drawing.Size(744, 55)
+        Me.txtDocDes.TabIndex = 94
+        '
+        'txtFilePath
+        '
+        Me.txtFilePath.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtFilePath.Location = New System.Drawing.Point(176, 125)
+        Me.txtFilePath.MaxLength = 100
+        Me.txtFilePath.Name = "txtFilePath"
+        Me.txtFilePath.Size = New System.Drawing.Size(744, 32)
+        Me.txtFilePath.TabIndex = 93
+        '
+        'btnSaveDoc
+        '
+        Me.btnSaveDoc.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSaveDoc.Location = New System.Drawing.Point(174, 224)
+        Me.btnSaveDoc.Name = "btnSaveDoc"
+        Me.btnSaveDoc.Size = New System.Drawing.Size(150, 25)
+        Me.btnSaveDoc.TabIndex = 96
+        Me.btnSaveDoc.Text = "Save Document"
+        Me.btnSaveDoc.UseVisualStyleBackColor = True
+        '
+        'btnDeleteDoc
+        '
+        Me.btnDeleteDoc.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnDeleteDoc.Location = New System.Drawing.Point(472, 224)
+        Me.btnDeleteDoc.Name = "btnDeleteDoc"
+        Me.btnDeleteDoc.Size = New System.Drawing.Size(150, 25)
+        Me.btnDeleteDoc.TabIndex = 97
+        Me.btnDeleteDoc.Text = "Delete Document"
+        Me.btnDeleteDoc.UseVisualStyleBackColor = True
+        '
+        'btnViewDoc
+        '
+        Me.btnViewDoc.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnViewDoc.Location = New System.Drawing.Point(770, 224)
+        Me.btnViewDoc.Name = "btnViewDoc"
+        Me.btnViewDoc.Size = New System.Drawing.Size(150, 25)
+        Me.btnViewDoc.TabIndex = 98
+        Me.btnViewDoc.Text = "View Document"
+        Me.btnViewDoc.UseVisualStyleBackColor = True
+        '
+        'btnMainMenu
+        '
+        Me.btnMainMenu.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnMainMenu.Location = New System.Drawing.Point(3, 3)
+        Me.btnMainMenu.Name = "btnMainMenu"
+        Me.btnMainMenu.Size = New System.Drawing.Size(200, 25)
+        Me.btnMainMenu.TabIndex = 54
+        Me.btnMainMenu.TabStop = False
+        Me.btnMainMenu.Text = "Return to To Do List"
+        Me.btnMainMenu.UseVisualStyleBackColor = True
+        '
+        'btnReports
+        '
+        Me.btnReports.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnReports.Location = New System.Drawing.Point(3, 30)
+        Me.btnReports.Name = "btnReports"
+        Me.btnReports.Size = New System.Drawing.Size(200, 25)
+        Me.btnReports.TabIndex = 55
+        Me.btnReports.TabStop = False
+        Me.btnReports.Text = "Reports"
+        Me.btnReports.UseVisualStyleBackColor = True
+        '
+        'btnAttFil
+        '
+        Me.btnAttFil.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnAttFil.Location = New System.Drawing.Point(3, 57)
+        Me.btnAttFil.Name = "btnAttFil"
+        Me.btnAttFil.Size = New System.Drawing.Size(200, 25)
+        Me.btnAttFil.TabIndex = 60
+        Me.btnAttFil.TabStop = False
+        Me.btnAttFil.Text = "Attached Files"
+        Me.btnAttFil.UseVisualStyleBackColor = True
+        '
+        'btnSuppliers
+        '
+        Me.btnSuppliers.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSuppliers.Location = New System.Drawing.Point(773, 3)
+        Me.btnSuppliers.Name = "btnSuppliers"
+        Me.btnSuppliers.Size = New System.Drawing.Size(200, 25)
+        Me.btnSuppliers.TabIndex = 61
+        Me.btnSuppliers.TabStop = False
+        Me.btnSuppliers.Text = "Suppliers"
+        Me.btnSuppliers.UseVisualStyleBackColor = True
+        '
+        'btnCosts
+        '
+        Me.btnCosts.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnCosts.Location = New System.Drawing.Point(773, 30)
+        Me.btnCosts.Name = "btnCosts"
+        Me.btnCosts.Size = New System.Drawing.Size(200, 25)
+        Me.btnCosts.TabIndex = 62
+        Me.btnCosts.TabStop = False
+        Me.btnCosts.Text = "Costs"
+        Me.btnCosts.UseVisualStyleBackColor = True
+        '
+        'btnNot
+        '
+        Me.btnNot.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnNot.Location = New System.Drawing.Point(773, 57)
+        Me.btnNot.Name = "btnNot"
+        Me.btnNot.Size = New System.Drawing.Size(200, 25)
+        Me.btnNot.TabIndex = 64
+        Me.btnNot.TabStop = False
+        Me.btnNot.Text = "Notes"
+        Me.btnNot.UseVisualStyleBackColor = True
+        '
+        'btnSave
+        '
+        Me.btnSave.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSave.ForeColor = System.Drawing.Color.Purple
+        Me.btnSave.Image = My.Resources.Resources._1save
+        Me.btnSave.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnSave.Location = New System.Drawing.Point(823, 459)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(150, 45)
+        Me.btnSave.TabIndex = 67
+        Me.btnSave.TabStop = False
+        Me.btnSave.Text = "Save"
+        Me.btnSave.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnSave.UseVisualStyleBackColor = True
+        '
+        'cboSupplier
+        '
+        Me.cboSupplier.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboSupplier.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cboSupplier.FormattingEnabled = True
+        Me.cboSupplier.Location = New System.Drawing.Point(453, 140)
+        Me.cboSupplier.Name = "cboSupplier"
+        Me.cboSupplier.Size = New System.Drawing.Size(440, 26)
+        Me.cboSupplier.TabIndex = 1
+        '
+        'pnlReports
+        '
+        Me.pnlReports.AutoSize = True
+        Me.pnlReports.Controls.Add(Me.rad3)
+        Me.pnlReports.Controls.Add(Me.Label23)
+        Me.pnlReports.Controls.Add(Me.rad1)
+        Me.pnlReports.Controls.Add(Me.rad2)
+        Me.pnlReports.Controls.Add(Me.Label8)
+        Me.pnlReports.Controls.Add(Me.Label5)
+        Me.pnlReports.Controls.Add(Me.btnBack)
+        Me.pnlReports.Controls.Add(Me.btnPrint)
+        Me.pnlReports.Controls.Add(Me.btnMainMenu2)
+        Me.pnlReports.Controls.Add(Me.Label3)
+        Me.pnlReports.Location = New System.Drawing.Point(5, 90)
+        Me.pnlReports.Name = "pnlReports"
+        Me.pnlReports.Size = New System.Drawing.Size(979, 581)
+        Me.pnlReports.TabIndex = 50
+        Me.pnlReports.Visible = False
+        '
+        'rad3
+        '
+        Me.rad3.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rad3.Location = New System.Drawing.Point(640, 196)
+        Me.rad3.Name = "rad3"
+        Me.rad3.Size = New System.Drawing.Size(20, 20)
+        Me.rad3.TabIndex = 75
+        Me.rad3.UseVisualStyleBackColor = True
+        '
+        'Label23
+        '
+        Me.Label23.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label23.Location = New System.Drawing.Point(319, 193)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Size = New System.Drawing.Size(306, 27)
+        Me.Label23.TabIndex = 74
+        Me.Label23.Text = "Information, costs and notes"
+        Me.Label23.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'rad1
+        '
+        Me.rad1.Checked = True
+        Me.rad1.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rad1.Location = New System.Drawing.Point(640, 130)
+        Me.rad1.Name = "rad1"
+        Me.rad1.Size = New System.Drawing.Size(20, 20)
+        Me.rad1.TabIndex = 73
+        Me.rad1.TabStop = True
+        Me.rad1.UseVisualStyleBackColor = True
+        '
+        'rad2
+        '
+        Me.rad2.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rad2.Location = New System.Drawing.Point(640, 163)
+        Me.rad2.Name = "rad2"
+        Me.rad2.Size = New System.Drawing.Size(20, 20)
+        Me.rad2.TabIndex = 72
+        Me.rad2.UseVisualStyleBackColor = True
+        '
+        'Label8
+        '
+        Me.Label8.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label8.Location = New System.Drawing.Point(319, 160)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(306, 27)
+        Me.Label8.TabIndex = 71
+        Me.Label8.Text = "Information, supplier info and notes"
+        Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Label5
+        '
+        Me.Label5.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label5.Location = New System.Drawing.Point(319, 127)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(306, 27)
+        Me.Label5.TabIndex = 70
+        Me.Label5.Text = "Information and notes"
+        Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Label3
+        '
+        Me.Label3.Font = New System.Drawing.Font("Arial", 26.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.ForeColor = System.Drawing.Color.Black
+        Me.Label3.Location = New System.Drawing.Point(126, 14)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(727, 73)
+        Me.Label3.TabIndex = 50
+        Me.Label3.Text = "Wedding and Bridesmaid Dresses Reports"
+        Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'pnlNotes
+        '
+        Me.pnlNotes.AutoSize = True
+        Me.pnlNotes.Controls.Add(Me.lblSupNam)
+        Me.pnlNotes.Controls.Add(Me.btnPrintNotes)
+        Me.pnlNotes.Controls.Add(Me.btnMainMenu4)
+        Me.pnlNotes.Controls.Add(Me.txtNotes)
+        Me.pnlNotes.Controls.Add(Me.Label29)
+        Me.pnlNotes.Controls.Add(Me.btnSaveNotes)
+        Me.pnlNotes.Controls.Add(Me.btnBack3)
+        Me.pnlNotes.Controls.Add(Me.Label30)
+        Me.pnlNotes.Location = New System.Drawing.Point(5, 90)
+        Me.pnlNotes.Name = "pnlNotes"
+        Me.pnlNotes.Size = New System.Drawing.Size(979, 581)
+        Me.pnlNotes.TabIndex = 53
+        '
+        'lblSupNam
+        '
+        Me.lblSupNam.Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblSupNam.ForeColor = System.Drawing.Color.Black
+        Me.lblSupNam.Location = New System.Drawing.Point(131, 79)
+        Me.lblSupNam.Name = "lblSupNam"
+        Me.lblSupNam.Size = New System.Drawing.Size(717, 43)
+        Me.lblSupNam.TabIndex = 89
+        Me.lblSupNam.Text = "Wedding Music"
+        Me.lblSupNam.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label29
+        '
+        Me.Label29.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label29.Location = New System.Drawing.Point(19, 513)
+        Me.Label29.Name = "Label29"
+        Me.Label29.Size = New System.Drawing.Size(486, 25)
+        Me.Label29.TabIndex = 58
+        Me.Label29.Text = "Enter your Notes, and then click on Save"
+        Me.Label29.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label30
+        '
+        Me.Label30.Font = New System.Drawing.Font("Arial", 26.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label30.ForeColor = System.Drawing.Color.Black
+        Me.Label30.Location = New System.Drawing.Point(131, 12)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Size = New System.Drawing.Size(717, 73)
+        Me.Label30.TabIndex = 50
+        Me.Label30.Text = "To Do List Notes"
+        Me.Label30.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'pnlAttach
+        '
+        Me.pnlAttach.AutoSize = True
+        Me.pnlAttach.Controls.Add(Me.btnViewDoc)
+        Me.pnlAttach.Controls.Add(Me.btnDeleteDoc)
+        Me.pnlAttach.Controls.Add(Me.btnSaveDoc)
+        Me.pnlAttach.Controls.Add(Me.btnSelectFile)
+        Me.pnlAttach.Controls.Add(Me.Label20)
+        Me.pnlAttach.Controls.Add(Me.txtDocDes)
+        Me.pnlAttach.Controls.Add(Me.Label21)
+        Me.pnlAttach.Controls.Add(Me.txtFilePath)
+        Me.pnlAttach.Controls.Add(Me.grdDocs)
+        Me.pnlAttach.Controls.Add(Me.lblSupNam2)
+        Me.pnlAttach.Controls.Add(Me.btnMainMenu5)
+        Me.pnlAttach.Controls.Add(Me.btnBack4)
+        Me.pnlAttach.Controls.Add(Me.Label22)
+        Me.pnlAttach.Location = New System.Drawing.Point(5, 90)
+        Me.pnlAttach.Name = "pnlAttach"
+        Me.pnlAttach.Size = New System.Drawing.Size(979, 560)
+        Me.pnlAttach.TabIndex = 54
+        '
+        'btnSelectFile
+        '
+        Me.btnSelectFile.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSelectFile.Location = New System.Drawing.Point(927, 125)
+        Me.btnSelectFile.Name = "btnSelectFile"
+        Me.btnSelectFile.Size = New System.Drawing.Size(32, 32)
+        Me.btnSelectFile.TabIndex = 95
+        Me.btnSelectFile.Text = "..."
+        Me.btnSelectFile.UseVisualStyleBackColor = True
+        '
+        'Label20
+        '
+        Me.Label20.AutoSize = True
+        Me.Label20.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label20.Location = New System.Drawing.Point(19, 166)
+        Me.Label20.Name = "Label20"
+        Me.Label20.Size = New System.Drawing.Size(116, 24)
+        Me.Label20.TabIndex = 92
+        Me.Label20.Text = "Description"
+        '
+        'Label21
+        '
+        Me.Label21.AutoSize = True
+        Me.Label21.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label21.Location = New System.Drawing.Point(19, 128)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(101, 24)
+        Me.Label21.TabIndex = 91
+        Me.Label21.Text = "File name"
+        '
+        'grdDocs
+        '
+        Me.grdDocs.AllowUserToAddRows = False
+        Me.grdDocs.AllowUserToDeleteRows = False
+        Me.grdDocs.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.grdDocs.AutoSizeRowsMode = System.Windows.Forms.DataGridViewAutoSizeRowsMode.AllCells
+        Me.grdDocs.ColumnHeadersHeight = 26
+        Me.grdDocs.Location = New System.Drawing.Point(19, 273)
+        Me.grdDocs.MultiSelect = False
+        Me.grdDocs.Name = "grdDocs"
+        Me.grdDocs.ReadOnly = True
+        Me.grdDocs.Size = New System.Drawing.Size(940, 217)
+        Me.grdDocs.TabIndex = 90
+        '
+        'lblSupNam2
+        '
+        Me.lblSupNam2.Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblSupNam2.ForeColor = System.Drawing.Color.Black
+        Me.lblSupNam2.Location = New System.Drawing.Point(131, 79)
+        Me.lblSupNam2.Name = "lblSupNam2"
+        Me.lblSupNam2.Size = New System.Drawing.Size(717, 43)
+        Me.lblSupNam2.TabIndex = 89
+        Me.lblSupNam2.Text = "Wedding Music"
+        Me.lblSupNam2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label22
+        '
+        Me.Label22.Font = New System.Drawing.Font("Arial", 26.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label22.ForeColor = System.Drawing.Color.Black
+        Me.Label22.Location = New System.Drawing.Point(131, 12)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(717, 73)
+        Me.Label22.TabIndex = 50
+        Me.Label22.Text = "Attached Files"
+        Me.Label22.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'OpenFileDialog1
+        '
+        Me.OpenFileDialog1.FileName = "OpenFileDialog1"
+        '
+        'Label1
+        '
+        Me.Label1.Font = New System.Drawing.Font("Arial", 26.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.Black
+        Me.Label1.Location = New System.Drawing.Point(193, 3)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(592, 73)
+        Me.Label1.TabIndex = 50
+        Me.Label1.Text = "Gift List"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'pnlToDoItem
+        '
+        Me.pnlToDoItem.AutoSize = True
+        Me.pnlToDoItem.Controls.Add(Me.txtListRef)
+        Me.pnlToDoItem.Controls.Add(Me.Label14)
+        Me.pnlToDoItem.Controls.Add(Me.datDelDat)
+        Me.pnlToDoItem.Controls.Add(Me.chkDelDat)
+        Me.pnlToDoItem.Controls.Add(Me.Label17)
+        Me.pnlToDoItem.Controls.Add(Me.chkMonVou)
+        Me.pnlToDoItem.Controls.Add(Me.btnSeatingPlan)
+        Me.pnlToDoItem.Controls.Add(Me.datConDat)
+        Me.pnlToDoItem.Controls.Add(Me.chkConDat)
+        Me.pnlToDoItem.Controls.Add(Me.Label13)
+        Me.pnlToDoItem.Controls.Add(Me.datAvailDat)
+        Me.pnlToDoItem.Controls.Add(Me.chkAvailDat)
+        Me.pnlToDoItem.Controls.Add(Me.Label12)
+        Me.pnlToDoItem.Controls.Add(Me.datOrdDat)
+        Me.pnlToDoItem.Controls.Add(Me.chkOrdDat)
+        Me.pnlToDoItem.Controls.Add(Me.Label11)
+        Me.pnlToDoItem.Controls.Add(Me.Label10)
+        Me.pnlToDoItem.Controls.Add(Me.Label19)
+        Me.pnlToDoItem.Controls.Add(Me.cboSupplier)
+        Me.pnlToDoItem.Controls.Add(Me.btnNot)
+        Me.pnlToDoItem.Controls.Add(Me.btnCosts)
+        Me.pnlToDoItem.Controls.Add(Me.btnSuppliers)
+        Me.pnlToDoItem.Controls.Add(Me.btnAttFil)
+        Me.pnlToDoItem.Controls.Add(Me.btnReports)
+        Me.pnlToDoItem.Controls.Add(Me.btnMainMenu)
+        Me.pnlToDoItem.Controls.Add(Me.Label1)
+        Me.pnlToDoItem.Controls.Add(Me.btnUpdate)
+        Me.pnlToDoItem.Controls.Add(Me.btnSave)
+        Me.pnlToDoItem.Controls.Add(Me.btnDelete)
+        Me.pnlToDoItem.Controls.Add(Me.btnCancel)
+        Me.pnlToDoItem.Location = New System.Drawing.Point(5, 90)
+        Me.pnlToDoItem.Name = "pnlToDoItem"
+        Me.pnlToDoItem.Size = New System.Drawing.Size(979, 581)
+        Me.pnlToDoItem.TabIndex = 51
+        '
+        'txtListRef
+        '
+        Me.txtListRef.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtListRef.Location = New System.Drawing.Point(453, 172)
+        Me.txtListRef.MaxLength = 255
+        Me.txtListRef.Name = "txtListRef"
+        Me.txtListRef.Size = New System.Drawing.Size(440, 26)
+        Me.txtListRef.TabIndex = 3
+        '
+        'Label14
+        '
+        Me.Label14.AutoSize = True
+        Me.Label14.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label14.Location = New System.Drawing.Point(157, 178)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(181, 18)
+        Me.Label14.TabIndex = 128
+        Me.Label14.Text = "Gift list reference number"
+        '
+        'datDelDat
+        '
+        Me.datDelDat.CalendarFont = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.datDelDat.CustomFormat = "dd/mm/yyyy"
+        Me.datDelDat.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.datDelDat.Location = New System.Drawing.Point(453, 310)
+        Me.datDelDat.Name = "datDelDat"
+        Me.datDelDat.Size = New System.Drawing.Size(250, 26)
+        Me.datDelDat.TabIndex = 13
+        Me.datDelDat.Visible = False
+        '
+        'chkDelDat
+        '
+        Me.chkDelDat.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDelDat.Location = New System.Drawing.Point(425, 313)
+        Me.chkDelDat.Name = "chkDelDat"
+        Me.chkDelDat.Size = New System.Drawing.Size(32, 20)
+        Me.chkDelDat.TabIndex = 12
+        Me.chkDelDat.UseVisualStyleBackColor = True
+        '
+        'Label17
+        '
+        Me.Label17.AutoSize = True
+        Me.Label17.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label17.Location = New System.Drawing.Point(157, 316)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Size = New System.Drawing.Size(227, 18)
+        Me.Label17.TabIndex = 126
+        Me.Label17.Text = "Date gifts to be delivered to you"
+        '
+        'chkMonVou
+        '
+        Me.chkMonVou.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkMonVou.Location = New System.Drawing.Point(425, 204)
+        Me.chkMonVou.Name = "chkMonVou"
+        Me.chkMonVou.Size = New System.Drawing.Size(32, 20)
+        Me.chkMonVou.TabIndex = 4
+        Me.chkMonVou.UseVisualStyleBackColor = True
+        '
+        'btnSeatingPlan
+        '
+        Me.btnSeatingPlan.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSeatingPlan.Location = New System.Drawing.Point(773, 84)
+        Me.btnSeatingPlan.Name = "btnSeatingPlan"
+        Me.btnSeatingPlan.Size = New System.Drawing.Size(200, 25)
+        Me.btnSeatingPlan.TabIndex = 124
+        Me.btnSeatingPlan.TabStop = False
+        Me.btnSeatingPlan.Text = "Gifts Received"
+        Me.btnSeatingPlan.UseVisualStyleBackColor = True
+        '
+        'datConDat
+        '
+        Me.datConDat.CalendarFont = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.datConDat.CustomFormat = "dd/mm/yyyy"
+        Me.datConDat.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.datConDat.Location = New System.Drawing.Point(453, 224)
+        Me.datConDat.Name = "datConDat"
+        Me.datConDat.Size = New System.Drawing.Size(250, 26)
+        Me.datConDat.TabIndex = 7
+        Me.datConDat.Visible = False
+        '
+        'chkConDat
+        '
+        Me.chkConDat.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkConDat.Location = New System.Drawing.Point(425, 227)
+        Me.chkConDat.Name = "chkConDat"
+        Me.chkConDat.Size = New System.Drawing.Size(32, 20)
+        Me.chkConDat.TabIndex = 6
+        Me.chkConDat.UseVisualStyleBackColor = True
+        '
+        'Label13
+        '
+        Me.Label13.AutoSize = True
+        Me.Label13.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label13.Location = New System.Drawing.Point(157, 230)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(145, 18)
+        Me.Label13.TabIndex = 117
+        Me.Label13.Text = "Date of consultation"
+        '
+        'datAvailDat
+        '
+        Me.datAvailDat.CalendarFont = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.datAvailDat.CustomFormat = "dd/mm/yyyy"
+        Me.datAvailDat.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.datAvailDat.Location = New System.Drawing.Point(453, 281)
+        Me.datAvailDat.Name = "datAvailDat"
+        Me.datAvailDat.Size = New System.Drawing.Size(250, 26)
+        Me.datAvailDat.TabIndex = 11
+        Me.datAvailDat.Visible = False
+        '
+        'chkAvailDat
+        '
+        Me.chkAvailDat.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkAvailDat.Location = New System.Drawing.Point(425, 284)
+        Me.chkAvailDat.Name = "chkAvailDat"
+        Me.chkAvailDat.Size = New System.Drawing.Size(32, 20)
+        Me.chkAvailDat.TabIndex = 10
+        Me.chkAvailDat.UseVisualStyleBackColor = True
+        '
+        'Label12
+        '
+        Me.Label12.AutoSize = True
+        Me.Label12.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label12.Location = New System.Drawing.Point(157, 287)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(256, 18)
+        Me.Label12.TabIndex = 106
+        Me.Label12.Text = "Date gift list available to your guests"
+        '
+        'datOrdDat
+        '
+        Me.datOrdDat.CalendarFont = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.datOrdDat.CustomFormat = "dd/mm/yyyy"
+        Me.datOrdDat.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.datOrdDat.Location = New System.Drawing.Point(453, 253)
+        Me.datOrdDat.Name = "datOrdDat"
+        Me.datOrdDat.Size = New System.Drawing.Size(250, 26)
+        Me.datOrdDat.TabIndex = 9
+        Me.datOrdDat.Visible = False
+        '
+        'chkOrdDat
+        '
+        Me.chkOrdDat.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkOrdDat.Location = New System.Drawing.Point(425, 256)
+        Me.chkOrdDat.Name = "chkOrdDat"
+        Me.chkOrdDat.Size = New System.Drawing.Size(32, 20)
+        Me.chkOrdDat.TabIndex = 8
+        Me.chkOrdDat.UseVisualStyleBackColor = True
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label11.Location = New System.Drawing.Point(157, 259)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(147, 18)
+        Me.Label11.TabIndex = 103
+        Me.Label11.Text = "Date gift list created"
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label10.Location = New System.Drawing.Point(157, 205)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(208, 18)
+        Me.Label10.TabIndex = 91
+        Me.Label10.Text = "Are you asking for vouchers?"
+        '
+        'Label19
+        '
+        Me.Label19.AutoSize = True
+        Me.Label19.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label19.Location = New System.Drawing.Point(157, 146)
+        Me.Label19.Name = "Label19"
+        Me.Label19.Size = New System.Drawing.Size(109, 18)
+        Me.Label19.TabIndex = 80
+        Me.Label19.Text = "Supplier name"
+        '
+        'btnUpdate
+        '
+        Me.btnUpdate.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnUpdate.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.btnUpdate.Image = My.Resources.Resources._1update
+        Me.btnUpdate.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnUpdate.Location = New System.Drawing.Point(823, 460)
+        Me.btnUpdate.Name = "btnUpdate"
+        Me.btnUpdate.Size = New System.Drawing.Size(150, 45)
+        Me.btnUpdate.TabIndex = 159
+        Me.btnUpdate.TabStop = False
+        Me.btnUpdate.Text = "Update"
+        Me.btnUpdate.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnUpdate.UseVisualStyleBackColor = True
+        '
+        'btnDelete
+        '
+        Me.btnDelete.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnDelete.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.btnDelete.Image = My.Resources.Resources._1delete
+        Me.btnDelete.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnDelete.Location = New System.Drawing.Point(823, 513)
+        Me.btnDelete.Name = "btnDelete"
+        Me.btnDelete.Size = New System.Drawing.Size(150, 45)
+        Me.btnDelete.TabIndex = 161
+        Me.btnDelete.TabStop = False
+        Me.btnDelete.Text = "Delete"
+        Me.btnDelete.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnDelete.UseVisualStyleBackColor = True
+        '
+        'btnCancel
+        '
+        Me.btnCancel.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnCancel.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.btnCancel.Image = My.Resources.Resources._1cancel
+        Me.btnCancel.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnCancel.Location = New System.Drawing.Point(823, 512)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(150, 45)
+        Me.btnCancel.TabIndex = 160
+        Me.btnCancel.TabStop = False
+        Me.btnCancel.Text = "Cancel"
+        Me.btnCancel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnCancel.UseVisualStyleBackColor = True
+        Me.btnCancel.Visible = False
+        '
+        'pnlSeatingPlan
+        '
+        Me.pnlSeatingPlan.AutoSize = True
+        Me.pnlSeatingPlan.Controls.Add(Me.btnUpdateSeatingPlan)
+        Me.pnlSeatingPlan.Controls.Add(Me.btnSaverSeatPlan)
+        Me.pnlSeatingPlan.Controls.Add(Me.btnPrintGifts)
+        Me.pnlSeatingPlan.Controls.Add(Me.grdSeatingPlan)
+        Me.pnlSeatingPlan.Controls.Add(Me.Label46)
+        Me.pnlSeatingPlan.Controls.Add(Me.Button1)
+        Me.pnlSeatingPlan.Controls.Add(Me.btnMainMenu7)
+        Me.pnlSeatingPlan.Location = New System.Drawing.Point(5, 90)
+        Me.pnlSeatingPlan.Name = "pnlSeatingPlan"
+        Me.pnlSeatingPlan.Size = New System.Drawing.Size(979, 581)
+        Me.pnlSeatingPlan.TabIndex = 59
+        Me.pnlSeatingPlan.Visible = False
+        '
+        'btnUpdateSeatingPlan
+        '
+        Me.btnUpdateSeatingPlan.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnUpdateSeatingPlan.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.btnUpdateSeatingPlan.Image = My.Resources.Resources._1update
+        Me.btnUpdateSeatingPlan.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnUpdateSeatingPlan.Location = New System.Drawing.Point(667, 500)
+        Me.btnUpdateSeatingPlan.Name = "btnUpdateSeatingPlan"
+        Me.btnUpdateSeatingPlan.Size = New System.Drawing.Size(150, 45)
+        Me.btnUpdateSeatingPlan.TabIndex = 186
+        Me.btnUpdateSeatingPlan.TabStop = False
+        Me.btnUpdateSeatingPlan.Text = "Update"
+        Me.btnUpdateSeatingPlan.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnUpdateSeatingPlan.UseVisualStyleBackColor = True
+        '
+        'btnSaverSeatPlan
+        '
+        Me.btnSaverSeatPlan.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSaverSeatPlan.ForeColor = System.Drawing.Color.Purple
+        Me.btnSaverSeatPlan.Image = My.Resources.Resources._1save
+        Me.btnSaverSeatPlan.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnSaverSeatPlan.Location = New System.Drawing.Point(667, 500)
+        Me.btnSaverSeatPlan.Name = "btnSaverSeatPlan"
+        Me.btnSaverSeatPlan.Size = New System.Drawing.Size(150, 45)
+        Me.btnSaverSeatPlan.TabIndex = 185
+        Me.btnSaverSeatPlan.TabStop = False
+        Me.btnSaverSeatPlan.Text = "Save"
+        Me.btnSaverSeatPlan.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnSaverSeatPlan.UseVisualStyleBackColor = True
+        '
+        'btnPrintGifts
+        '
+        Me.btnPrintGifts.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnPrintGifts.Location = New System.Drawing.Point(511, 500)
+        Me.btnPrintGifts.Name = "btnPrintGifts"
+        Me.btnPrintGifts.Size = New System.Drawing.Size(150, 45)
+        Me.btnPrintGifts.TabIndex = 65
+        Me.btnPrintGifts.Text = "Print"
+        Me.btnPrintGifts.UseVisualStyleBackColor = True
+        '
+        'grdSeatingPlan
+        '
+        Me.grdSeatingPlan.AllowUserToAddRows = False
+        Me.grdSeatingPlan.AllowUserToDeleteRows = False
+        Me.grdSeatingPlan.AutoSizeRowsMode = System.Windows.Forms.DataGridViewAutoSizeRowsMode.AllCells
+        Me.grdSeatingPlan.ColumnHeadersHeight = 26
+        Me.grdSeatingPlan.Location = New System.Drawing.Point(19, 90)
+        Me.grdSeatingPlan.MultiSelect = False
+        Me.grdSeatingPlan.Name = "grdSeatingPlan"
+        Me.grdSeatingPlan.Size = New System.Drawing.Size(940, 400)
+        Me.grdSeatingPlan.TabIndex = 63
+        '
+        'Label46
+        '
+        Me.Label46.Font = New System.Drawing.Font("Arial", 26.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label46.ForeColor = System.Drawing.Color.Black
+        Me.Label46.Location = New System.Drawing.Point(217, 14)
+        Me.Label46.Name = "Label46"
+        Me.Label46.Size = New System.Drawing.Size(545, 73)
+        Me.Label46.TabIndex = 50
+        Me.Label46.Text = "Gifts Received"
+        Me.Label46.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Button1
+        '
+        Me.Button1.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button1.Location = New System.Drawing.Point(823, 500)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(150, 45)
+        Me.Button1.TabIndex = 49
+        Me.Button1.Text = "Back"
+        Me.Button1.UseVisualStyleBackColor = True
+        '
+        'btnMainMenu7
+        '
+        Me.btnMainMenu7.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnMainMenu7.Location = New System.Drawing.Point(3, 3)
+        Me.btnMainMenu7.Name = "btnMainMenu7"
+        Me.btnMainMenu7.Size = New System.Drawing.Size(200, 25)
+        Me.btnMainMenu7.TabIndex = 47
+        Me.btnMainMenu7.Text = "Return to To Do List"
+        Me.btnMainMenu7.UseVisualStyleBackColor = True
+        '
+        'frmGiftList
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 14.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScroll = True
+        Me.BackColor = System.Drawing.Color.LavenderBlush
+        Me.ClientSize = New System.Drawing.Size(1007, 687)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.pnlSeatingPlan)
+        Me.Controls.Add(Me.pnlAttach)
+        Me.Controls.Add(Me.pnlNotes)
+        Me.Controls.Add(Me.pnlReports)
+        Me.Controls.Add(Me.pnlToDoItem)
+        Me.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.Name = "frmGiftList"
+        Me.Text = "Confetti and Cake Professional - Gift List"
+        Me.Panel1.ResumeLayout(False)
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picBoxHELP, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.pnlReports.ResumeLayout(False)
+        Me.pnlNotes.ResumeLayout(False)
+        Me.pnlNotes.PerformLayout()
+        Me.pnlAttach.ResumeLayout(False)
+        Me.pnlAttach.PerformLayout()
+        CType(Me.grdDocs, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.pnlToDoItem.ResumeLayout(False)
+        Me.pnlToDoItem.PerformLayout()
+        Me.pnlSeatingPlan.ResumeLayout(False)
+        CType(Me.grdSeatingPlan, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents picBoxHELP As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlReports As System.Windows.Forms.Panel
+    Friend WithEvents btnMainMenu2 As System.Windows.Forms.Button
+    Friend WithEvents btnBack As System.Windows.Forms.Button
+    Friend WithEvents btnPrint As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents pnlNotes As System.Windows.Forms.Panel
+    Friend WithEvents btnMainMenu4 As System.Windows.Forms.Button
+    Friend WithEvents txtNotes As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents btnSaveNotes As System.Windows.Forms.Button
+    Friend WithEvents btnBack3 As System.Windows.Forms.Button
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents btnPrintNotes As System.Windows.Forms.Button
+    Friend WithEvents lblSupNam As System.Windows.Forms.Label
+    Friend WithEvents pnlAttach As System.Windows.Forms.Panel
+    Friend WithEvents lblSupNam2 As System.Windows.Forms.Label
+    Friend WithEvents btnMainMenu5 As System.Windows.Forms.Button
+    Friend WithEvents btnBack4 As System.Windows.Forms.Button
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents grdDocs As System.Windows.Forms.DataGridView
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents btnSelectFile As System.Windows.Forms.Button
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents txtDocDes As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtFilePath As System.Windows.Forms.TextBox
+    Friend WithEvents btnViewDoc As System.Windows.Forms.Button
+    Friend WithEvents btnDeleteDoc As System.Windows.Forms.Button
+    Friend WithEvents btnSaveDoc As System.Windows.Forms.Button
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents lblWeddingDate As System.Windows.Forms.Label
+    Friend WithEvents lblBrideGroom As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents btnMainMenu As System.Windows.Forms.Button
+    Friend WithEvents btnReports As System.Windows.Forms.Button
+    Friend WithEvents btnAttFil As System.Windows.Forms.Button
+    Friend WithEvents btnSuppliers As System.Windows.Forms.Button
+    Friend WithEvents btnCosts As System.Windows.Forms.Button
+    Friend WithEvents btnNot As System.Windows.Forms.Button
+    Friend WithEvents pnlToDoItem As System.Windows.Forms.Panel
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents cboSupplier As System.Windows.Forms.ComboBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents datAvailDat As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkAvailDat As System.Windows.Forms.CheckBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents datOrdDat As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkOrdDat As System.Windows.Forms.CheckBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents datConDat As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkConDat As System.Windows.Forms.CheckBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents pnlSeatingPlan As System.Windows.Forms.Panel
+    Friend WithEvents grdSeatingPlan As System.Windows.Forms.DataGridView
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnMainMenu7 As System.Windows.Forms.Button
+    Friend WithEvents btnSeatingPlan As System.Windows.Forms.Button
+    Friend WithEvents btnPrintGifts As System.Windows.Forms.Button
+    Friend WithEvents datDelDat As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkDelDat As System.Windows.Forms.CheckBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents chkMonVou As System.Windows.Forms.CheckBox
+    Friend WithEvents txtListRef As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents rad3 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents rad1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rad2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents btnUpdate As System.Windows.Forms.Button
+    Friend WithEvents btnUpdateSeatingPlan As System.Windows.Forms.Button
+    Friend WithEvents btnSaverSeatPlan As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmSupplierDirectory
+    Inherits System.Windows.Forms.Form
+
+End Class
