@@ -61,4 +61,8 @@ Partial Class frmClients
     Friend WithEvents btnMainMenu5 As System.Windows.Forms.Button
     Friend WithEvents btnBack4 As System.Windows.Forms.Button
     Friend WithEvents Label22 As System.Windows.Forms.Label
+
+    'Placeholder until "Clients screen has no layout (frmClients InitializeComponent)" lands.
+    Private Sub InitializeComponent()
+    End Sub
 End Class

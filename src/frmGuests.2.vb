@@ -3,6 +3,10 @@ Partial Public Class frmGuests
 
 #Region " Windows Form Designer generated code "
 
+    'Placeholder until "Guests screen has no layout (frmGuests InitializeComponent)" lands.
+    Private Sub InitializeComponent()
+    End Sub
+
 #End Region
 
 End Class

@@ -14,12 +14,12 @@ Partial Public Class frmSupplierDirectory
 
             'Check for completeness of data
             If cboCategory2.SelectedValue = 0 Then
-                MessageBox.Show("A category must be specified", "Confetti and Cake Professional", MessageBoxButtons.OK, 16)
+                MessageBox.Show("A category must be specified", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 cboCategory2.Focus()
                 Exit Sub
             End If
             If cboSupNam.SelectedValue = 0 Then
-                MessageBox.Show("A supplier must be specified", "Confetti and Cake Professional", MessageBoxButtons.OK, 16)
+                MessageBox.Show("A supplier must be specified", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 cboSupNam.Focus()
                 Exit Sub
             End If
@@ -451,7 +451,7 @@ Partial Public Class frmSupplierDirectory
         Else
             ' With no category chosen, the filter would have no value, so printing stops.
             If cboCategory3.Text = "" Then
-                MessageBox.Show("Please select a category first.", "Confetti and Cake Professional", MessageBoxButtons.OK, 48)
+                MessageBox.Show("Please select a category first.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
             gsFormula = "{Suppliers.CatID} = " & cboCategory3.SelectedValue

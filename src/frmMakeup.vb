@@ -1,0 +1,4 @@
+'Placeholder until "Missing to-do item screens: Wedding Breakfast, Honeymoon, Hairdresser, Makeup, Rehearsal Dinner" lands.
+Public Class frmMakeup
+    Inherits System.Windows.Forms.Form
+End Class
