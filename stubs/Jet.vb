@@ -24,36 +24,43 @@ Namespace Global.System.Data.OleDb
 
         Shared Sub New()
             SqliteFunction.RegisterFunction(GetType(JetDateFunction))
+            SqliteFunction.RegisterFunction(GetType(JetNumberFunction))
         End Sub
 
-        ''' <summary>Opens the database file and makes every Date/Time column turn what is written into
-        ''' it into a date.</summary>
         Friend Shared Function Open(file As String) As SqliteConnection
             Dim db As New SqliteConnection(New SqliteConnectionStringBuilder With {.DataSource = file, .FailIfMissing = True}.ConnectionString)
             db.Open()
-            Dim columns As New Dictionary(Of String, List(Of String))
-            Using query As New SqliteCommand("SELECT m.name, p.name FROM sqlite_master AS m, pragma_table_info(m.name) AS p WHERE m.type = 'table' AND upper(p.type) = 'DATETIME'", db)
+            Return db
+        End Function
+
+        ''' <summary>Before a statement writes to a table, makes the table's Date/Time and number columns
+        ''' turn what is written into them into a date or a number, or fail as in Jet (once for each
+        ''' table and open connection).</summary>
+        Friend Shared Sub KeepTypes(connection As OleDbConnection, sql As String)
+            Dim target = Regex.Match(sql, "^\s*(?:INSERT\s+INTO|UPDATE)\s+\[?(\w+)", RegexOptions.IgnoreCase)
+            If Not target.Success OrElse Not connection.Kept.Add(target.Groups(1).Value) Then Exit Sub
+            Dim table = target.Groups(1).Value
+            ' Each column with the function that makes its values.
+            Dim columns As New List(Of String())
+            Using query As New SqliteCommand("SELECT name, upper(type) FROM pragma_table_info(@table) WHERE pk = 0 AND upper(type) IN ('DATETIME', 'INTEGER', 'CURRENCY', 'DOUBLE')", connection.Db)
+                query.Parameters.AddWithValue("@table", table)
                 Using reader = query.ExecuteReader()
                     Do While reader.Read()
-                        If Not columns.ContainsKey(reader.GetString(0)) Then columns.Add(reader.GetString(0), New List(Of String))
-                        columns(reader.GetString(0)).Add("[" & reader.GetString(1) & "]")
+                        columns.Add({"[" & reader.GetString(0) & "]", If(reader.GetString(1) = "DATETIME", "JetDate", "JetNumber")})
                     Loop
                 End Using
             End Using
-            Dim ddl As New StringBuilder("PRAGMA temp_store = MEMORY;")
-            For Each table In columns
-                Dim body = " BEGIN SELECT RAISE(ABORT, '" & Mismatch & "') WHERE " &
-                    String.Join(" OR ", table.Value.Select(Function(c) "(new." & c & " IS NOT NULL AND JetDate(new." & c & ") IS NULL)")) &
-                    "; UPDATE [" & table.Key & "] SET " & String.Join(", ", table.Value.Select(Function(c) c & " = JetDate(" & c & ")")) &
-                    " WHERE rowid = new.rowid; END;"
-                ddl.Append("CREATE TEMP TRIGGER [JetInsert" & table.Key & "] AFTER INSERT ON main.[" & table.Key & "]" & body)
-                ddl.Append("CREATE TEMP TRIGGER [JetUpdate" & table.Key & "] AFTER UPDATE OF " & String.Join(", ", table.Value) & " ON main.[" & table.Key & "]" & body)
-            Next
-            Using create As New SqliteCommand(ddl.ToString(), db)
+            If columns.Count = 0 Then Exit Sub
+            Dim body = " BEGIN SELECT RAISE(ABORT, '" & Mismatch & "') WHERE " &
+                String.Join(" OR ", columns.Select(Function(c) "(new." & c(0) & " IS NOT NULL AND " & c(1) & "(new." & c(0) & ") IS NULL)")) &
+                "; UPDATE [" & table & "] SET " & String.Join(", ", columns.Select(Function(c) c(0) & " = " & c(1) & "(" & c(0) & ")")) &
+                " WHERE rowid = new.rowid; END;"
+            Using create As New SqliteCommand("PRAGMA temp_store = MEMORY;" &
+                                              "CREATE TEMP TRIGGER [JetInsert" & table & "] AFTER INSERT ON main.[" & table & "]" & body &
+                                              "CREATE TEMP TRIGGER [JetUpdate" & table & "] AFTER UPDATE OF " & String.Join(", ", columns.Select(Function(c) c(0))) & " ON main.[" & table & "]" & body, connection.Db)
                 create.ExecuteNonQuery()
             End Using
-            Return db
-        End Function
+        End Sub
 
         ''' <summary>The SQLite form of a Jet statement; count is the number of ? parameters in it,
         ''' which become @p0, @p1 ... in their order.</summary>
@@ -136,6 +143,16 @@ Namespace Global.System.Data.OleDb
             Return DBNull.Value
         End Function
 
+        ''' <summary>What a number column stores for a value written into it (JetNumber in SQL): text
+        ''' is read as a number in the current culture, as Jet reads it; Null for Null and for text
+        ''' that is no number.</summary>
+        Friend Shared Function NumberValue(value As Object) As Object
+            Dim d As Decimal
+            If Not TypeOf value Is String Then Return value
+            If Decimal.TryParse(CStr(value), NumberStyles.Any, CultureInfo.CurrentCulture, d) Then Return CDbl(d)
+            Return DBNull.Value
+        End Function
+
         Private Shared Function ParseDate(text As String, culture As CultureInfo) As Date
             Dim d As Date
             If Not TryParseDate(text, culture, d) Then Throw New InvalidCastException(Mismatch)
@@ -159,6 +176,15 @@ Namespace Global.System.Data.OleDb
 
         Private Shared Function Quote(text As String) As String
             Return "'" & text.Replace("'", "''") & "'"
+        End Function
+    End Class
+
+    <SqliteFunction(Name:="JetNumber", Arguments:=1, FuncType:=FunctionType.Scalar)>
+    Friend Class JetNumberFunction
+        Inherits SqliteFunction
+
+        Public Overrides Function Invoke(args() As Object) As Object
+            Return Jet.NumberValue(args(0))
         End Function
     End Class
 

@@ -43,6 +43,8 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbConnection
         Friend ReadOnly File As String
         Friend Db As SqliteConnection
+        ''' <summary>The tables whose column types are kept on this connection (Jet.KeepTypes).</summary>
+        Friend ReadOnly Kept As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
 
         ''' <summary>Takes the Jet connection string: Data Source is the file; the provider and the
         ''' password are ignored (a SQLite file has none).</summary>
@@ -62,6 +64,7 @@ Namespace Global.System.Data.OleDb
             If Db Is Nothing Then Exit Sub
             Db.Dispose()
             Db = Nothing
+            Kept.Clear()
         End Sub
     End Class
 
@@ -90,7 +93,9 @@ Namespace Global.System.Data.OleDb
             If Connection Is Nothing Then Throw New InvalidOperationException(method & ": Connection property has not been initialized.")
             If Connection.Db Is Nothing Then Throw New InvalidOperationException(method & " requires an open and available Connection. The connection's current state is closed.")
             Dim count As Integer
-            Dim command As New SqliteCommand(Jet.Translate(Sql, count), Connection.Db)
+            Dim text = Jet.Translate(Sql, count)
+            Jet.KeepTypes(Connection, text)
+            Dim command As New SqliteCommand(text, Connection.Db)
             If Parameters.Items.Count < count Then Throw New InvalidOperationException("No value given for one or more required parameters.")
             For i = 0 To count - 1
                 command.Parameters.AddWithValue("@p" & i, Jet.ParameterValue(Parameters.Items(i), i))
