@@ -2,9 +2,9 @@
 ' dialect and its dates, on SQLite through Mono.Data.Sqlite.
 ' - Jet SQL the program sends is turned into SQLite SQL that means the same: DELETE * FROM, FROM(T),
 '   double-quoted strings, #m/d/yyyy# literals, positional ? parameters, Now(), Format(text, date
-'   format) compared with a date, and an unquoted d/m/yyyy that Jet reads as a division. The rest
-'   (FROM (T) in SELECT, [names], nested parentheses, LIKE with %, DISTINCT, BETWEEN, Sum, Count)
-'   SQLite already reads the same way.
+'   format) compared with a date, an unquoted d/m/yyyy that Jet reads as a division, and DISTINCT,
+'   whose rows Jet gives sorted. The rest (FROM (T) in SELECT, [names], nested parentheses, LIKE
+'   with % as the OLE DB provider takes it, BETWEEN, Sum, Count) SQLite already reads the same way.
 ' - Date/Time columns are declared DATETIME and hold ISO text "yyyy-MM-dd HH:mm:ss", so they compare
 '   and sort by date and come back as DateTime. Whatever is written into them (dd/MM/yyyy text in
 '   the current culture, a time alone, a Date parameter) is turned into that form on the way in, as
@@ -113,6 +113,11 @@ Namespace Global.System.Data.OleDb
             ' date of that number.
             s = Regex.Replace(s, "(?<![\w.\x01])(\d{1,2})/(\d{1,2})/(\d{4})(?![\w.])",
                               Function(m) keep("", Quote(Iso(Date.FromOADate(CDbl(m.Groups(1).Value) / CDbl(m.Groups(2).Value) / CDbl(m.Groups(3).Value))))))
+            ' Jet removes duplicates by sorting, so DISTINCT gives its rows in order.
+            Dim distinct = Regex.Match(s, "^\s*SELECT\s+DISTINCT\s+(.+?)\s+FROM\b", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            If distinct.Success AndAlso Not Regex.IsMatch(s, "\bORDER\s+BY\b", RegexOptions.IgnoreCase) Then
+                s = s.TrimEnd().TrimEnd(";"c) & " ORDER BY " & String.Join(", ", Enumerable.Range(1, distinct.Groups(1).Value.Split(","c).Length))
+            End If
             Dim n = 0
             s = Regex.Replace(s, "\?", Function(m)
                                            n += 1
