@@ -1,9 +1,9 @@
 ' Stand-in for the Microsoft Jet 4.0 engine behind the System.Data.OleDb stand-in (OleDb.vb): its SQL
 ' dialect and its dates, on SQLite through Mono.Data.Sqlite.
 ' - Jet SQL the program sends is turned into SQLite SQL that means the same: DELETE * FROM, FROM(T),
-'   double-quoted strings, #m/d/yyyy# literals, positional ? parameters, Now(), Format(text, date
-'   format) compared with a date, an unquoted d/m/yyyy that Jet reads as a division, and DISTINCT,
-'   whose rows Jet gives sorted. The rest (FROM (T) in SELECT, [names], nested parentheses, LIKE
+'   double-quoted strings, #m/d/yyyy# literals, positional ? parameters, Now(), Format(text,
+'   'dd/mm/yy') compared with a date, an unquoted d/m/yyyy that Jet reads as a division, and
+'   DISTINCT, whose rows Jet gives sorted. The rest (FROM (T) in SELECT, [names], nested parentheses, LIKE
 '   with % as the OLE DB provider takes it, BETWEEN, Sum, Count) SQLite already reads the same way.
 ' - Date/Time columns are declared DATETIME and hold ISO text "yyyy-MM-dd HH:mm:ss", so they compare
 '   and sort by date and come back as DateTime. Whatever is written into them (dd/MM/yyyy text in
@@ -105,10 +105,15 @@ Namespace Global.System.Data.OleDb
             s = Regex.Replace(s, "\bDELETE\s+\*\s*FROM\b", "DELETE FROM", RegexOptions.IgnoreCase)
             s = Regex.Replace(s, "\bFROM\s*\(\s*(\w+)\s*\)", "FROM $1", RegexOptions.IgnoreCase)
             s = Regex.Replace(s, "\bNow\s*\(\s*\)", Function(m) keep("", Quote(Iso(Date.Now))), RegexOptions.IgnoreCase)
-            ' Format(text, date format) gives text that Jet, comparing it with a date, reads back as
-            ' the same date in the culture; that date is what it stands for here.
-            s = Regex.Replace(s, "\bFormat\s*\(\s*\x01(\d+)\x02\s*,\s*\x01\d+\x02\s*\)",
-                              Function(m) keep("", Quote(Iso(ParseDate(texts(CInt(m.Groups(1).Value)), CultureInfo.CurrentCulture)))), RegexOptions.IgnoreCase)
+            ' Format(text, 'dd/mm/yy') reads the text as a date and gives it back as text in that
+            ' pattern (m is the month), which Jet, comparing it with a date, reads as a date again in
+            ' the culture (so a two-digit year falls in the culture's century window).
+            s = Regex.Replace(s, "\bFormat\s*\(\s*\x01(\d+)\x02\s*,\s*\x01(\d+)\x02\s*\)",
+                              Function(m)
+                                  Dim culture = CultureInfo.CurrentCulture
+                                  Dim shown = ParseDate(texts(CInt(m.Groups(1).Value)), culture).ToString(texts(CInt(m.Groups(2).Value)).Replace("m", "M"), culture)
+                                  Return keep("", Quote(Iso(ParseDate(shown, culture))))
+                              End Function, RegexOptions.IgnoreCase)
             ' Unquoted, 30/12/1899 is a division (about 0.0013), which Jet compares with a date as the
             ' date of that number.
             s = Regex.Replace(s, "(?<![\w.\x01])(\d{1,2})/(\d{1,2})/(\d{4})(?![\w.])",

@@ -55,16 +55,16 @@ Public Class DatabaseTests
         WEDDINGPLANNERS.My.MyProject.Forms.frmCake = Nothing
         WEDDINGPLANNERS.My.MyProject.Forms.frmCountdownCalendar = Nothing
 
-        ' Delivery on 05/01/2031 comes after the consultation on 20/12/2030, though its text sorts first.
+        ' Delivery on 05/01/2029 comes after the consultation on 20/12/2028, though its text sorts first.
         Dim cake = WEDDINGPLANNERS.My.MyProject.Forms.frmCake
         cake.Show()
         Ui.Pump()
         Ui.Click(cake.btnUpdate)
         cake.cboSupplier.SelectedIndex = 0
         cake.chkConDat.Checked = True
-        cake.datConDat.Value = New Date(2030, 12, 20)
+        cake.datConDat.Value = New Date(2028, 12, 20)
         cake.chkDelDat.Checked = True
-        cake.datDelDat.Value = New Date(2031, 1, 5)
+        cake.datDelDat.Value = New Date(2029, 1, 5)
         Ui.Click(cake.btnSave)
         Assert.True(Ui.Said("Data saved successfully"))
 
@@ -75,8 +75,8 @@ Public Class DatabaseTests
         Assert.Equal({"Cake.ConDat", "Cake.DelDat"}, Sources(calendar))
 
         calendar.optSelMon.Checked = True
-        calendar.datFromDat.Value = New Date(2030, 12, 1)
-        calendar.datToDat.Value = New Date(2030, 12, 31)
+        calendar.datFromDat.Value = New Date(2028, 12, 1)
+        calendar.datToDat.Value = New Date(2028, 12, 31)
         Assert.Equal({"Cake.ConDat"}, Sources(calendar))
 
         WEDDINGPLANNERS.My.MyProject.Forms.frmCake = Nothing
