@@ -1,4 +1,3 @@
-Imports CrystalDecisions
 Imports System.Data.OleDb
 Public Partial Class frmVenue
 
