@@ -28,7 +28,7 @@ Partial Public Class frmMainMenu
     Friend WithEvents txtNotes As System.Windows.Forms.TextBox
     Friend WithEvents grdBackup As System.Windows.Forms.DataGridView
 
-    Private Sub btnSaveYourDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveYourDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveYourDetails.Click
         ' Date Created: 25 May 2008.  Date last updated: 22 February 2009.
         ' Allow for saving of new details and open Select Client menu
         If txtYouNam.Text = "" Then
@@ -92,7 +92,7 @@ Partial Public Class frmMainMenu
         End If
     End Sub
 
-    Private Sub btnNextPassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNextPassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNextPassword.Click
         ' Date Created: 25 May 2008.  Date last updated: 22 February 2009.
         ' Allow users in and offer selection of databases, checking for Password first.
         ''''''''''''''''''
@@ -309,20 +309,20 @@ Partial Public Class frmMainMenu
     End Sub
 
 
-    Private Sub optActive_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optActive_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optActive.CheckedChanged
         FillGrid()
     End Sub
 
-    Private Sub optAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optAll.CheckedChanged
         FillGrid()
     End Sub
 
-    Private Sub optInactive_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optInactive_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optInactive.CheckedChanged
         FillGrid()
 
     End Sub
 
-    Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         gsReportType = "Client"
         If DataGridView1.RowCount = 0 Then
             MessageBox.Show("There are no Client Databases.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -495,7 +495,7 @@ Partial Public Class frmMainMenu
     Private Sub lblYouDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub btnAddClient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAddClient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddClient.Click
         ' Date Created: 25 May 2008.  Date last updated: 28 February 2009.
         Me.Text = "Confetti and Cake Professional - Client Details"
         pnlCongrats.Visible = True
@@ -504,7 +504,7 @@ Partial Public Class frmMainMenu
         gbAddClient = True
     End Sub
 
-    Private Sub btnBack3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBack3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack3.Click
         ' Date Created: 25 May 2008.  Date last updated: 11 March 2009.
         ' Return to Client Selection
         Me.Text = "Confetti and Cake Professional - Main Menu"
@@ -513,7 +513,7 @@ Partial Public Class frmMainMenu
         pnlClientNotes.Visible = False
     End Sub
 
-    Private Sub btnSaveNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveNotes.Click
         ' Date Created: 14 August 2008.  Date last updated: 11 March 2009.
         ' Save notes to DB
         Dim cmd As New OleDb.OleDbCommand
@@ -533,7 +533,7 @@ Partial Public Class frmMainMenu
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
     End Sub
 
-    Private Sub btnNot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNot.Click
         ' Date Created: 24 August 2008.  Last updated 14 April 2012.
         ' Show the Client Notes Menu Panel
         pnlClientNotes.Visible = True
@@ -542,7 +542,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub btnAttFil_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAttFil_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAttFil.Click
         ' Date Created: 27 March 2012. Last updated: 27 March 2012.
         ' Code gets records, populates and shows the grid view
 
@@ -582,7 +582,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub btnBack4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBack4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack4.Click
         ' Date Created: 27 March 2012. Last updated: 27 March 2012.
         Me.Text = "Confetti and Cake Professional - Main Menu"
         pnlMain.Visible = True
@@ -590,7 +590,7 @@ Partial Public Class frmMainMenu
         pnlAttach.Visible = False
     End Sub
 
-    Private Sub btnSaveDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDoc.Click
         ' Date Created: 27 March 2012. Last updated: 27 March 2012.
 
         If txtFilePath.Text = "" Then

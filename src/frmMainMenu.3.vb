@@ -22,7 +22,7 @@ Partial Public Class frmMainMenu
     Friend WithEvents btnPrtExp As System.Windows.Forms.Button
     Friend WithEvents btnPrtInv As System.Windows.Forms.Button
 
-    Private Sub btnDeleteDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDeleteDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteDoc.Click
         If txtFilePath.Text = "" Then
             MessageBox.Show("Please select a file to delete.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
@@ -72,7 +72,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub btnViewDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnViewDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewDoc.Click
 
         If txtFilePath.Text = "" Then
             MessageBox.Show("Please select a file to view.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -87,7 +87,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
 
         OpenFileDialog1.ShowDialog()
         txtFilePath.Text = OpenFileDialog1.FileName
@@ -97,7 +97,7 @@ Partial Public Class frmMainMenu
     ''' <summary>
     ''' The panel opens read-only; Update switches it to edit mode.
     ''' </summary>
-    Private Sub lblExpInv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblExpInv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblExpInv.Click
 
         Me.Text = "Confetti and Cake Professional - Expenses & Invoices Logging"
         GetInvExpGridData()
@@ -113,7 +113,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.Click
 
         Me.Text = "Confetti and Cake Professional - Main Menu"
         pnlMain.Visible = True
@@ -122,7 +122,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub btnSaveInvExp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveInvExp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveInvExp.Click
 
         ' Invoices are saved before expenses, and each save empties and refills its own table.
         ' Reloading afterwards replaces the grids with what was stored.
@@ -360,7 +360,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub grdInv_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+    Private Sub grdInv_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles grdInv.CellFormatting
 
         If (e.ColumnIndex = 2) Then
             ' A value that is not numeric, including an empty cell, shows as "0.00". With Option
@@ -417,7 +417,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub grdExp_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+    Private Sub grdExp_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles grdExp.CellFormatting
 
         If (e.ColumnIndex = 2) Then
             If Not IsNumeric(e.Value) Then
@@ -441,7 +441,7 @@ Partial Public Class frmMainMenu
     ''' Edit mode hides Back and both print buttons, so the panel can only be left or printed after
     ''' Save. Save restores those buttons.
     ''' </summary>
-    Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
 
         btnUpdate.Visible = False
         btnSaveInvExp.Visible = True
@@ -458,7 +458,7 @@ Partial Public Class frmMainMenu
     ''' Removes the current row from the grid only. The database is changed when Save rebuilds both
     ''' tables.
     ''' </summary>
-    Private Sub btnDeleteLine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDeleteLine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteLine.Click
 
         ' Empty means neither grid has had focus yet, so no row is removed.
         If msInvExp = "" Then
@@ -473,17 +473,17 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub grdExp_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub grdExp_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdExp.GotFocus
         msInvExp = "Exp"
 
     End Sub
 
-    Private Sub grdInv_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub grdInv_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdInv.GotFocus
         msInvExp = "Inv"
 
     End Sub
 
-    Private Sub btnPrintClientNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrintClientNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintClientNotes.Click
 
         gsReportType = "Client"
         Dim dbCon As Object
@@ -510,7 +510,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub btnPrtInv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrtInv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrtInv.Click
 
         gsReportType = "Client"
         gsFormula = ""
@@ -520,7 +520,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub btnPrtExp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrtExp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrtExp.Click
 
         gsReportType = "Client"
         gsFormula = ""
@@ -530,7 +530,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub btnCpyDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCpyDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCpyDet.Click
 
         Me.Text = "Confetti and Cake Professional - Your Details"
         Dim detailsTable As DataTable

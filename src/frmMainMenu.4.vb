@@ -19,7 +19,7 @@ Partial Public Class frmMainMenu
     Friend WithEvents txtBackPath As System.Windows.Forms.TextBox
 
     'On click of Copy Database
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         'Set up connection
         Dim sConn As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsCtrlDBFile & ";Jet OLEDB:Database Password=DB_PASSWORD;"
         'Set zero values
@@ -71,7 +71,7 @@ Partial Public Class frmMainMenu
         gsReportType = "Client"
     End Sub
 
-    Private Sub btnBack5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBack5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack5.Click
         ' The database grid is refilled before its panel is shown again, so it does not show stale
         ' rows.
         FillGrid()
@@ -81,10 +81,10 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub btnCpyDet_MouseHover1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCpyDet_MouseHover1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCpyDet.MouseHover
         btnCpyDet.ForeColor = Color.DarkOrchid
     End Sub
-    Private Sub btnCpyDet_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCpyDet_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCpyDet.MouseLeave
         btnCpyDet.ForeColor = Color.Black
     End Sub
 
@@ -92,7 +92,7 @@ Partial Public Class frmMainMenu
     ''' Each screen is shown first and then given the menu's position and size so it sits exactly
     ''' over the menu. The menu is hidden rather than closed, so it stays available to return to.
     ''' </summary>
-    Private Sub btnCli_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCli_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCli.Click
         frmClients.Show()
         frmClients.Top = Me.Top
         frmClients.Left = Me.Left
@@ -100,14 +100,14 @@ Partial Public Class frmMainMenu
         frmClients.Height = Me.Height
         Me.Visible = False
     End Sub
-    Private Sub btnCli_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCli_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCli.MouseHover
         btnCli.ForeColor = Color.DarkOrchid
     End Sub
-    Private Sub btnCli_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCli_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCli.MouseLeave
         btnCli.ForeColor = Color.Black
     End Sub
 
-    Private Sub btnFin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFin.Click
         ' gbFormLoading is raised before Show only for Finances and the Supplier Directory.
         gbFormLoading = True
         frmFinances.Show()
@@ -118,14 +118,14 @@ Partial Public Class frmMainMenu
         Me.Visible = False
     End Sub
 
-    Private Sub btnFin_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnFin_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFin.MouseHover
         btnFin.ForeColor = Color.DarkOrchid
     End Sub
-    Private Sub btnFin_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnFin_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFin.MouseLeave
         btnFin.ForeColor = Color.Black
     End Sub
 
-    Private Sub btnSupEst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSupEst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSupEst.Click
         gbFormLoading = True
         frmSupplierDirectory.Show()
         frmSupplierDirectory.Top = Me.Top
@@ -135,14 +135,14 @@ Partial Public Class frmMainMenu
         Me.Visible = False
     End Sub
 
-    Private Sub btnSupEst_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSupEst_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSupEst.MouseHover
         btnSupEst.ForeColor = Color.DarkOrchid
     End Sub
-    Private Sub btnSupEst_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSupEst_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSupEst.MouseLeave
         btnSupEst.ForeColor = Color.Black
     End Sub
 
-    Private Sub btnChk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnChk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChk.Click
         frmChecklistCompany.Show()
         frmChecklistCompany.Top = Me.Top
         frmChecklistCompany.Left = Me.Left
@@ -151,14 +151,14 @@ Partial Public Class frmMainMenu
         Me.Visible = False
     End Sub
 
-    Private Sub btnChk_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnChk_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnChk.MouseHover
         btnChk.ForeColor = Color.DarkOrchid
     End Sub
-    Private Sub btnChk_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnChk_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnChk.MouseLeave
         btnChk.ForeColor = Color.Black
     End Sub
 
-    Private Sub btnDry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDry.Click
         frmDiary.Show()
         frmDiary.Top = Me.Top
         frmDiary.Left = Me.Left
@@ -167,14 +167,14 @@ Partial Public Class frmMainMenu
         Me.Visible = False
     End Sub
 
-    Private Sub btnDry_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnDry_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDry.MouseHover
         btnDry.ForeColor = Color.DarkOrchid
     End Sub
-    Private Sub btnDry_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnDry_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDry.MouseLeave
         btnDry.ForeColor = Color.Black
     End Sub
 
-    Private Sub btnRem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRem.Click
         frmRemindersCompany.Show()
         frmRemindersCompany.Top = Me.Top
         frmRemindersCompany.Left = Me.Left
@@ -183,14 +183,14 @@ Partial Public Class frmMainMenu
         Me.Visible = False
     End Sub
 
-    Private Sub btnRem_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnRem_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRem.MouseHover
         btnRem.ForeColor = Color.DarkOrchid
     End Sub
-    Private Sub btnRem_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnRem_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRem.MouseLeave
         btnRem.ForeColor = Color.Black
     End Sub
 
-    Private Sub btnBac_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBac_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBac.Click
         ' The backup panel is brought forward before FillBackupGrid runs. lblBackup_Click does the
         ' same steps.
         pnlBackup.Visible = True
@@ -200,21 +200,21 @@ Partial Public Class frmMainMenu
         FillBackupGrid()
     End Sub
 
-    Private Sub btnBac_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnBac_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBac.MouseHover
         btnBac.ForeColor = Color.DarkOrchid
     End Sub
-    Private Sub btnBac_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnBac_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBac.MouseLeave
         btnBac.ForeColor = Color.Black
     End Sub
 
-    Private Sub btnBack6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBack6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack6.Click
         FillGrid()
         pnlSelectDB.Visible = True
         pnlSelectDB.BringToFront()
         pnlMain.Visible = False
     End Sub
 
-    Private Sub btnCamMnt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCamMnt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCamMnt.Click
         frmCamMnt.Show()
         frmCamMnt.Top = Me.Top
         frmCamMnt.Left = Me.Left
@@ -223,14 +223,14 @@ Partial Public Class frmMainMenu
         Me.Visible = False
     End Sub
 
-    Private Sub btnCamMnt_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCamMnt_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCamMnt.MouseHover
         btnCamMnt.ForeColor = Color.DarkOrchid
     End Sub
-    Private Sub btnCamMnt_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub btnCamMnt_MouseMove(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCamMnt.MouseLeave
         btnCamMnt.ForeColor = Color.Black
     End Sub
 
-    Private Sub lblChecklist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblChecklist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblChecklist.Click
         frmChecklist.Show()
         frmChecklist.Top = Me.Top
         frmChecklist.Left = Me.Left
@@ -238,14 +238,14 @@ Partial Public Class frmMainMenu
         frmChecklist.Height = Me.Height
         Me.Visible = False
     End Sub
-    Private Sub lblChecklist_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblChecklist_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblChecklist.MouseHover
         lblChecklist.ForeColor = Color.DarkOrchid
     End Sub
-    Private Sub lblChecklist_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblChecklist_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblChecklist.MouseLeave
         lblChecklist.ForeColor = Color.Black
     End Sub
 
-    Private Sub lblBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblBackup.Click
         pnlBackup.Visible = True
         pnlBackup.BringToFront()
         pnlMain.Visible = False
@@ -253,21 +253,21 @@ Partial Public Class frmMainMenu
         FillBackupGrid()
     End Sub
 
-    Private Sub lblBackup_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblBackup_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblBackup.MouseHover
         lblBackup.ForeColor = Color.DarkOrchid
     End Sub
 
-    Private Sub lblBackup_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblBackup_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblBackup.MouseLeave
         lblBackup.ForeColor = Color.Black
     End Sub
 
-    Private Sub btnBack7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBack7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack7.Click
         pnlBackup.Visible = False
         pnlSelectDB.Visible = True
         pnlSelectDB.BringToFront()
     End Sub
 
-    Private Sub btnBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackup.Click
         Dim I As Decimal
 
         'Check that the backup filepath has been completed.
@@ -346,7 +346,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub btnBackPath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBackPath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackPath.Click
         Dim fbdDialog As New FolderBrowserDialog()
 
         'Prompt the user with a Folder Browser Dialog 
@@ -414,11 +414,11 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub DataGridView1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridView1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
 
     End Sub
 
-    Private Sub DataGridView1_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+    Private Sub DataGridView1_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DataGridView1.CellFormatting
 
         If e.ColumnIndex = 5 Then
             ' A date beginning "01/01/1980" is shown as a blank cell. Only the displayed text
@@ -432,7 +432,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub pnlBackup_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub pnlBackup_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pnlBackup.Paint
 
     End Sub
 

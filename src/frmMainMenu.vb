@@ -46,7 +46,7 @@ Partial Public Class frmMainMenu
     Friend WithEvents pnlBackup As System.Windows.Forms.Panel
     Friend WithEvents txtSerial As System.Windows.Forms.TextBox
 
-    Private Sub lblWedDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblWedDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblWedDet.Click
 
         Dim sClientDetailsSQL, sCtrlConnect As String
         Me.Text = "Confetti and Cake Professional - Client Details"
@@ -91,7 +91,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub lblBudPlan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblBudPlan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblBudPlan.Click
 
         frmBudgetPlanner.Show()
         frmBudgetPlanner.Top = Me.Top
@@ -101,7 +101,7 @@ Partial Public Class frmMainMenu
         Me.Visible = False
 
     End Sub
-    Private Sub lblSupp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblSupp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblSupp.Click
 
         frmSuppliers.Show()
         frmSuppliers.Top = Me.Top
@@ -112,7 +112,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub lblToDo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblToDo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblToDo.Click
 
         frmToDoList.Show()
         frmToDoList.Top = Me.Top
@@ -123,7 +123,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub lblCount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblCount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblCount.Click
 
         If gsWeddingDate = "" Then
             MessageBox.Show("The Countdown Calendar is not accessible until the wedding date has been specified", _
@@ -139,7 +139,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub lblCosts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblCosts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblCosts.Click
 
         frmCosts.Show()
         frmCosts.Top = Me.Top
@@ -150,7 +150,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub lblGuest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblGuest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblGuest.Click
 
         frmGuests.Show()
         frmGuests.Top = Me.Top
@@ -161,7 +161,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub lblDay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblDay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblDay.Click
 
         frmDayPlanner.Show()
         frmDayPlanner.Top = Me.Top
@@ -172,7 +172,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub lblRemind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblRemind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblRemind.Click
 
         frmReminders.Show()
         frmReminders.Top = Me.Top
@@ -183,7 +183,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub picBoxHELP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub picBoxHELP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picBoxHELP.Click
 
         HelpProvider1.HelpNamespace = gsHelpFile
 
@@ -213,140 +213,140 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub lblWedDet_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblWedDet_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblWedDet.MouseHover
 
         lblWedDet.ForeColor = Color.DarkOrchid
 
     End Sub
-    Private Sub lblWedDet_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblWedDet_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblWedDet.MouseLeave
 
         lblWedDet.ForeColor = Color.Black
 
     End Sub
 
-    Private Sub lblExpInv_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblExpInv_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblExpInv.MouseHover
 
         lblExpInv.ForeColor = Color.DarkOrchid
 
     End Sub
-    Private Sub lblExpInv_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblExpInv_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblExpInv.MouseLeave
 
         lblExpInv.ForeColor = Color.Black
 
     End Sub
 
-    Private Sub lblBudPlan_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblBudPlan_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblBudPlan.MouseHover
 
         lblBudPlan.ForeColor = Color.DarkOrchid
 
     End Sub
-    Private Sub lblBudPlan_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblBudPlan_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblBudPlan.MouseLeave
 
         lblBudPlan.ForeColor = Color.Black
 
     End Sub
 
-    Private Sub lblSupp_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblSupp_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblSupp.MouseHover
 
         lblSupp.ForeColor = Color.DarkOrchid
 
     End Sub
-    Private Sub lblSupp_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblSupp_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblSupp.MouseLeave
 
         lblSupp.ForeColor = Color.Black
 
     End Sub
 
-    Private Sub lblToDo_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblToDo_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblToDo.MouseHover
 
         lblToDo.ForeColor = Color.DarkOrchid
 
     End Sub
-    Private Sub lblToDo_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblToDo_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblToDo.MouseLeave
 
         lblToDo.ForeColor = Color.Black
 
     End Sub
 
-    Private Sub lblCosts_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblCosts_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblCosts.MouseHover
 
         lblCosts.ForeColor = Color.DarkOrchid
 
     End Sub
-    Private Sub lblCosts_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblCosts_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblCosts.MouseLeave
 
         lblCosts.ForeColor = Color.Black
 
     End Sub
 
-    Private Sub lblGuest_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblGuest_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblGuest.MouseHover
 
         lblGuest.ForeColor = Color.DarkOrchid
 
     End Sub
-    Private Sub lblGuest_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblGuest_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblGuest.MouseLeave
 
         lblGuest.ForeColor = Color.Black
 
     End Sub
 
-    Private Sub lblCount_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblCount_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblCount.MouseHover
 
         lblCount.ForeColor = Color.DarkOrchid
 
     End Sub
-    Private Sub lblCount_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblCount_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblCount.MouseLeave
 
         lblCount.ForeColor = Color.Black
 
     End Sub
 
-    Private Sub lblDay_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblDay_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay.MouseHover
 
         lblDay.ForeColor = Color.DarkOrchid
 
     End Sub
-    Private Sub lblDay_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblDay_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDay.MouseLeave
 
         lblDay.ForeColor = Color.Black
 
     End Sub
 
-    Private Sub lblRemind_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblRemind_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblRemind.MouseHover
 
         lblRemind.ForeColor = Color.DarkOrchid
 
     End Sub
-    Private Sub lblRemind_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblRemind_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblRemind.MouseLeave
 
         lblRemind.ForeColor = Color.Black
 
     End Sub
 
-    Private Sub txtAct1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtAct1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAct1.TextChanged
         If Len(txtAct1.Text) = 5 Then txtAct2.Focus()
 
     End Sub
 
-    Private Sub txtAct2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtAct2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAct2.TextChanged
 
         If Len(txtAct2.Text) = 5 Then txtAct3.Focus()
 
     End Sub
 
-    Private Sub txtAct3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtAct3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAct3.TextChanged
 
         If Len(txtAct3.Text) = 5 Then txtAct4.Focus()
 
     End Sub
 
-    Private Sub txtAct4_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtAct4_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAct4.TextChanged
 
         If Len(txtAct4.Text) = 5 Then txtAct5.Focus()
 
     End Sub
 
-    Private Sub btnSkip_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSkip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSkip.Click
 
         Dim myYourDetailsCmd As OleDbDataAdapter
         Dim mycmd As OleDbCommand
@@ -422,7 +422,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub btnActivate_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnActivate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnActivate.Click
 
         Dim myClientDbCmd, myYourDetailsCmd As OleDbDataAdapter
         Dim mycmd As OleDbCommand
