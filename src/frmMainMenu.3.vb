@@ -94,6 +94,11 @@ Partial Public Class frmMainMenu
 
     End Sub
 
+    Private Sub grdDocs_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdDocs.CellClick
+        txtFilePath.Text = grdDocs.CurrentRow.Cells(1).Value
+        txtDocDes.Text = grdDocs.CurrentRow.Cells(2).Value
+    End Sub
+
     ''' <summary>
     ''' The panel opens read-only; Update switches it to edit mode.
     ''' </summary>

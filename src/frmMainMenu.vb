@@ -91,6 +91,19 @@ Partial Public Class frmMainMenu
 
     End Sub
 
+    Private Sub btnBack2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack2.Click
+        ' Back to the client list when the panel was reached from it, else to the client menu
+        Me.Text = "Confetti and Cake Professional - Main Menu"
+        If gbAddClient Then
+            pnlSelectDB.Visible = True
+            pnlSelectDB.BringToFront()
+        Else
+            pnlMain.Visible = True
+            pnlMain.BringToFront()
+        End If
+        pnlCongrats.Visible = False
+    End Sub
+
     Private Sub lblBudPlan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblBudPlan.Click
 
         frmBudgetPlanner.Show()
