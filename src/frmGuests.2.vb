@@ -1642,7 +1642,6 @@ Partial Public Class frmGuests
         Me.pnlSeatingPlan.Name = "pnlSeatingPlan"
         Me.pnlSeatingPlan.Size = New System.Drawing.Size(979, 581)
         Me.pnlSeatingPlan.TabIndex = 7
-        Me.pnlSeatingPlan.Visible = False
         '
         'btnMainMenu7
         '

@@ -297,6 +297,7 @@ Partial Public Class frmGuests
             cboHead.DataSource = theData3
             cboHead.DisplayMember = "GstNam"
             cboHead.ValueMember = "GstNam"
+            chkHeadofFamily.Checked = False
 
             ' Every field read here must be non-null. A DBNull value cannot be converted to String
             ' and throws.
@@ -404,6 +405,7 @@ Partial Public Class frmGuests
         cboVegan.Text = "N"
         txtOth.Text = ""
         chkAttending.Checked = False
+        chkHeadofFamily.Checked = False
         pnlGuestMnt.Visible = True
         pnlGuestMnt.BringToFront()
         pnlGuests.Visible = False
@@ -440,6 +442,7 @@ Partial Public Class frmGuests
         cboHead.DataSource = theData3
         cboHead.DisplayMember = "GstNam"
         cboHead.ValueMember = "GstNam"
+        chkHeadofFamily.Checked = False
 
         If DataGridView1.RowCount < 1 Then
             MessageBox.Show("There are no Guests.  Please add a Guest first.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -392,6 +392,7 @@ Partial Public Class frmGuests
         pnlGuestReports.Visible = False
         pnlExport.Visible = False
         pnlTableSetup.Visible = False
+        btnSeatingPlan_Click(sender, e)
         TotalColumn()
 
 

@@ -424,6 +424,7 @@ Partial Public Class frmGuests
         Dim GstID As Long
         GstID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(12).Value)
         gsReportFile = "seatnotes.rpt"
+        gsFormula = ""
         ' Display the report on the screen
         Dim frm As frmPreview = New frmPreview
         frm.Show()
