@@ -1,4 +1,10 @@
-'Placeholder until "Reminder screens (frmReminders, frmRemindersCompany)" lands.
+''' <summary>
+''' Company reminders: the screen of frmReminders on table Remind in the control database.
+''' </summary>
 Public Class frmRemindersCompany
-    Inherits System.Windows.Forms.Form
+
+    Protected Overrides Function ReportType() As String
+        Return "Company"
+    End Function
+
 End Class
