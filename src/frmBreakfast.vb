@@ -1,4 +1,7 @@
-'Placeholder until "Missing to-do item screens: Wedding Breakfast, Honeymoon, Hairdresser, Makeup, Rehearsal Dinner" lands.
 Public Class frmBreakfast
-    Inherits System.Windows.Forms.Form
+    Inherits frmToDoItem
+
+    Public Sub New()
+        MyBase.New("Breakfast", 3, "Wedding Breakfast")
+    End Sub
 End Class

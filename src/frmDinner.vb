@@ -1,4 +1,7 @@
-'Placeholder until "Missing to-do item screens: Wedding Breakfast, Honeymoon, Hairdresser, Makeup, Rehearsal Dinner" lands.
 Public Class frmDinner
-    Inherits System.Windows.Forms.Form
+    Inherits frmToDoItem
+
+    Public Sub New()
+        MyBase.New("Dinner", 26, "Rehearsal Dinner")
+    End Sub
 End Class

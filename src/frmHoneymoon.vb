@@ -1,4 +1,7 @@
-'Placeholder until "Missing to-do item screens: Wedding Breakfast, Honeymoon, Hairdresser, Makeup, Rehearsal Dinner" lands.
 Public Class frmHoneymoon
-    Inherits System.Windows.Forms.Form
+    Inherits frmToDoItem
+
+    Public Sub New()
+        MyBase.New("Honeymoon", 6, "Honeymoon")
+    End Sub
 End Class

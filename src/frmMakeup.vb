@@ -1,4 +1,7 @@
-'Placeholder until "Missing to-do item screens: Wedding Breakfast, Honeymoon, Hairdresser, Makeup, Rehearsal Dinner" lands.
 Public Class frmMakeup
-    Inherits System.Windows.Forms.Form
+    Inherits frmToDoItem
+
+    Public Sub New()
+        MyBase.New("Makeup", 19, "Makeup")
+    End Sub
 End Class
