@@ -115,6 +115,10 @@ Namespace Global.System.Data.OleDb
             SelectCommand = New OleDbCommand(selectCommandText, selectConnection)
         End Sub
 
+        Public Sub New(selectCommand As OleDbCommand)
+            Me.SelectCommand = selectCommand
+        End Sub
+
         ''' <summary>Opens the connection for the read when it is closed, and closes it again.</summary>
         Public Function Fill(dataTable As DataTable) As Integer
             Dim connection = SelectCommand.Connection
