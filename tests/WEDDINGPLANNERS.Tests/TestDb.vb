@@ -35,8 +35,8 @@ Public Module TestDb
     ''' <summary>
     ''' A client with its own database, made as the clients screen makes one (frmClients.5.vb): a
     ''' ClientDBs row in the control database, a copy of the base database named
-    ''' "bride &amp; groom.mdb" in gsAppPath, and its Details row. Sets gsDBFile to that file, and
-    ''' gsBride and gsGroom; returns the client's DBID.
+    ''' "bride &amp; groom.mdb" in gsAppPath, its Details row and the wedding date's countdown
+    ''' entry. Sets gsDBFile to that file, and gsBride and gsGroom; returns the client's DBID.
     ''' </summary>
     Public Function NewClient(bride As String, groom As String, Optional weddingDate As Date? = Nothing) As Integer
         Dim name = bride & " & " & groom & ".mdb"
@@ -45,13 +45,14 @@ Public Module TestDb
                 "VALUES (?, ?, ?, ?, ?, '', '', '', '', '', '', 0, 'Y', '', ?, '', '', ?, '', 'Live', '01/01/1980', '01/01/1980', 'Y')",
                 name, bride & " & " & groom, bride, groom, wedDat, bride & " & " & groom, Strings.Left(CStr(Today), 10))
         Dim dbid = CInt(Query(gsCtrlDBFile, "SELECT * FROM ClientDBs ORDER BY DBID DESC").Rows(0)("DBID"))
-        File.Copy(gsBaseDBFile, gsAppPath & "\" & name)
+        File.Copy(Path.Combine(Folder, "WPBaseData.mdb"), Path.Combine(Folder, name))
         gsDBFile = gsAppPath & "\" & name
         If weddingDate.HasValue Then
             Execute(gsDBFile, "INSERT INTO Details (Bride, Groom, WedDat) VALUES (?, ?, ?)", bride, groom, CStr(weddingDate.Value))
         Else
             Execute(gsDBFile, "INSERT INTO Details (Bride, Groom) VALUES (?, ?)", bride, groom)
         End If
+        TalleTroDecs.UpdateCountDownCalendar(If(weddingDate.HasValue, wedDat, ""), "AUTO", "Details.WedDat", "", 0)
         gsBride = bride
         gsGroom = groom
         Return dbid
