@@ -56,6 +56,7 @@ Public Class DatabaseTests
         WEDDINGPLANNERS.My.MyProject.Forms.frmCountdownCalendar = Nothing
 
         ' Delivery on 05/01/2029 comes after the consultation on 20/12/2028, though its text sorts first.
+        ' (Dates before 2030: the calendar passes the end of its range with a two-digit year.)
         Dim cake = WEDDINGPLANNERS.My.MyProject.Forms.frmCake
         cake.Show()
         Ui.Pump()
