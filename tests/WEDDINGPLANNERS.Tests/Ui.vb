@@ -52,10 +52,11 @@ Public Module Ui
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Let a shown form run its Load, Activated and layout.</summary>
+    ''' <summary>Let a shown form run its Load and layout, and the window manager activate it.</summary>
     Public Sub Pump()
-        For i = 1 To 5
+        For i = 1 To 10
             Application.DoEvents()
+            Threading.Thread.Sleep(10)
         Next
     End Sub
 
