@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports WEDDINGPLANNERS
 
 ''' <summary>A Print button hands its report, selection and database to frmPreview.</summary>
@@ -16,8 +15,6 @@ Public Class PreviewTests
         Dim checklist = WEDDINGPLANNERS.My.MyProject.Forms.frmChecklistCompany
         checklist.Show()
         Ui.Pump()
-        'Xvfb has no window manager to activate the shown form, so Activated is raised as one would.
-        GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(checklist, {EventArgs.Empty})
         checklist.cboPlan.SelectedIndex = 0
         Ui.Click(checklist.btnPrint)
 
