@@ -121,10 +121,11 @@ Partial Public Class frmClients
                 Me.DataGridView1.Columns(5).Width = 110
                 Me.DataGridView1.Columns(6).Width = 140
                 Me.DataGridView1.Columns(7).Width = 140
-                Me.DataGridView1.Columns(8).Width = 0
-                Me.DataGridView1.Columns(9).Width = 0
-                Me.DataGridView1.Columns(10).Width = 0
-                Me.DataGridView1.Columns(11).Width = 0
+                ' .NET takes a width below MinimumWidth (5) as 5; Mono throws, so 5 is written here.
+                Me.DataGridView1.Columns(8).Width = 5
+                Me.DataGridView1.Columns(9).Width = 5
+                Me.DataGridView1.Columns(10).Width = 5
+                Me.DataGridView1.Columns(11).Width = 5
 
                 Me.DataGridView1.Columns(0).HeaderText = "Name*"
                 Me.DataGridView1.Columns(1).HeaderText = "Tel no."

@@ -72,6 +72,7 @@ Partial Public Class frmClients
       ' from regional settings.
       txtBudget.Text = FormatNumber(objRow1.Item("TotalBudget"), 2)
       txtNotes.Text = objRow1.Item("CliNotes")
+      chkActive.Checked = (objRow1.Item("Active") = "Y")
 
       ' A stored 01/01/1980 means no date was set. The picker then shows today but stays
       ' unchecked, and the same rule applies to the next three dates.
@@ -278,6 +279,7 @@ Partial Public Class frmClients
     cboStatus.Text = objRow1.Item("CliSta")
     txtBudget.Text = FormatNumber(objRow1.Item("TotalBudget"), 2)
     txtNotes.Text = objRow1.Item("CliNotes")
+    chkActive.Checked = (objRow1.Item("Active") = "Y")
 
     If objRow1.Item("WedDat") = "01/01/1980" Then
       datWedding.Value = DateAndTime.Today

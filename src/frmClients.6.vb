@@ -60,7 +60,8 @@ Partial Public Class frmClients
             ' The client's database file is deleted before its ClientDBs record. With
             ' UIOption.AllDialogs the shell shows its own confirmation, and cancelling it throws
             ' OperationCanceledException, so the record is then left in place.
-            My.Computer.FileSystem.DeleteFile(gsAppPath & "\" & dr1.Item("DBName"), UIOption.AllDialogs, RecycleOption.SendToRecycleBin)
+            ' (Mono's My.Computer.FileSystem.DeleteFile with these options deletes a folder instead.)
+            FileIO.FileSystem.DeleteFile(gsAppPath & "\" & dr1.Item("DBName"), UIOption.AllDialogs, RecycleOption.SendToRecycleBin)
 
         End If
 

@@ -503,6 +503,7 @@ Partial Public Class frmClients
 		'
 		'*   Don't allow user to create DB again
 		btnCreateDB.Visible = False
+		mbDBCreated = True
 		MessageBox.Show("Database created successfully.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 	End Sub
 
