@@ -46,6 +46,56 @@ Partial Public Class frmMainMenu
     Friend WithEvents pnlBackup As System.Windows.Forms.Panel
     Friend WithEvents txtSerial As System.Windows.Forms.TextBox
 
+    Private Sub frmMainMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Databases, reports and help sit in the program's folder
+        gsAppPath = My.Application.Info.DirectoryPath
+        gsCtrlDBFile = gsAppPath & "\WPControl.Mdb"
+        gsBaseDBFile = gsAppPath & "\WPBaseData.mdb"
+        gsReportPath = gsAppPath & "\Reports"
+        gsHelpFile = gsAppPath & "\WPHelp.chm"
+
+        Dim sConn As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsCtrlDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
+        Dim myYourDetailsTable As New DataTable
+        Dim mySupActTable As New DataTable
+        Dim myCmd As New OleDbDataAdapter("Select * from YourDetails", sConn)
+        myCmd.Fill(myYourDetailsTable)
+        If myYourDetailsTable.Rows.Count <> 0 Then
+            With myYourDetailsTable.Rows(0)
+                gsYourName = .Item("YourName")
+                gsYourTel = .Item("YourTel")
+                gsYourMob = .Item("YourMob")
+                gsYourEmail = .Item("YourEmail")
+                gsYourWeb = .Item("YourWeb")
+                gsPassword = .Item("YourPwd")
+            End With
+        End If
+        lblBrideGroom.Text = gsYourName
+
+        ' Activation state as Skip and Activate write it
+        myCmd = New OleDbDataAdapter("Select * from SupActNotes", sConn)
+        myCmd.Fill(mySupActTable)
+        If mySupActTable.Rows.Count = 0 OrElse mySupActTable.Rows(0).Item("ActFlg") <> "Y" Then
+            If mySupActTable.Rows.Count <> 0 Then
+                miSkips = mySupActTable.Rows(0).Item("ActAtt")
+                mbExpired = (mySupActTable.Rows(0).Item("ActExp") = "Y")
+            End If
+            pnlActivation.Visible = True
+            pnlActivation.BringToFront()
+        Else
+            gbDemoMode = (Mid(mySupActTable.Rows(0).Item("ActKey"), 3, 1) = "D")
+            If myYourDetailsTable.Rows.Count = 0 Then
+                Me.Text = "Confetti and Cake Professional - Your Details"
+                pnlYourDetails.Visible = True
+                pnlYourDetails.BringToFront()
+                gbAddClient = True
+            Else
+                pnlPassword.Visible = True
+                pnlPassword.BringToFront()
+            End If
+        End If
+
+    End Sub
+
     Private Sub lblWedDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblWedDet.Click
 
         Dim sClientDetailsSQL, sCtrlConnect As String

@@ -1,19 +1,15 @@
 Imports WEDDINGPLANNERS
 
+''' <summary>The main menu's jobs, from the program's start on fresh databases.</summary>
 Public Class MainMenuTests
 
     <Fact>
-    Public Sub StartFormIsTheMenuWithItsDesignerContent()
-        'The program's start creates the menu as the My.Forms default instance.
-        Dim f As frmMainMenu = WEDDINGPLANNERS.My.MyProject.Forms.frmMainMenu
-        f.Show()
-        Application.DoEvents()
+    Public Sub StartOnFreshDatabasesShowsTheActivationPanelOfTheDefaultMenu()
+        Dim f = Session.Start()
         Assert.Same(f, WEDDINGPLANNERS.My.MyProject.Forms.frmMainMenu)
-        Assert.True(f.Panel1.Visible)
-        Assert.Contains(f.lblBrideGroom, f.Panel1.Controls.Cast(Of Control)())
-        For Each p As Panel In {f.pnlActivation, f.pnlYourDetails, f.pnlPassword, f.pnlSelectDB, f.pnlMain, f.pnlCpyMenu, f.pnlBackup}
-            Assert.Contains(p, f.Controls.Cast(Of Control)())
-        Next
+        Assert.Equal(TestDb.Folder & "\WPControl.Mdb", gsCtrlDBFile)
+        Assert.True(f.pnlActivation.Visible)
+        Assert.Same(f.pnlActivation, f.Controls(0))
     End Sub
 
 End Class
