@@ -16,6 +16,10 @@ Public Class frmCosts
         "Payment 1", "Payment 1 Due", "Payment 1 Paid", "Payment 1 Paid by B&G", "Payment 2", "Payment 2 Due", "Payment 2 Paid", "Payment 2 Paid by B&G", _
         "Payment 3", "Payment 3 Due", "Payment 3 Paid", "Payment 3 Paid by B&G", "Payment 4", "Payment 4 Due", "Payment 4 Paid", "Payment 4 Paid by B&G"}
 
+    ' The suppliers, by SupID and SupNam. The grid's supplier column holds the name, which is looked
+    ' up here for the SupID.
+    Private mdtSup As DataTable
+
     Private Sub frmCosts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim sConString As String
         Dim daAdapter As OleDb.OleDbDataAdapter
@@ -80,7 +84,6 @@ Public Class frmCosts
         Dim sConString As String
         Dim daAdapter As OleDb.OleDbDataAdapter
         Dim cmd As OleDb.OleDbCommand
-        Dim dtSup As New DataTable
         Dim dt As New DataTable
         Dim colSup As New DataGridViewComboBoxColumn
         Dim row As DataGridViewRow
@@ -89,12 +92,13 @@ Public Class frmCosts
         sConString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         grdCosts.Columns.Clear()
         daAdapter = New OleDb.OleDbDataAdapter("SELECT SupID, SupNam FROM Suppliers ORDER BY SupNam;", sConString)
-        daAdapter.Fill(dtSup)
+        mdtSup = New DataTable
+        daAdapter.Fill(mdtSup)
         colSup.Name = "SupID"
         colSup.HeaderText = "Supplier"
-        colSup.DataSource = dtSup
-        colSup.DisplayMember = "SupNam"
-        colSup.ValueMember = "SupID"
+        For Each drSup As DataRow In mdtSup.Rows
+            colSup.Items.Add(drSup("SupNam"))
+        Next
         colSup.Width = 200
         grdCosts.Columns.Add(colSup)
         For i = 0 To msCols.Length - 1
@@ -115,9 +119,11 @@ Public Class frmCosts
         For Each dr As DataRow In dt.Rows
             row = grdCosts.Rows(grdCosts.Rows.Add())
             ' A cost saved without a supplier has SupID 0, which is not in the list.
-            If dr("SupID") <> 0 Then
-                row.Cells("SupID").Value = dr("SupID")
-            End If
+            For Each drSup As DataRow In mdtSup.Rows
+                If drSup("SupID") = dr("SupID") Then
+                    row.Cells("SupID").Value = drSup("SupNam")
+                End If
+            Next
             For Each sCol As String In msCols
                 If TypeOf grdCosts.Columns(sCol) Is DataGridViewCheckBoxColumn Then
                     row.Cells(sCol).Value = (dr(sCol) <> "")
@@ -148,6 +154,7 @@ Public Class frmCosts
         Dim cmd As OleDb.OleDbCommand
         Dim sSQL As String
         Dim sValue As String
+        Dim lSupID As Long
 
         If cboCategory.SelectedIndex = -1 Then
             MessageBox.Show("A category must be specified", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -193,11 +200,14 @@ Public Class frmCosts
                 ' OLE DB binds the ? placeholders by position, in the order of the column list.
                 cmd = New OleDb.OleDbCommand(sSQL, conn)
                 cmd.Parameters.AddWithValue("@CatID", cboCategory.SelectedValue)
-                If row.Cells("SupID").Value Is Nothing Then
-                    cmd.Parameters.AddWithValue("@SupID", 0)
-                Else
-                    cmd.Parameters.AddWithValue("@SupID", row.Cells("SupID").Value)
-                End If
+                lSupID = 0
+                For Each drSup As DataRow In mdtSup.Rows
+                    If drSup("SupNam") = Convert.ToString(row.Cells("SupID").Value) Then
+                        lSupID = drSup("SupID")
+                        Exit For
+                    End If
+                Next
+                cmd.Parameters.AddWithValue("@SupID", lSupID)
                 For Each sCol As String In msCols
                     sValue = Convert.ToString(row.Cells(sCol).Value)
                     If TypeOf grdCosts.Columns(sCol) Is DataGridViewCheckBoxColumn Then
