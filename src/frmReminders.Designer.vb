@@ -137,7 +137,6 @@ Partial Class frmReminders
         '
         Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.AllowUserToDeleteRows = False
-        Me.DataGridView1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.DataGridView1.ColumnHeadersHeight = 26
         Me.DataGridView1.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DataGridView1.Location = New System.Drawing.Point(22, 100)
@@ -198,7 +197,7 @@ Partial Class frmReminders
         '
         Me.Label10.AutoSize = True
         Me.Label10.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label10.Location = New System.Drawing.Point(241, 165)
+        Me.Label10.Location = New System.Drawing.Point(241, 175)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(88, 22)
         Me.Label10.TabIndex = 62
@@ -207,7 +206,7 @@ Partial Class frmReminders
         'txtRemTxt
         '
         Me.txtRemTxt.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtRemTxt.Location = New System.Drawing.Point(333, 162)
+        Me.txtRemTxt.Location = New System.Drawing.Point(333, 172)
         Me.txtRemTxt.MaxLength = 255
         Me.txtRemTxt.Multiline = True
         Me.txtRemTxt.Name = "txtRemTxt"
@@ -219,16 +218,16 @@ Partial Class frmReminders
         '
         Me.lblStart.AutoSize = True
         Me.lblStart.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblStart.Location = New System.Drawing.Point(241, 280)
+        Me.lblStart.Location = New System.Drawing.Point(241, 295)
         Me.lblStart.Name = "lblStart"
-        Me.lblStart.Size = New System.Drawing.Size(208, 22)
+        Me.lblStart.Size = New System.Drawing.Size(180, 22)
         Me.lblStart.TabIndex = 64
         Me.lblStart.Text = "Show this reminder"
         '
         'chkStart
         '
         Me.chkStart.AutoSize = True
-        Me.chkStart.Location = New System.Drawing.Point(463, 285)
+        Me.chkStart.Location = New System.Drawing.Point(438, 300)
         Me.chkStart.Name = "chkStart"
         Me.chkStart.Size = New System.Drawing.Size(15, 14)
         Me.chkStart.TabIndex = 3

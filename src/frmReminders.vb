@@ -55,9 +55,11 @@ Public Class frmReminders
         ' The hidden ID column stays first: edit and delete read the key from Cells(0).
         DataGridView1.Columns(0).Visible = False
         DataGridView1.Columns(1).HeaderText = "Date"
+        DataGridView1.Columns(1).Width = 150
         DataGridView1.Columns(2).HeaderText = "Reminder"
-        DataGridView1.Columns(2).FillWeight = 400
+        DataGridView1.Columns(2).Width = 630
         DataGridView1.Columns(3).HeaderText = "Live (Y/N)"
+        DataGridView1.Columns(3).Width = 100
     End Sub
 
     Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
