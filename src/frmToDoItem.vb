@@ -28,7 +28,6 @@ Public Class frmToDoItem
             lblBrideGroom.Text = lblBrideGroom.Text & vbCrLf & "on " & gsWeddingDate & " (" & glDaysLeft & " days to go)"
         End If
         Call LoadSuppliers()
-        cboSupplier.SelectedValue = -1
         Call DisplayData()
     End Sub
 
