@@ -15,8 +15,10 @@ Public Class ToDoItemTests
     <InlineData("lblRehearsal", "Dinner")>
     Public Sub SupplierAndNotesAreSavedShownAgainAndDeleted(label As String, table As String)
         Dim supID = NewClient()
+        gsReportType = "Company"
         Dim item = Open(label)
         Assert.Contains("Wedding of Anna and Ben", item.lblBrideGroom.Text)
+        Assert.Equal("Client", gsReportType)
 
         Ui.Click(item.btnUpdate)
         item.cboSupplier.SelectedIndex = 0
