@@ -102,6 +102,7 @@ Public Class frmMisc
         ' The preview form gets no arguments, so this global is the only thing that tells it which
         ' report to show.
         gsReportFile = "misc.rpt"
+        gsFormula = ""
         Dim frmP As New frmPreview
         frmP.Show()
     End Sub

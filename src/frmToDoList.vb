@@ -584,6 +584,8 @@ Public Class frmToDoList
 
         gsReportFile = "comsupnotes.rpt"
         gsFormula = "{Suppliers.SupID} = " & mlCatID
+        ' The notes are in the control database, as with the other company reports.
+        gsReportType = "Company"
         appNewsletter = New frmPreview
         appNewsletter.Show()
 
