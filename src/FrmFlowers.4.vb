@@ -195,9 +195,12 @@ Partial Public Class frmFlowers
 
         Dim dt As New DataTable()
         da.Fill(dt)
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = dt
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
 
 
     End Sub

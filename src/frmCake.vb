@@ -202,12 +202,15 @@ Public Class frmCake
         Else
             cboSupplier.Text = ""
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             txtTierNum.Text = ""
             txtTier1.Text = ""
             txtTier2.Text = ""
             txtTier3.Text = ""
             txtTier4.Text = ""
             txtTier5.Text = ""
+            txtCakeBoxNum.Text = ""
             chkCakeBox.Checked = False
             chkCakeSt.Checked = False
             chkConDat.Checked = False
@@ -898,9 +901,12 @@ Public Class frmCake
         daAdapter = New OleDb.OleDbDataAdapter(sSQL, sConString)
         dt = New DataTable
         daAdapter.Fill(dt)
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = dt
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
 
     End Sub
 

@@ -77,6 +77,8 @@ Public Class frmCatering
         If MyTable.Rows.Count = 0 Then
             cboSupplier.Text = ""
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             chkVenue.Checked = False
             txtWRMenu.Text = ""
             txtWRDrink.Text = ""
@@ -84,6 +86,7 @@ Public Class frmCatering
             txtWBDrink.Text = ""
             txtRecMenu.Text = ""
             txtRecDrink.Text = ""
+            cboDelCol.SelectedIndex = -1
             txtDelWho.Text = ""
             txtDelInfo.Text = ""
             chkCons.Checked = False
@@ -907,9 +910,12 @@ Public Class frmCatering
 
         MyAdapter.Fill(MyTable)
 
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = MyTable
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
 
     End Sub
     ''' <summary>

@@ -73,6 +73,8 @@ Public Class frmCeremony
             'no records are available
             cboSupplier.Text = ""
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             txtLocation.Text = ""
             txtTime.Text = ""
             txtRegNam.Text = ""
@@ -812,9 +814,12 @@ Public Class frmCeremony
 
         OleDbDataAdapter1.Fill(DataTable)
 
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = DataTable
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
 
 
     End Sub

@@ -110,6 +110,8 @@ Partial Public Class frmDress
             cboSupplier.Text = ""
             ' Clearing the text alone can leave an item selected, so the index is reset as well.
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             txtBDressCos.Text = ""
             txtBDressDes.Text = ""
             txtBVeilCos.Text = ""

@@ -37,10 +37,13 @@ Partial Public Class frmDress
 
         Dim MyTable As New DataTable
         cnAccessConnection.Fill(MyTable)
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = MyTable
 
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
 
     End Sub
 

@@ -101,6 +101,8 @@ Partial Public Class frmFlowers
             ' A SelectedIndex of -1 leaves no supplier selected, so no SupID is picked up from an
             ' earlier record.
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             txtBBouNum.Text = ""
             txtBMBouNum.Text = ""
             txtFGPosNum.Text = ""

@@ -171,6 +171,8 @@ Public Class frmGiftList
         Else
             cboSupplier.Text = ""
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             txtListRef.Text = ""
             chkMonVou.Checked = False
             chkConDat.Checked = False
@@ -975,9 +977,12 @@ Public Class frmGiftList
         loadSupTab = New DataTable
         loadSupDat.Fill(loadSupTab)
 
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = loadSupTab
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
 
     End Sub
 

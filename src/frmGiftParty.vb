@@ -204,6 +204,8 @@ Public Class frmGiftParty
             ' selected.
             cboSupplier.Text = ""
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
 
             txtBMGiftNum.Text = ""
             txtBestGiftNum.Text = ""
@@ -929,9 +931,12 @@ Public Class frmGiftParty
 
         DBAdapter.Fill(DBTable)
 
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = DBTable
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
 
     End Sub
 

@@ -163,6 +163,8 @@ Public Class frmHen
         Else
             cboSupplier.Text = ""
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             txtChosen.Text = ""
             txtDest.Text = ""
             txtGuests.Text = ""
@@ -308,6 +310,7 @@ Public Class frmHen
 
         ' Print the report
         gsReportFile = "nothen.rpt"
+        gsFormula = ""
         ' The notes were saved just above so the report shows the current text, and the save
         ' message appears before the preview opens.
         Dim frm As New frmPreview
@@ -733,9 +736,12 @@ Public Class frmHen
         MyDataAdapter = New OleDbDataAdapter(sSQL, MyConnection)
         MyDataTable = New DataTable
         MyDataAdapter.Fill(MyDataTable)
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = MyDataTable
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
 
     End Sub
 

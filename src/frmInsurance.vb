@@ -187,6 +187,8 @@ Public Class frmInsurance
             cboSupplier.Text = ""
             ' Setting SelectedIndex to -1 leaves no supplier chosen when the table is empty.
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             txtInsPol.Text = ""
             txtInsCov.Text = ""
 
@@ -365,6 +367,7 @@ Public Class frmInsurance
         btnSaveNotes.PerformClick()
 
         gsReportFile = "notins.rpt"
+        gsFormula = ""
 
         Dim printRep As New frmPreview
         printRep.Show()
@@ -864,9 +867,12 @@ Public Class frmInsurance
         adoDataTable = New DataTable
 
         adoDataAdapt.Fill(adoDataTable)
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = adoDataTable
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
 
     End Sub
 

@@ -122,6 +122,8 @@ Public Class frmLicense
             'Nothing to display, clear the fields
             cboSupplier.Text = ""
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             txtLicDoc.Text = ""
             chkPurDat.Checked = False
             datPurDat.Visible = False
@@ -273,6 +275,7 @@ Public Class frmLicense
         ' The notes are saved first so the report reads the text currently in the box.
         btnSaveNotes.PerformClick()
         gsReportFile = "notlicense.rpt" 'Print notes
+        gsFormula = ""
         Dim rptPreview As New frmPreview
         rptPreview.Show()
     End Sub
@@ -657,9 +660,12 @@ Public Class frmLicense
         da.Fill(dt)
 
 
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = dt
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
 
     End Sub
 

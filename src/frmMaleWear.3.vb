@@ -102,6 +102,8 @@ Partial Public Class frmMaleWear
             ' Clears both the typed text and the selection so no supplier shows.
             cboSupplier.Text = ""
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             cboGroomHB.SelectedIndex = -1
             cboBMHB.SelectedIndex = -1
             cboFotBHB.SelectedIndex = -1
@@ -275,6 +277,7 @@ Partial Public Class frmMaleWear
         btnSaveNotes.PerformClick()
         ' The report name goes in the shared variable before the preview form is created.
         gsReportFile = "notmale.rpt"
+        gsFormula = ""
         Dim frmPreview As New frmPreview
         frmPreview.Show()
     End Sub

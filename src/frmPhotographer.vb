@@ -265,6 +265,8 @@ Public Class frmPhotographer
         Else
             cboSupplier.Text = ""
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             txtPackage.Text = ""
             txtPhotoTime.Text = ""
             chkConDat.Checked = False
@@ -448,6 +450,7 @@ Public Class frmPhotographer
         ' The report file is passed through the global gsReportFile, so it is set before the
         ' preview form is created.
         gsReportFile = "notphoto.rpt"
+        gsFormula = ""
         Dim frmPreview As New frmPreview
         frmPreview.Show()
 
@@ -1052,9 +1055,12 @@ Public Class frmPhotographer
         mtblLocal = New DataTable
         mdatAdapter.Fill(mtblLocal)
 
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = mtblLocal
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
 
     End Sub
 

@@ -150,6 +150,8 @@ Public Class frmReception
         Else
             cboSupplier.Text = ""
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             txtLocation.Text = ""
             txtTime.Text = ""
             txtEnt.Text = ""
@@ -288,6 +290,7 @@ Public Class frmReception
         ' Saves first, so the notes report reads the text now on screen.
         btnSaveNotes.PerformClick()
         gsReportFile = "notreception.rpt"
+        gsFormula = ""
         Dim fPreview As New frmPreview
         fPreview.Show()
     End Sub
@@ -689,9 +692,12 @@ Public Class frmReception
         dad = New OleDb.OleDbDataAdapter(sSQL, sConn)
         dt = New DataTable
         dad.Fill(dt)
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = dt
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
     End Sub
 
     ''' <summary>

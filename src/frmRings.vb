@@ -150,6 +150,8 @@ Public Class frmRings
         Else
             cboSupplier.Text = ""
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             txtBRingSize.Text = ""
             txtBRingTyp.Text = ""
             txtGRingSiz.Text = ""
@@ -279,6 +281,7 @@ Public Class frmRings
         btnSaveNotes.PerformClick()
 
         gsReportFile = "notrings.rpt"
+        gsFormula = ""
         Dim frmP As New frmPreview
         frmP.Show()
     End Sub
@@ -662,9 +665,12 @@ Public Class frmRings
 
         tblTable = New DataTable
         adpTable.Fill(tblTable)
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = tblTable
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
     End Sub
 
 

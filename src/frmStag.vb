@@ -136,6 +136,8 @@ Public Class frmStag
         Else
             Me.cboSupplier.Text = ""
             Me.cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            Me.cboSupplier.SelectedIndex = -1
             Me.txtChosen.Text = ""
             Me.txtDest.Text = ""
             Me.txtGuests.Text = ""
@@ -264,6 +266,7 @@ Public Class frmStag
         ' The report is chosen through the global gsReportFile, set before the preview form is
         ' created.
         gsReportFile = "notstag.rpt"
+        gsFormula = ""
 
         SHOW_REPORT = New frmPreview
         SHOW_REPORT.Show()
@@ -670,9 +673,12 @@ Public Class frmStag
         dFoDa = New System.Data.OleDb.OleDbDataAdapter(sFoSt, sConStr)
         dFoDT = New DataTable
         dFoDa.Fill(dFoDT)
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = Me.cboSupplier.SelectedValue
         Me.cboSupplier.DataSource = dFoDT
         Me.cboSupplier.DisplayMember = "SupNam"
         Me.cboSupplier.ValueMember = "SupID"
+        Me.cboSupplier.SelectedValue = If(oSupID, -1)
 
     End Sub
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click

@@ -211,6 +211,8 @@ Partial Public Class frmStationery
             ' in the box.
             cboSupplier.Text = ""
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             txtKeepDatNum.Text = ""
             txtKeepDatDes.Text = ""
             txtInvNum.Text = ""

@@ -98,6 +98,7 @@ Partial Public Class frmStationery
         ' The report name is passed only through gsReportFile, so it is set before the preview
         ' form is created.
         gsReportFile = "notstationery.rpt"
+        gsFormula = ""
         Dim select_frmPreview As New frmPreview
         select_frmPreview.Show()
     End Sub

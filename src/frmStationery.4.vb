@@ -22,10 +22,13 @@ Partial Public Class frmStationery
         OleDbDataAdapter.Fill(dtRecordSet)
 
         'Assign the databinding to the combobox
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = dtRecordSet
         ' These names must match the columns in the SELECT above, or the binding fails.
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
     End Sub
 
     Private Sub btnUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUpdate.Click

@@ -101,6 +101,8 @@ Public Class frmTransport
 
             cboSupplier.Text = ""
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
 
             txtCerBridTrans.Text = ""
             txtCerGroTrans.Text = ""
@@ -287,6 +289,7 @@ Public Class frmTransport
         ' The report name is set before the preview form is created; all the print paths follow
         ' this order.
         gsReportFile = "nottransport.rpt"
+        gsFormula = ""
         Dim f2 As New frmPreview
         f2.Show()
     End Sub
@@ -684,9 +687,12 @@ Public Class frmTransport
         adp = New OleDb.OleDbDataAdapter(strSelect, db)
         dt = New DataTable
         adp.Fill(dt)
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = dt
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
     End Sub
 
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click

@@ -159,6 +159,8 @@ Public Partial Class frmVenue
         Else
             cboSupplier.Text = ""
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             chkOver.Checked = False
             txtOver.Text = ""
             chkConfetti.Checked = False
@@ -299,6 +301,7 @@ Public Partial Class frmVenue
         btnSaveNotes.PerformClick()
 
         gsReportFile = "notvenue.rpt"
+        gsFormula = ""
         frm = New frmPreview
         frm.Show()
     End Sub
@@ -758,9 +761,12 @@ Public Partial Class frmVenue
 
         MyCommand.Fill(DtSet)
 
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = DtSet
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
     End Sub
 
     ''' <summary>

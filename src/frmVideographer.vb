@@ -202,6 +202,8 @@ Public Class frmVideographer
         Else
             Me.cboSupplier.Text = ""
             Me.cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            Me.cboSupplier.SelectedIndex = -1
             Me.txtPackage.Text = ""
             Me.txtPhotoTime.Text = ""
             chkConDat.Checked = False
@@ -380,6 +382,7 @@ Public Class frmVideographer
         ' The report choice reaches the preview form only through the global gsReportFile, so it
         ' is set before frmPreview is created.
         gsReportFile = "notvideo.rpt"
+        gsFormula = ""
 
         frwReport = New frmPreview
         frwReport.Show()
@@ -931,9 +934,12 @@ Public Class frmVideographer
             "Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
         ds = New DataTable
         da.Fill(ds)
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = ds
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
 
     End Sub
 

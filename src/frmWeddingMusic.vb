@@ -156,6 +156,8 @@ Public Class frmWeddingMusic
         Else
             cboSupplier.Text = ""
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             txtCerMusic.Text = ""
             txtCerMusNam.Text = ""
             txtWBMusic.Text = ""
@@ -296,6 +298,7 @@ Public Class frmWeddingMusic
         btnSaveNotes.PerformClick()
         'Now Print
         gsReportFile = "notmusic.rpt"
+        gsFormula = ""
         Dim wf As New frmPreview
         wf.Show()
     End Sub
@@ -698,9 +701,12 @@ Public Class frmWeddingMusic
         mDBCommand = New OleDb.OleDbDataAdapter(mSQLCommand, mConnectString)
         mDataTable = New DataTable
         mDBCommand.Fill(mDataTable)
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = mDataTable
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
     End Sub
 
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click

@@ -135,6 +135,8 @@ Public Class frmWeddingNightAccommodation
         Else
             cboSupplier.Text = ""
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             txtHotNam.Text = ""
             txtBkRef.Text = ""
             txtCheckIn.Text = ""
@@ -252,6 +254,7 @@ Public Class frmWeddingNightAccommodation
         ' Saving first means the report reads the current notes; this also shows the save message.
         btnSaveNotes.PerformClick()
         gsReportFile = "notnight.rpt"
+        gsFormula = ""
         sForm = New frmPreview
         sForm.Show()
     End Sub
@@ -619,9 +622,12 @@ Public Class frmWeddingNightAccommodation
         data = New DataTable
         orderDA.Fill(data)
 
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         cboSupplier.DataSource = data
         cboSupplier.DisplayMember = "SupNam"
         cboSupplier.ValueMember = "SupID"
+        cboSupplier.SelectedValue = If(oSupID, -1)
     End Sub
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         Dim ctl As Control
