@@ -119,7 +119,7 @@ Public Class frmDiary
 
             ' The ID column is hidden but must stay first, because edit, double-click, save and
             ' delete all read the key from Cells(0).
-            DataGridView1.Columns(0).Width = 0
+            DataGridView1.Columns(0).Width = 5 ' .NET takes a width below MinimumWidth (5) as 5; Mono throws
             DataGridView1.Columns(0).Visible = False
             DataGridView1.Columns(1).Width = 110
             DataGridView1.Columns(2).Width = 205
