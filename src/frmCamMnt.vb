@@ -91,7 +91,7 @@ Public Class frmCamMnt
             DataGridView1.Columns(2).Width = 170
             DataGridView1.Columns(3).Width = 186
             ' Notes stays in the bound table but is hidden from the list.
-            DataGridView1.Columns(4).Width = 1
+            DataGridView1.Columns(4).Width = 5 ' .NET takes a width below MinimumWidth (5) as 5; Mono throws
 
             DataGridView1.Columns(0).HeaderText = "Campaign Code*"
             DataGridView1.Columns(1).HeaderText = "Description"
