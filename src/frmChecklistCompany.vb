@@ -431,7 +431,7 @@ Public Class frmChecklistCompany
         End If
 
         ' Removes the row from the grid only; the database changes when Save runs sbSaveData.
-        DataGridView1.Rows.Remove(Me.DataGridView1.CurrentRow)
+        CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Delete() ' Mono's Rows.Remove drops only the grid row of a bound grid, not its data row
     End Sub
 
     Private Sub DataGridView1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick

@@ -2,6 +2,7 @@ Imports WEDDINGPLANNERS
 
 ''' <summary>The marketing campaigns (frmCamMnt, control database), opened from the company menu.</summary>
 Public Class CampaignsTests
+    Inherits CompanyScreenTests
 
     Private Shared Function Open(Optional prepare As Action = Nothing) As frmCamMnt
         Return Company.Open(Of frmCamMnt)(Function(m) m.btnCamMnt, prepare)

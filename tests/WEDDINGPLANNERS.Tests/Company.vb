@@ -30,3 +30,19 @@ Public Module Company
     End Function
 
 End Module
+
+''' <summary>
+''' The company screens' test classes: after each test the windows it left open (the screen, the
+''' menu, report previews) are closed, as the next test of another area expects none.
+''' </summary>
+Public MustInherit Class CompanyScreenTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Hide()
+            f.Dispose()
+        Next
+    End Sub
+
+End Class

@@ -2,6 +2,7 @@ Imports WEDDINGPLANNERS
 
 ''' <summary>The planner's diary (frmDiary, control database), opened from the company menu.</summary>
 Public Class DiaryTests
+    Inherits CompanyScreenTests
 
     Private Shared Function Open(Optional prepare As Action = Nothing) As frmDiary
         Return Company.Open(Of frmDiary)(Function(m) m.btnDry, prepare)

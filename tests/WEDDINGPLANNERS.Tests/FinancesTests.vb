@@ -2,6 +2,7 @@ Imports WEDDINGPLANNERS
 
 ''' <summary>The company's finances (frmFinances, control database), opened from the company menu.</summary>
 Public Class FinancesTests
+    Inherits CompanyScreenTests
 
     Private Shared ReadOnly Unpaid As New Date(1980, 1, 1)
 

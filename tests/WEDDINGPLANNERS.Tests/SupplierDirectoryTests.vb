@@ -3,6 +3,7 @@ Imports WEDDINGPLANNERS
 
 ''' <summary>The supplier directory's jobs (frmSupplierDirectory, control database), opened from the company menu.</summary>
 Public Class SupplierDirectoryTests
+    Inherits CompanyScreenTests
 
     Private Const Flowers As Integer = 12
     Private Const Venue As Integer = 1
