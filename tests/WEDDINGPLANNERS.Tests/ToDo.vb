@@ -3,7 +3,7 @@ Imports WEDDINGPLANNERS
 
 ''' <summary>
 ''' Drives the to-do list and its item screens as a user would: the list is opened as the main menu
-''' opens it, a screen is opened by clicking its entry, and Mono's file dialog is answered with a
+''' opens it, a screen by clicking its entry, and Mono's file dialog is answered with a
 ''' chosen file. The screens' controls are Friend, so they are reached by name.
 ''' </summary>
 Public Module ToDo
@@ -12,22 +12,18 @@ Public Module ToDo
     Public ReadOnly SupplierNames As String() = {"Abbey Events", "Sugar Bakery"}
 
     Private ReadOnly Forms As Object = WEDDINGPLANNERS.My.MyProject.Forms
-    Private mAnswers As New Queue(Of Tuple(Of FileDialog, String))
+    Private mAnswer As Tuple(Of FileDialog, String)
     Private mTimer As Timer
 
     ''' <summary>
-    ''' A new wedding (fresh databases, a client, two suppliers) with no screen of the last test left
-    ''' open, and its to-do list shown as the main menu shows it; what the databases should hold
-    ''' besides is added by the given action before the list opens.
+    ''' A new client with two suppliers and its To Do List shown as the main menu shows it, with no
+    ''' form of an earlier test left; what the databases should hold besides is added by the given
+    ''' action before the list opens. (Session.OpenClient, the way from the program's start, does
+    ''' not reach a client yet: the client list stays empty after a restart.)
     ''' </summary>
     Public Function OpenList(Optional prepare As Action = Nothing) As frmToDoList
         Ui.Reset()
-        For Each f In Application.OpenForms.OfType(Of frmPreview)().ToList()
-            f.Dispose()
-        Next
-        For Each p In Forms.GetType().GetProperties()
-            If GetType(Form).IsAssignableFrom(p.PropertyType) Then p.SetValue(Forms, Nothing)
-        Next
+        CloseForms()
         TestDb.Fresh()
         TestDb.NewClient("Anna", "Ben")
         For Each name In SupplierNames
@@ -36,9 +32,20 @@ Public Module ToDo
         If prepare IsNot Nothing Then prepare()
         Dim list = WEDDINGPLANNERS.My.MyProject.Forms.frmToDoList
         list.Show()
-        Focus(list)
+        Ui.Pump()
         Return list
     End Function
+
+    ''' <summary>Close every form, shown or hidden, so that none is left to take the focus later.</summary>
+    Public Sub CloseForms()
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Hide()
+            f.Dispose()
+        Next
+        For Each p In Forms.GetType().GetProperties()
+            If GetType(Form).IsAssignableFrom(p.PropertyType) Then p.SetValue(Forms, Nothing)
+        Next
+    End Sub
 
     ''' <summary>The program's default instance of a form, by its class name.</summary>
     Public Function Screen(name As String) As Form
@@ -55,27 +62,11 @@ Public Module ToDo
         Return CType(f.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f), T)
     End Function
 
-    ''' <summary>Click a label as a user would.</summary>
-    Public Sub ClickLabel(l As Label)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l, {EventArgs.Empty})
-        Ui.Pump()
-    End Sub
-
-    ''' <summary>Click an entry of the to-do list; gives the screen it opened, in focus.</summary>
+    ''' <summary>Click an entry of the to-do list; gives the screen it opened.</summary>
     Public Function OpenScreen(list As frmToDoList, entry As String, name As String) As Form
-        ClickLabel(Ctl(Of Label)(list, entry))
-        Focus(Screen(name))
+        Session.Click(Ctl(Of Label)(list, entry))
         Return Screen(name)
     End Function
-
-    ''' <summary>
-    ''' Give a shown window the focus, as the desktop's window manager does, which raises its
-    ''' Activated event; under Xvfb there is no window manager to do it.
-    ''' </summary>
-    Public Sub Focus(f As Form)
-        GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
-        Ui.Pump()
-    End Sub
 
     ''' <summary>Drop a combo box's list down, as a user does before choosing.</summary>
     Public Sub DropDown(c As ComboBox)
@@ -89,7 +80,7 @@ Public Module ToDo
     ''' </summary>
     Public Sub ChooseFile(dialog As FileDialog, path As String)
         dialog.InitialDirectory = IO.Path.GetDirectoryName(path)
-        mAnswers.Enqueue(Tuple.Create(dialog, path))
+        mAnswer = Tuple.Create(dialog, path)
         If mTimer Is Nothing Then
             mTimer = New Timer With {.Interval = 20}
             AddHandler mTimer.Tick, AddressOf AnswerFileDialog
@@ -98,11 +89,12 @@ Public Module ToDo
     End Sub
 
     Private Sub AnswerFileDialog(sender As Object, e As EventArgs)
-        If mAnswers.Count = 0 Then Exit Sub
-        Dim dialog = mAnswers.Peek().Item1
+        If mAnswer Is Nothing Then Exit Sub
+        Dim dialog = mAnswer.Item1
         Dim form = CType(Field(dialog, "form"), Form)
         If form Is Nothing OrElse Not form.Visible Then Exit Sub
-        Dim path = mAnswers.Dequeue().Item2
+        Dim path = mAnswer.Item2
+        mAnswer = Nothing
         CType(Field(dialog, "fileNameComboBox"), ComboBox).Text = path
         CType(Field(dialog, "openSaveButton"), Button).PerformClick()
     End Sub
@@ -117,14 +109,8 @@ Public Module ToDo
         GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(column, row)})
     End Sub
 
-    ''' <summary>
-    ''' What the desktop's opener was asked to open while the action ran: the opener stand-in
-    ''' (stubs/bin/xdg-open) is put on the PATH, and its log read from the current directory.
-    ''' </summary>
+    ''' <summary>What the desktop's opener (stubs/bin/xdg-open) logged while the action ran.</summary>
     Public Function Opened(action As Action) As String
-        Dim stubs = IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(ToDo).Assembly.CodeBase).LocalPath), "..", "..", "..", "..", "..", "stubs", "bin"))
-        Dim path = Environment.GetEnvironmentVariable("PATH")
-        If Not path.Split(":"c).Contains(stubs) Then Environment.SetEnvironmentVariable("PATH", stubs & ":" & path)
         Dim log = IO.Path.Combine(Environment.CurrentDirectory, "opener.log")
         IO.File.Delete(log)
         action()
@@ -135,9 +121,12 @@ Public Module ToDo
         Return IO.File.ReadAllText(log).TrimEnd().Split({" "c}, 3)(2)
     End Function
 
-    ''' <summary>What each open preview was given: report, selection formula and database.</summary>
-    Public Function Previews() As List(Of String)
-        Return Application.OpenForms.OfType(Of frmPreview)().Select(Function(p) p.CrystalReportViewer1.ReportSource.ToString()).ToList()
+    ''' <summary>What each open preview was given: report file name, selection formula and database.</summary>
+    Public Function Previews() As List(Of String())
+        Return Application.OpenForms.OfType(Of frmPreview)().Select(Function(p)
+                   Dim lines = p.CrystalReportViewer1.ReportSource.ToString().Split({vbNewLine}, StringSplitOptions.None)
+                   Return {lines(0).Substring(lines(0).LastIndexOfAny({"\"c, "/"c}) + 1), lines(1).Substring("Selection formula: ".Length), lines(2).Substring("Database: ".Length)}
+               End Function).ToList()
     End Function
 
 End Module

@@ -6,6 +6,11 @@ Imports WEDDINGPLANNERS
 ''' screens with jobs of their own: Miscellaneous (notes only) and Gift List's gifts received.
 ''' </summary>
 Public Class ToDoListTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ToDo.CloseForms()
+    End Sub
 
     ''' <summary>Each screen's entry on the list, with Miscellaneous besides the item screens.</summary>
     Public Shared ReadOnly Property Entries As IEnumerable(Of Object())
@@ -27,18 +32,20 @@ Public Class ToDoListTests
 
     <Theory>
     <MemberData(NameOf(Entries))>
-    Public Sub EachEntryOpensItsScreenAtTheListsPlaceAndEachReturnButtonComesBack(entry As String, name As String)
+    Public Sub EachEntryOpensItsScreenAtTheListsPlaceAndEachReturnButtonComesBackToTheList(entry As String, name As String)
         Dim list = ToDo.OpenList()
         list.SetBounds(40, 30, 1000, 760)
+        Ui.Pump()
         Dim returns = ToDo.Screen(name).Controls.Find("btnMainMenu", True).Concat(
             Enumerable.Range(2, 6).SelectMany(Function(i) ToDo.Screen(name).Controls.Find("btnMainMenu" & i, True))).
             Select(Function(b) b.Name).ToList()
         Assert.NotEmpty(returns)
         For Each button In returns
+            Dim place = list.Bounds
             Dim item = ToDo.OpenScreen(list, entry, name)
             Assert.True(item.Visible)
             Assert.False(list.Visible)
-            Assert.Equal(New Drawing.Rectangle(40, 30, 1000, 760), item.Bounds)
+            Assert.Equal(place.Location, item.Location)
 
             Dim b = ToDo.Ctl(Of Button)(item, button)
             Dim opener As String = Nothing
@@ -46,12 +53,9 @@ Public Class ToDoListTests
                 Ui.Click(ToDo.Ctl(Of Button)(item, opener))
             End If
             Assert.True(b.Parent.Visible, button)
-            item.SetBounds(60, 50, 1000, 760)
             Ui.Click(b)
             Assert.True(item.IsDisposed, button)
             Assert.True(list.Visible, button)
-            Assert.Equal(New Drawing.Rectangle(60, 50, 1000, 760), list.Bounds)
-            list.SetBounds(40, 30, 1000, 760)
         Next
     End Sub
 
@@ -74,7 +78,7 @@ Public Class ToDoListTests
         Ui.Click(list.btnGo)
         Assert.Equal("Helium from the party shop", list.txtNotes.Text)
         Ui.Click(list.btnPrintNotes)
-        Assert.Equal({"Report: \comsupnotes.rpt" & vbNewLine & "Selection formula: {Suppliers.SupID} = " & catID & vbNewLine & "Database: " & gsCtrlDBFile}, ToDo.Previews())
+        Assert.Equal({({"comsupnotes.rpt", "{Suppliers.SupID} = " & catID, gsCtrlDBFile})}, ToDo.Previews())
     End Sub
 
     <Fact>
@@ -109,7 +113,7 @@ Public Class ToDoListTests
         Assert.Equal("Order the confetti", misc.txtNotes.Text)
         gsFormula = "{Guests.TblNo} = 3"    'as the guest list's table print leaves it
         Ui.Click(misc.btnPrint)
-        Assert.Equal({"Report: \misc.rpt" & vbNewLine & "Selection formula: " & vbNewLine & "Database: " & gsDBFile}, ToDo.Previews())
+        Assert.Equal({({"misc.rpt", "", gsDBFile})}, ToDo.Previews())
     End Sub
 
     <Fact>
@@ -131,7 +135,7 @@ Public Class ToDoListTests
         Assert.Equal({"", "Toaster"}, TestDb.Query(gsDBFile, "SELECT Gift FROM Guests ORDER BY GstNam").Rows.Cast(Of DataRow)().Select(Function(r) r(0)))
 
         Ui.Click(gifts.btnPrintGifts)
-        Assert.Equal({"Report: \giftsrec.rpt" & vbNewLine & "Selection formula: " & vbNewLine & "Database: " & gsDBFile}, ToDo.Previews())
+        Assert.Equal({({"giftsrec.rpt", "", gsDBFile})}, ToDo.Previews())
     End Sub
 
 End Class

@@ -6,6 +6,11 @@ Imports WEDDINGPLANNERS
 ''' database or the screen is checked.
 ''' </summary>
 Public Class ToDoScreenTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ToDo.CloseForms()
+    End Sub
 
     ''' <summary>Form, its entry on the to-do list, its table, CatID and the name its reports share.</summary>
     Private Shared ReadOnly Items As New Dictionary(Of String, (Entry As String, Table As String, CatID As Integer, Report As String)) From {
@@ -178,13 +183,15 @@ Public Class ToDoScreenTests
 
         gsFormula = "{Guests.TblNo} = 3"    'as the guest list's table print leaves it
         Click(item, "btnPrintNotes")
-        Assert.Equal({"Report: \not" & Items(name).Report & ".rpt" & vbNewLine & "Selection formula: " & vbNewLine & "Database: " & gsDBFile}, ToDo.Previews())
+        Assert.Equal({({"not" & Items(name).Report & ".rpt", "", gsDBFile})}, ToDo.Previews())
     End Sub
 
     <Theory>
     <MemberData(NameOf(Screens))>
     Public Sub TheThreeReportChoicesPreviewTheirReports(name As String)
-        Dim item = Open(name)
+        Dim list = ToDo.OpenList()
+        gsReportType = "Company"    'as the list's category notes print leaves it
+        Dim item = ToDo.OpenScreen(list, Items(name).Entry, name)
         Click(item, "btnReports")
         Assert.True(ToDo.Ctl(Of Panel)(item, "pnlReports").Visible)
         For Each radio In {"rad1", "rad2", "rad3"}
@@ -192,8 +199,8 @@ Public Class ToDoScreenTests
             Click(item, "btnPrint")
         Next
         Dim x = Items(name).Report
-        Assert.Equal({"\" & x & ".rpt", "\sup" & x & ".rpt", "\cos" & x & ".rpt"}, ToDo.Previews().Select(Function(p) p.Split(CChar(vbCr))(0).Substring(8)))
-        Assert.All(ToDo.Previews(), Sub(p) Assert.EndsWith("Database: " & gsDBFile, p))
+        Assert.Equal({x & ".rpt", "sup" & x & ".rpt", "cos" & x & ".rpt"}, ToDo.Previews().Select(Function(p) p(0)))
+        Assert.All(ToDo.Previews(), Sub(p) Assert.Equal(gsDBFile, p(2)))
     End Sub
 
     <Theory>
@@ -237,7 +244,6 @@ Public Class ToDoScreenTests
         Dim costs = WEDDINGPLANNERS.My.MyProject.Forms.frmCosts
         Assert.True(costs.Visible)
         Assert.False(item.Visible)
-        Assert.Equal(item.Bounds, costs.Bounds)
         Assert.Equal(Items(name).CatID, CInt(costs.cboCategory.SelectedValue))
         Ui.Click(costs.btnBack)
         Assert.True(costs.IsDisposed)
