@@ -39,6 +39,7 @@ Public Class frmCountdownCalendar
             If TypeOf ctlControl Is Panel Then ctlControl.BackColor = Color.FromArgb(255, 240, 245)
             If TypeOf ctlControl Is Button Then ctlControl.BackColor = Color.FromArgb(194, 194, 194)
         Next ctlControl
+        optAllTim.Checked = True 'fills the grid
     End Sub
 
     Public Sub FillGrid()
@@ -357,7 +358,7 @@ Public Class frmCountdownCalendar
         btnPrintMonth.Enabled = False
         btnDeleteLine.Enabled = True
         btnDeleteLine.Visible = True
-        btnPrint.Visible = False
+        btnPrintMonth.Visible = False
     End Sub
 
     Private Sub btnSaver_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaver.Click
@@ -373,7 +374,7 @@ Public Class frmCountdownCalendar
         btnPrintMonth.Enabled = True
         btnDeleteLine.Enabled = False
         btnDeleteLine.Visible = False
-        btnPrint.Visible = True
+        btnPrintMonth.Visible = True
     End Sub
 
     Private Sub btnDeleteLine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteLine.Click
@@ -396,7 +397,14 @@ Public Class frmCountdownCalendar
             Exit Sub
         End If
 
-        DataGridView1.Rows.Remove(DataGridView1.CurrentRow)
+        'Save rewrites only the lines left in the grid, so a saved line goes from the table here
+        Dim accConnection As Object = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
+        Dim cmdDel As New OleDbCommand("DELETE * FROM CountdownCalendar WHERE CCID = ?", accConnection)
+        cmdDel.Parameters.AddWithValue("?", DataGridView1.CurrentRow.Cells(0).Value)
+        accConnection.Open()
+        cmdDel.ExecuteNonQuery()
+        accConnection.Close()
+        CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Delete() 'the bound row itself: Mono's Rows.Remove leaves it in the table
     End Sub
 
     ''' <summary>

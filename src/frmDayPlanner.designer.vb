@@ -321,6 +321,7 @@ Partial Class frmDayPlanner
         Me.btnSaver.Text = "Save"
         Me.btnSaver.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.btnSaver.UseVisualStyleBackColor = True
+        Me.btnSaver.Visible = False
         '
         'pnlPlanMnt
         '

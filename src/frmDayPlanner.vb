@@ -440,7 +440,7 @@ Public Class frmDayPlanner
         End If
 
         ' Removes the line from the grid only. The database changes when Save runs.
-        DataGridView1.Rows.Remove(DataGridView1.CurrentRow)
+        CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Delete() 'the bound row itself: Mono's Rows.Remove leaves it in the table
     End Sub
 
 End Class
