@@ -618,7 +618,7 @@ Public Class frmChecklist
         End If
         ' Removes the line from the grid only. The table changes on the next save, which rewrites
         ' the whole checklist from the grid.
-        DataGridView1.Rows.Remove(DataGridView1.CurrentRow)
+        CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Delete() 'the bound row itself: Mono's Rows.Remove leaves it in the table
         'This removes the row from the grid!!!
 
     End Sub
