@@ -527,7 +527,7 @@ Public Class frmBudgetPlanner
 
     Private Sub DataGridView1_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
         ' A RowIndex of -1 is the header row, which has no cells to read.
-        If e.RowIndex = -1 Then Exit Sub
+        If e.RowIndex = -1 Or e.ColumnIndex = 3 Then Exit Sub 'Mono raises this again for the Difference set below, even when unchanged
 
         Dim decBudget As Decimal
         Dim decActual As Decimal
