@@ -77,7 +77,7 @@ Public Class BudgetPlannerTests
         CType(planner.pnlBudgetReports.Controls(radio), RadioButton).Checked = True
         Ui.Click(planner.btnPrint)
 
-        Dim shown = ClientScreens.Previews().Single()
+        Dim shown = ToDo.Previews().Single()
         Assert.Contains("Report: " & gsReportPath & "\" & report, shown)
         Assert.Contains("Database: " & gsDBFile, shown)
         Assert.Equal(rows, String.Join(";", TestDb.Query(gsDBFile, "SELECT * FROM TempBudgetReport").Rows.Cast(Of DataRow)().

@@ -63,7 +63,7 @@ Public Class ChecklistTests
         checklist.cboPlan.SelectedIndex = 0
         Ui.Click(checklist.btnPrint)
 
-        Dim shown = ClientScreens.Previews().Single()
+        Dim shown = ToDo.Previews().Single()
         Assert.Contains("Report: " & gsReportPath & "\checklist.rpt", shown)
         Assert.Contains("Selection formula: {Checklist.PlanNam} = ""Our list""", shown)
         Assert.Contains("Database: " & gsDBFile, shown)

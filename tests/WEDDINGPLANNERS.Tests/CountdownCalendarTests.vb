@@ -53,7 +53,7 @@ Public Class CountdownCalendarTests
         calendar.chkIncomplete.Checked = True
         Ui.Click(calendar.btnPrintMonth)
 
-        Dim shown = ClientScreens.Previews()
+        Dim shown = ToDo.Previews()
         Assert.Equal(2, shown.Count)
         Assert.All(shown, Sub(s) Assert.Contains("Report: " & gsReportPath & "\calmonth.rpt", s))
         Assert.All(shown, Sub(s) Assert.Contains("Database: " & gsDBFile, s))

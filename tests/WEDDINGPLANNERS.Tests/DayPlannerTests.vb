@@ -58,7 +58,7 @@ Public Class DayPlannerTests
         planner.cboPlan.SelectedIndex = 0
         Ui.Click(planner.btnPrint)
 
-        Dim shown = ClientScreens.Previews().Single()
+        Dim shown = ToDo.Previews().Single()
         Assert.Contains("Report: " & gsReportPath & "\day.rpt", shown)
         Assert.Contains("Selection formula: {Plan.PlanNam} = ""Wedding day""", shown)
         Assert.Contains("Database: " & gsDBFile, shown)
