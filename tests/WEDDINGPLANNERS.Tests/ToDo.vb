@@ -68,6 +68,15 @@ Public Module ToDo
         Return Screen(name)
     End Function
 
+    ''' <summary>
+    ''' Give a shown window the focus, as the desktop's window manager does, which raises its
+    ''' Activated event (for a run without a window manager).
+    ''' </summary>
+    Public Sub Focus(f As Form)
+        GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
+        Ui.Pump()
+    End Sub
+
     ''' <summary>Drop a combo box's list down, as a user does before choosing.</summary>
     Public Sub DropDown(c As ComboBox)
         GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
@@ -121,12 +130,17 @@ Public Module ToDo
         Return IO.File.ReadAllText(log).TrimEnd().Split({" "c}, 3)(2)
     End Function
 
-    ''' <summary>What each open preview was given: report file name, selection formula and database.</summary>
-    Public Function Previews() As List(Of String())
-        Return Application.OpenForms.OfType(Of frmPreview)().Select(Function(p)
-                   Dim lines = p.CrystalReportViewer1.ReportSource.ToString().Split({vbNewLine}, StringSplitOptions.None)
-                   Return {lines(0).Substring(lines(0).LastIndexOfAny({"\"c, "/"c}) + 1), lines(1).Substring("Selection formula: ".Length), lines(2).Substring("Database: ".Length)}
-               End Function).ToList()
+    ''' <summary>What each open preview was given, as its viewer shows it: report, selection formula and database.</summary>
+    Public Function Previews() As List(Of String)
+        Return Application.OpenForms.OfType(Of frmPreview)().Select(Function(p) p.CrystalReportViewer1.ReportSource.ToString()).ToList()
+    End Function
+
+    ''' <summary>What each open preview was given, in parts: report file name, selection formula and database.</summary>
+    Public Function PreviewsGiven() As List(Of String())
+        Return Previews().Select(Function(p)
+                                     Dim lines = p.Split({vbNewLine}, StringSplitOptions.None)
+                                     Return {lines(0).Substring(lines(0).LastIndexOfAny({"\"c, "/"c}) + 1), lines(1).Substring("Selection formula: ".Length), lines(2).Substring("Database: ".Length)}
+                                 End Function).ToList()
     End Function
 
 End Module

@@ -78,7 +78,7 @@ Public Class ToDoListTests
         Ui.Click(list.btnGo)
         Assert.Equal("Helium from the party shop", list.txtNotes.Text)
         Ui.Click(list.btnPrintNotes)
-        Assert.Equal({({"comsupnotes.rpt", "{Suppliers.SupID} = " & catID, gsCtrlDBFile})}, ToDo.Previews())
+        Assert.Equal({({"comsupnotes.rpt", "{Suppliers.SupID} = " & catID, gsCtrlDBFile})}, ToDo.PreviewsGiven())
     End Sub
 
     <Fact>
@@ -113,7 +113,7 @@ Public Class ToDoListTests
         Assert.Equal("Order the confetti", misc.txtNotes.Text)
         gsFormula = "{Guests.TblNo} = 3"    'as the guest list's table print leaves it
         Ui.Click(misc.btnPrint)
-        Assert.Equal({({"misc.rpt", "", gsDBFile})}, ToDo.Previews())
+        Assert.Equal({({"misc.rpt", "", gsDBFile})}, ToDo.PreviewsGiven())
     End Sub
 
     <Fact>
@@ -135,7 +135,7 @@ Public Class ToDoListTests
         Assert.Equal({"", "Toaster"}, TestDb.Query(gsDBFile, "SELECT Gift FROM Guests ORDER BY GstNam").Rows.Cast(Of DataRow)().Select(Function(r) r(0)))
 
         Ui.Click(gifts.btnPrintGifts)
-        Assert.Equal({({"giftsrec.rpt", "", gsDBFile})}, ToDo.Previews())
+        Assert.Equal({({"giftsrec.rpt", "", gsDBFile})}, ToDo.PreviewsGiven())
     End Sub
 
 End Class

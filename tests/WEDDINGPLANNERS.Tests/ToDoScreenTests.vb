@@ -183,7 +183,7 @@ Public Class ToDoScreenTests
 
         gsFormula = "{Guests.TblNo} = 3"    'as the guest list's table print leaves it
         Click(item, "btnPrintNotes")
-        Assert.Equal({({"not" & Items(name).Report & ".rpt", "", gsDBFile})}, ToDo.Previews())
+        Assert.Equal({({"not" & Items(name).Report & ".rpt", "", gsDBFile})}, ToDo.PreviewsGiven())
     End Sub
 
     <Theory>
@@ -199,8 +199,8 @@ Public Class ToDoScreenTests
             Click(item, "btnPrint")
         Next
         Dim x = Items(name).Report
-        Assert.Equal({x & ".rpt", "sup" & x & ".rpt", "cos" & x & ".rpt"}, ToDo.Previews().Select(Function(p) p(0)))
-        Assert.All(ToDo.Previews(), Sub(p) Assert.Equal(gsDBFile, p(2)))
+        Assert.Equal({x & ".rpt", "sup" & x & ".rpt", "cos" & x & ".rpt"}, ToDo.PreviewsGiven().Select(Function(p) p(0)))
+        Assert.All(ToDo.PreviewsGiven(), Sub(p) Assert.Equal(gsDBFile, p(2)))
     End Sub
 
     <Theory>
