@@ -116,9 +116,9 @@ Public Class frmReminders
         End If
         Dim objCon As New OleDbConnection(ConnString())
         Dim cmdSQL As New OleDbCommand(Qry, objCon)
-        ' Parameters are bound by position. Only the date is kept, so a reminder for today is due
-        ' both for the client check (Dat <= today at midnight) and the company one (Dat <= Now()).
-        cmdSQL.Parameters.AddWithValue("@Dat", datRemDat.Value.Date)
+        ' Parameters are bound by position. The picker starts at Today and shows no time, so Dat is
+        ' a date at midnight: due for the client check (Dat <= today) and the company one (Dat <= Now()).
+        cmdSQL.Parameters.AddWithValue("@Dat", datRemDat.Value)
         cmdSQL.Parameters.AddWithValue("@Txt", txtRemTxt.Text)
         cmdSQL.Parameters.AddWithValue("@Start", IIf(chkStart.Checked, "Y", "N"))
         If mMode = "EDIT" Then cmdSQL.Parameters.AddWithValue("@ID", CLng(DataGridView1.CurrentRow.Cells(0).Value))
