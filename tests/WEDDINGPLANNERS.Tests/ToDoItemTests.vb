@@ -1,22 +1,22 @@
-Imports System.Reflection
 Imports WEDDINGPLANNERS
 
 ''' <summary>
-''' The five supplier-and-notes to-do screens (frmToDoItem and its subclasses), opened from the to-do
-''' list's labels as the program opens them.
+''' The five supplier-and-notes to-do screens (frmToDoItem and its subclasses), opened from a wedding's
+''' to-do list as the program opens them.
 ''' </summary>
 Public Class ToDoItemTests
 
     <Theory>
-    <InlineData("lblWedBrek", "Breakfast")>
-    <InlineData("lblHoney", "Honeymoon")>
-    <InlineData("lblHair", "Hair")>
-    <InlineData("lblMakeup", "Makeup")>
-    <InlineData("lblRehearsal", "Dinner")>
-    Public Sub SupplierAndNotesAreSavedShownAgainAndDeleted(label As String, table As String)
-        Dim supID = NewClient()
+    <InlineData("lblWedBrek", "frmBreakfast", "Breakfast")>
+    <InlineData("lblHoney", "frmHoneymoon", "Honeymoon")>
+    <InlineData("lblHair", "frmHair", "Hair")>
+    <InlineData("lblMakeup", "frmMakeup", "Makeup")>
+    <InlineData("lblRehearsal", "frmDinner", "Dinner")>
+    Public Sub SupplierAndNotesAreSavedShownAgainAndDeleted(entry As String, name As String, table As String)
+        Dim list = ToDo.OpenList()
         gsReportType = "Company"
-        Dim item = Open(label)
+        Dim item = CType(ToDo.OpenScreen(list, entry, name), frmToDoItem)
+        Assert.False(list.Visible)
         Assert.Contains("Wedding of Anna and Ben", item.lblBrideGroom.Text)
         Assert.Equal("Client", gsReportType)
 
@@ -27,39 +27,36 @@ Public Class ToDoItemTests
         Assert.True(Ui.Said("Data saved successfully"))
         Dim rows = TestDb.Query(gsDBFile, "SELECT * FROM " & table).Rows
         Assert.Equal(1, rows.Count)
-        Assert.Equal(supID, CInt(rows(0)("SupID")))
+        Assert.Equal(SupID(ToDo.SupplierNames(0)), CInt(rows(0)("SupID")))
         Assert.Equal("Booked for ten", rows(0)(table & "Notes"))
 
         Ui.Click(item.btnMainMenu)
-        Assert.True(WEDDINGPLANNERS.My.MyProject.Forms.frmToDoList.Visible)
-        item = Open(label)
-        Assert.Equal("Hair Studio", item.cboSupplier.Text)
+        Assert.True(list.Visible)
+        item = CType(ToDo.OpenScreen(list, entry, name), frmToDoItem)
+        Assert.Equal(ToDo.SupplierNames(0), item.cboSupplier.Text)
         Assert.Equal("Booked for ten", item.txtNotes.Text)
 
         Ui.Click(item.btnDelete)
         Assert.Equal(0, TestDb.Query(gsDBFile, "SELECT * FROM " & table).Rows.Count)
         Assert.Equal("", item.txtNotes.Text)
         Assert.Equal(-1, item.cboSupplier.SelectedIndex)
-        Ui.Click(item.btnMainMenu)
     End Sub
 
     <Fact>
     Public Sub SavingWithoutASupplierIsRefused()
-        NewClient()
-        Dim item = Open("lblMakeup")
+        Dim item = CType(ToDo.OpenScreen(ToDo.OpenList(), "lblMakeup", "frmMakeup"), frmToDoItem)
         Ui.Click(item.btnUpdate)
         item.txtNotes.Text = "Trial on Friday"
         Ui.Click(item.btnSave)
         Assert.True(Ui.Said("A supplier must be specified."))
         Assert.Equal(0, TestDb.Query(gsDBFile, "SELECT * FROM Makeup").Rows.Count)
-        Ui.Click(item.btnCancel)
-        Ui.Click(item.btnMainMenu)
     End Sub
 
     <Fact>
     Public Sub ASupplierSavedOnTheScreenCannotBeDeletedOnTheSuppliersScreen()
-        Dim supID = NewClient()
-        Dim item = Open("lblHair")
+        'the suppliers screen lists suppliers that have a category
+        Dim list = ToDo.OpenList(Sub() TestDb.Execute(gsDBFile, "UPDATE Suppliers SET CatID = 18"))
+        Dim item = CType(ToDo.OpenScreen(list, "lblHair", "frmHair"), frmToDoItem)
         Ui.Click(item.btnUpdate)
         item.cboSupplier.SelectedIndex = 0
         Ui.Click(item.btnSave)
@@ -68,26 +65,25 @@ Public Class ToDoItemTests
         Dim suppliers = WEDDINGPLANNERS.My.MyProject.Forms.frmSuppliers
         Assert.True(suppliers.Visible)
         Assert.False(item.Visible)
-        Dim row = suppliers.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells(11).Value) = supID)
+        Dim supplier = SupID(ToDo.SupplierNames(0))
+        Dim row = suppliers.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells(11).Value) = supplier)
         suppliers.DataGridView1.CurrentCell = row.Cells(0)
         Ui.Click(suppliers.btnDel)
         Assert.True(Ui.Said("Supplier cannot be deleted.  It is in use for Hairdresser"))
-        Assert.Equal(1, TestDb.Query(gsDBFile, "SELECT * FROM Suppliers WHERE SupID = ?", supID).Rows.Count)
+        Assert.Equal(1, TestDb.Query(gsDBFile, "SELECT * FROM Suppliers WHERE SupID = ?", supplier).Rows.Count)
 
         Ui.Click(suppliers.Button1)
         Assert.True(item.Visible)
-        Ui.Click(item.btnMainMenu)
     End Sub
 
     <Theory>
-    <InlineData("lblWedBrek", 3)>
-    <InlineData("lblHoney", 6)>
-    <InlineData("lblHair", 18)>
-    <InlineData("lblMakeup", 19)>
-    <InlineData("lblRehearsal", 26)>
-    Public Sub CostsOpensTheCostsOfTheScreensCategoryAndComesBack(label As String, catID As Integer)
-        NewClient()
-        Dim item = Open(label)
+    <InlineData("lblWedBrek", "frmBreakfast", 3)>
+    <InlineData("lblHoney", "frmHoneymoon", 6)>
+    <InlineData("lblHair", "frmHair", 18)>
+    <InlineData("lblMakeup", "frmMakeup", 19)>
+    <InlineData("lblRehearsal", "frmDinner", 26)>
+    Public Sub CostsOpensTheCostsOfTheScreensCategoryAndComesBack(entry As String, name As String, catID As Integer)
+        Dim item = CType(ToDo.OpenScreen(ToDo.OpenList(), entry, name), frmToDoItem)
         Ui.Click(item.btnCosts)
         Dim costs = WEDDINGPLANNERS.My.MyProject.Forms.frmCosts
         Assert.True(costs.Visible)
@@ -97,34 +93,10 @@ Public Class ToDoItemTests
 
         Ui.Click(costs.btnBack)
         Assert.True(item.Visible)
-        Ui.Click(item.btnMainMenu)
     End Sub
 
-    ''' <summary>A client with one supplier, and the to-do list showing; returns the supplier's SupID.</summary>
-    Private Shared Function NewClient() As Integer
-        Ui.Reset()
-        For Each f In Application.OpenForms.OfType(Of frmToDoItem)().ToList()
-            f.Dispose()
-        Next
-        WEDDINGPLANNERS.My.MyProject.Forms.frmCosts = Nothing
-        WEDDINGPLANNERS.My.MyProject.Forms.frmSuppliers = Nothing
-        TestDb.Fresh()
-        TestDb.NewClient("Anna", "Ben")
-        TestDb.Execute(gsDBFile, "INSERT INTO Suppliers (SupNam, CatID) VALUES (?, ?)", "Hair Studio", 18)
-        Dim list = WEDDINGPLANNERS.My.MyProject.Forms.frmToDoList
-        list.Show()
-        Ui.Pump()
-        Return CInt(TestDb.Query(gsDBFile, "SELECT SupID FROM Suppliers").Rows(0)("SupID"))
-    End Function
-
-    ''' <summary>Clicks the to-do list's label as a user would; returns the screen it opened.</summary>
-    Private Shared Function Open(label As String) As frmToDoItem
-        Dim list = WEDDINGPLANNERS.My.MyProject.Forms.frmToDoList
-        Dim lbl = list.Controls.Find(label, True).Single()
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lbl, {EventArgs.Empty})
-        Ui.Pump()
-        Assert.False(list.Visible)
-        Return Application.OpenForms.OfType(Of frmToDoItem)().Single(Function(f) f.Visible)
+    Private Shared Function SupID(supplier As String) As Integer
+        Return CInt(TestDb.Query(gsDBFile, "SELECT SupID FROM Suppliers WHERE SupNam = ?", supplier).Rows(0)("SupID"))
     End Function
 
 End Class
