@@ -34,6 +34,7 @@ Public Class DatabaseTests
         gsReportType = reportType
         glReminderID = TestDb.Query(gsDBFile, "SELECT ID FROM Remind").Rows(0)("ID")
 
+        Session.DontShowAgain = True 'Session's answerer, once an earlier test started it, may click OK first
         Dim popUp As New frmDingDong
         popUp.Show()
         Ui.Pump()
