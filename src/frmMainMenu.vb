@@ -481,6 +481,8 @@ Partial Public Class frmMainMenu
             Me.Text = "Confetti and Cake Professional - Main Menu"
             pnlSelectDB.Visible = True
             pnlSelectDB.BringToFront()
+            FillGrid()
+            pnlActivation.Visible = False
         End If
 
     End Sub
