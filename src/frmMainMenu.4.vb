@@ -334,13 +334,13 @@ Partial Public Class frmMainMenu
                 End If
             End If
 
-            ' These copies overwrite the same two target names, so the folder keeps one copy of
-            ' each.
-            My.Computer.FileSystem.CopyFile(gsCtrlDBFile, sPath & "\WPControl.Mdb", True)
-            My.Computer.FileSystem.CopyFile(gsCtrlDBFile, sPath & "\WPBaseData.mdb", True)
-
             I = I + 1
         Next
+
+        ' These copies overwrite the same two target names, so the folder keeps one copy of
+        ' each.
+        My.Computer.FileSystem.CopyFile(gsCtrlDBFile, sPath & "\WPControl.Mdb", True)
+        My.Computer.FileSystem.CopyFile(gsBaseDBFile, sPath & "\WPBaseData.mdb", True)
 
         MessageBox.Show("Backup completed successfully.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
