@@ -44,11 +44,14 @@ Public Module Session
             f.Hide()
             f.Dispose() 'a disposed default instance is made anew on its next use
         Next
+        IO.File.Delete(IO.Path.Combine(Environment.CurrentDirectory, "opener.log"))
         If fresh Then TestDb.Fresh()
         'the globals as a new process has them, so that the start sets them itself
         gsAppPath = Nothing : gsCtrlDBFile = Nothing : gsBaseDBFile = Nothing : gsDBFile = Nothing
         gsYourName = Nothing : gsYourTel = Nothing : gsYourMob = Nothing : gsYourEmail = Nothing
         gsYourWeb = Nothing : gsPassword = Nothing : gbDemoMode = False : gbAddClient = False
+        gsBride = Nothing : gsGroom = Nothing : gsWeddingDate = Nothing : glDaysLeft = Nothing
+        gsReportType = "Client" : gbReturnToMenu = True : gFrmReturnTo = Nothing : glSupID = 0 : glCatID = 0
         Menu.Show()
         Ui.Pump()
         Return Menu
@@ -109,9 +112,33 @@ Public Module Session
         Picks.Enqueue(path)
     End Sub
 
-    Private Sub Raise(c As Control, method As String, e As EventArgs)
+    ''' <summary>Raise a control's event through its protected On... method, e.g. a grid's OnCellClick.</summary>
+    Public Sub Raise(c As Control, method As String, e As EventArgs)
         c.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+        Ui.Pump()
     End Sub
+
+    ''' <summary>The visible controls of a type anywhere on a form.</summary>
+    Public Function Visible(Of T As Control)(parent As Control) As IEnumerable(Of T)
+        Dim found As New List(Of T)
+        For Each c As Control In parent.Controls
+            If Not c.Visible Then Continue For
+            If TypeOf c Is T Then found.Add(DirectCast(c, T))
+            found.AddRange(Visible(Of T)(c))
+        Next
+        Return found
+    End Function
+
+    ''' <summary>What was handed to the desktop's opener (stubs/bin/xdg-open logs it in the current folder) since Start.</summary>
+    Public Function Opened() As String
+        Dim log = IO.Path.Combine(Environment.CurrentDirectory, "opener.log")
+        For i = 1 To 100
+            If IO.File.Exists(log) Then Exit For
+            Threading.Thread.Sleep(20)
+        Next
+        Threading.Thread.Sleep(50)
+        Return If(IO.File.Exists(log), IO.File.ReadAllText(log), "")
+    End Function
 
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
@@ -122,11 +149,12 @@ Public Module Session
                 d.chkDontShow.Checked = DontShowAgain
                 d.btnOK.PerformClick()
             ElseIf f.GetType().Name = "DialogForm" AndAlso Picks.Count > 0 Then
-                'Mono's file dialog: type the name into its file name box; the folder dialog keeps its own choice
-                Dim name = f.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-                Dim path = Picks.Dequeue()
-                If name IsNot Nothing Then name.Text = path
-                CType(f.AcceptButton, Button).PerformClick()
+                'Mono's file and folder dialogs: the dialog takes the path, as if picked, and closes with OK
+                '(not by its own OK button, which writes Mono's shared list of recent files)
+                Dim owner = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                If TypeOf owner Is FileDialog Then DirectCast(owner, FileDialog).FileName = Picks.Dequeue()
+                If TypeOf owner Is FolderBrowserDialog Then DirectCast(owner, FolderBrowserDialog).SelectedPath = Picks.Dequeue()
+                f.DialogResult = DialogResult.OK
             End If
         Next
     End Sub
