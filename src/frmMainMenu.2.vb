@@ -49,6 +49,7 @@ Partial Public Class frmMainMenu
                 gsYourMob = txtYouMob.Text
                 gsYourEmail = txtYouEmail.Text
                 gsYourWeb = txtYouWeb.Text
+                gsPassword = txtPwd.Text
 
                 ' ****** Update Details of yourself, in Control Database ********* ''
                 Dim cmd As New OleDb.OleDbCommand

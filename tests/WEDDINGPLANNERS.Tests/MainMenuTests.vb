@@ -71,15 +71,22 @@ Public Class MainMenuTests
     End Sub
 
     <Fact>
-    Public Sub CompanyDetailsShowTheSavedDetailsAndSaveChanges()
-        Dim f = Session.OpenCompany()
+    Public Sub CompanyDetailsShowTheSavedDetailsAndSaveChangesThatAClientOpenedThenGets()
+        Session.SignIn()
+        TestDb.NewClient("Ann", "Bob", Today.AddDays(30))
+        Dim f = Session.Start(fresh:=False)
+        Session.Skip()
+        Ui.Click(f.Button2)
         Session.Click(f.btnCpyDet)
         Assert.True(f.pnlYourDetails.Visible)
         Assert.Equal({Session.YourName, Session.YourPwd, Session.YourPwd}, {f.txtYouNam.Text, f.txtPwd.Text, f.txtPwd2.Text})
-        f.txtYouNam.Text = "New Name" : f.txtYouWeb.Text = "www.example.com"
+        f.txtYouNam.Text = "New Name" : f.txtPwd.Text = "new" : f.txtPwd2.Text = "new"
         Ui.Click(f.btnSaveYourDetails)
         Dim row = TestDb.Query(gsCtrlDBFile, "SELECT * FROM YourDetails").Rows(0)
-        Assert.Equal({"New Name", "www.example.com"}, {row("YourName"), row("YourWeb")})
+        Assert.Equal({"New Name", "new"}, {row("YourName"), row("YourPwd")})
+        Session.DoubleClickClient(0)
+        row = TestDb.Query(gsDBFile, "SELECT * FROM YourDetails").Rows(0)
+        Assert.Equal({"New Name", "new"}, {row("YourName"), row("YourPwd")})
     End Sub
 
     <Fact>
