@@ -383,6 +383,9 @@ Partial Public Class frmMainMenu
                 lblDaysToGo.Visible = False
                 gsWeddingDate = ""
                 glDaysLeft = -1
+                pnlMain.Visible = True
+                pnlMain.BringToFront()
+                pnlSelectDB.Visible = False
 
             ElseIf dRow("WedDat") = "01/01/1980" Then
                 gsWeddingDate = ""

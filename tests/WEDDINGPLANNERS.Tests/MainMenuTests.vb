@@ -138,6 +138,18 @@ Public Class MainMenuTests
         Assert.Equal(Session.YourName & vbCrLf & vbCrLf & "Wedding of Ann and Bob", f.lblBrideGroom.Text)
     End Sub
 
+    <Fact>
+    Public Sub AClientWithNoWeddingDateOpensWithDateNotSet()
+        Session.SignIn()
+        TestDb.NewClient("Ann", "Bob")
+        Dim f = Session.Start(fresh:=False)
+        Session.Skip()
+        Session.DoubleClickClient(0)
+        Assert.True(f.pnlMain.Visible)
+        Assert.False(f.pnlSelectDB.Visible)
+        Assert.Equal("Date not set", f.lblDays.Text)
+    End Sub
+
     <Theory>
     <InlineData("lblBudPlan", "frmBudgetPlanner")>
     <InlineData("lblSupp", "frmSuppliers")>
