@@ -49,6 +49,7 @@ Partial Public Class frmMainMenu
                 gsYourMob = txtYouMob.Text
                 gsYourEmail = txtYouEmail.Text
                 gsYourWeb = txtYouWeb.Text
+                gsPassword = txtPwd.Text
 
                 ' ****** Update Details of yourself, in Control Database ********* ''
                 Dim cmd As New OleDb.OleDbCommand
@@ -382,6 +383,9 @@ Partial Public Class frmMainMenu
                 lblDaysToGo.Visible = False
                 gsWeddingDate = ""
                 glDaysLeft = -1
+                pnlMain.Visible = True
+                pnlMain.BringToFront()
+                pnlSelectDB.Visible = False
 
             ElseIf dRow("WedDat") = "01/01/1980" Then
                 gsWeddingDate = ""
