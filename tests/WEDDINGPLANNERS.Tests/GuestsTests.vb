@@ -223,8 +223,7 @@ Public Class GuestsTests
             Ui.Click(f.btnExp)
             Assert.True(f.pnlExport.Visible)
             f.radExpNam.Checked = True
-            f.SaveFileDialog1.FileName = file
-            AcceptFileDialog(f.SaveFileDialog1)
+            PickFile(f.SaveFileDialog1, file)
             Ui.Click(f.btnExport)
             Assert.True(Ui.Said("created successfully"))
             Assert.Equal({"Title, Name, Address", ",Carol,""1 High St, Leeds""", ",Dan,"""""}, System.IO.File.ReadAllLines(file))
@@ -234,14 +233,17 @@ Public Class GuestsTests
         End Try
     End Sub
 
-    ''' <summary>Presses Save in the next file dialog that comes up, as a user would with the name already filled in.</summary>
-    Private Shared Sub AcceptFileDialog(dialog As FileDialog)
-        Dim t As New Timer With {.Interval = 50}
+    ''' <summary>Answers the next file dialog with this file, as a user picking it would. Mono's dialog
+    ''' takes a plain close as Cancel, so that is turned off first.</summary>
+    Private Shared Sub PickFile(dialog As FileDialog, file As String)
+        Dim t As New Timer With {.Interval = 20}
         AddHandler t.Tick, Sub()
-                               Dim form = CType(GetType(FileDialog).GetField("form", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Form)
+                               Dim form = CType(GetType(CommonDialog).GetField("form", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Form)
                                If form Is Nothing OrElse Not form.Visible Then Exit Sub
                                t.Stop()
-                               CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Button).PerformClick()
+                               dialog.FileName = file
+                               GetType(FileDialog).GetField("disable_form_closed_event", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(dialog, True)
+                               form.DialogResult = DialogResult.OK
                            End Sub
         t.Start()
     End Sub
