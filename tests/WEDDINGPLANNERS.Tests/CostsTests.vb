@@ -1,33 +1,45 @@
 Imports WEDDINGPLANNERS
 
-''' <summary>The Costs screen, opened as the program opens it, on a fresh client's database.</summary>
+''' <summary>The Costs screen, reached from the program's start as a user reaches it.</summary>
 Public Class CostsTests
 
     Private ReadOnly Forms As WEDDINGPLANNERS.My.MyProject.MyForms = WEDDINGPLANNERS.My.MyProject.Forms
 
-    Private Function NewClientWithCakeSupplier() As Object
-        Ui.Reset()
-        TestDb.Fresh()
-        TestDb.NewClient("Anna", "Ben")
+    ''' <summary>A client with a cake supplier (and any rows given), open on the client menu.</summary>
+    Private Function OpenClient(ParamArray costsSQL() As String) As frmMainMenu
+        Dim menu = Session.SignIn()
+        TestDb.NewClient("Anna", "Ben", Today.AddDays(100))
+        menu.optActive.Checked = True 'the client list is read again as the user shows active, then all clients
+        menu.optAll.Checked = True
+        Session.DoubleClickClient(0)
         TestDb.Execute(gsDBFile, "INSERT INTO Suppliers (SupNam, CatID) VALUES (?, ?)", "Sugar Bakery", 14)
-        Forms.frmCake = Nothing
-        Forms.frmCosts = Nothing
-        Forms.frmBudgetPlanner = Nothing
-        Return TestDb.Query(gsDBFile, "SELECT SupID FROM Suppliers").Rows(0)("SupID")
+        For Each s In costsSQL
+            TestDb.Execute(gsDBFile, s)
+        Next
+        Return menu
+    End Function
+
+    ''' <summary>Client menu, To Do List, Wedding Cake, Costs: returns the cake screen.</summary>
+    Private Function CakeCosts(menu As frmMainMenu) As frmCake
+        Session.Click(menu.lblToDo)
+        Session.Click(Forms.frmToDoList.lblCake)
+        Dim cake = Forms.frmCake
+        Ui.Click(cake.btnCosts)
+        Assert.True(Forms.frmCosts.Visible)
+        Assert.False(cake.Visible)
+        Return cake
     End Function
 
     <Fact>
     Public Sub CostSavedFromTheCakeScreenIsTheActualOfWeddingCakeInTheBudgetPlanner()
-        Dim supID = NewClientWithCakeSupplier()
-        Dim cake = Forms.frmCake
-        cake.Show()
-        Ui.Pump()
-        Ui.Click(cake.btnCosts)
+        Dim menu = OpenClient()
+        Dim cake = CakeCosts(menu)
         Dim costs = Forms.frmCosts
-        Ui.Pump()
         Assert.Equal(14, CInt(costs.cboCategory.SelectedValue))
+        Assert.False(costs.cboCategory.Enabled)
 
-        ' A deposit of 500 paid by the bride and groom, and the remaining 1500 still to pay.
+        ' The supplier from the drop-down; a deposit of 500 paid by the bride and groom, and the
+        ' remaining 1500 still to pay.
         Dim row = costs.grdCosts.Rows(costs.grdCosts.Rows.Add())
         costs.grdCosts.CurrentCell = row.Cells("SupID")
         costs.grdCosts.BeginEdit(True)
@@ -47,7 +59,7 @@ Public Class CostsTests
         Dim saved = TestDb.Query(gsDBFile, "SELECT * FROM Costs").Rows
         Assert.Equal(1, saved.Count)
         Assert.Equal(14, CInt(saved(0)("CatID")))
-        Assert.Equal(CInt(supID), CInt(saved(0)("SupID")))
+        Assert.Equal(TestDb.Query(gsDBFile, "SELECT SupID FROM Suppliers").Rows(0)("SupID"), saved(0)("SupID"))
         Assert.Equal("01/06/2027", saved(0)("DepDue"))
         Assert.Equal("Y", saved(0)("DepPaid"))
         Assert.Equal("", saved(0)("BalFullPaid"))
@@ -56,10 +68,10 @@ Public Class CostsTests
 
         Ui.Click(costs.btnBack)
         Assert.True(cake.Visible)
-
+        Ui.Click(cake.btnMainMenu)
+        Ui.Click(Forms.frmToDoList.btnMainMenu3)
+        Session.Click(menu.lblBudPlan)
         Dim planner = Forms.frmBudgetPlanner
-        planner.Show()
-        Ui.Pump()
         planner.optAll.Checked = True
         Dim cakeRow = planner.DataGridView1.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(0).Value) = "Wedding Cake")
         Assert.Equal(2000D, CDec(cakeRow.Cells(2).Value))
@@ -69,14 +81,8 @@ Public Class CostsTests
     <InlineData("TotCos", "2000 pounds", "Please enter the costs without the currency symbol")>
     <InlineData("DepDue", "31/02/2027", "Please enter the dates as dd/mm/yyyy")>
     Public Sub SaveRefusesAnAmountOrDateThatIsNotOneAndKeepsTheSavedCosts(column As String, typed As String, message As String)
-        NewClientWithCakeSupplier()
-        TestDb.Execute(gsDBFile, "INSERT INTO Costs (CatID, TotCos) VALUES (14, 300)")
-        Dim cake = Forms.frmCake
-        cake.Show()
-        Ui.Pump()
-        Ui.Click(cake.btnCosts)
+        CakeCosts(OpenClient("INSERT INTO Costs (CatID, TotCos) VALUES (14, 300)"))
         Dim costs = Forms.frmCosts
-        Ui.Pump()
         Assert.Equal(1, costs.grdCosts.Rows.Count - 1)
 
         Dim row = costs.grdCosts.Rows(costs.grdCosts.Rows.Add())
@@ -89,6 +95,35 @@ Public Class CostsTests
         Dim saved = TestDb.Query(gsDBFile, "SELECT TotCos FROM Costs").Rows
         Assert.Equal(1, saved.Count)
         Assert.Equal(300D, CDec(saved(0)("TotCos")))
+    End Sub
+
+    <Fact>
+    Public Sub CostsFromTheMainMenuLetsTheUserChooseTheCategoryThenChangeAndDeleteItsRows()
+        Dim menu = OpenClient("INSERT INTO Costs (CatID, TotCos) VALUES (14, 300)",
+                              "INSERT INTO Costs (CatID, TotCos) VALUES (14, 450)",
+                              "INSERT INTO Costs (CatID, TotCos) VALUES (1, 5000)")
+        Session.Click(menu.lblCosts)
+        Dim costs = Forms.frmCosts
+        Assert.True(costs.Visible)
+        Assert.True(costs.cboCategory.Enabled)
+        Assert.Equal(-1, costs.cboCategory.SelectedIndex)
+        Ui.Click(costs.btnSave)
+        Assert.True(Ui.Said("A category must be specified"))
+
+        costs.cboCategory.SelectedIndex = costs.cboCategory.FindStringExact("Wedding Cake")
+        Assert.Equal(2, costs.grdCosts.Rows.Count - 1)
+        costs.grdCosts.Rows(0).Cells("TotCos").Value = "350"
+        costs.grdCosts.CurrentCell = costs.grdCosts.Rows(1).Cells("TotCos")
+        Ui.Click(costs.btnDelete)
+        Ui.Click(costs.btnSave)
+        Assert.True(Ui.Said("Data saved successfully"))
+        Dim saved = TestDb.Query(gsDBFile, "SELECT CatID, TotCos FROM Costs ORDER BY CatID").Rows
+        Assert.Equal(2, saved.Count)
+        Assert.Equal(5000D, CDec(saved(0)("TotCos")))
+        Assert.Equal(350D, CDec(saved(1)("TotCos")))
+
+        Ui.Click(costs.btnBack)
+        Assert.True(menu.Visible)
     End Sub
 
 End Class
