@@ -166,6 +166,7 @@ Partial Public Class frmMainMenu
     End Sub
     Private Sub lblSupp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblSupp.Click
 
+        gbReturnToMenu = True
         frmSuppliers.Show()
         frmSuppliers.Top = Me.Top
         frmSuppliers.Left = Me.Left
@@ -204,6 +205,8 @@ Partial Public Class frmMainMenu
 
     Private Sub lblCosts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblCosts.Click
 
+        glCatID = 0
+        gbReturnToMenu = True
         frmCosts.Show()
         frmCosts.Top = Me.Top
         frmCosts.Left = Me.Left

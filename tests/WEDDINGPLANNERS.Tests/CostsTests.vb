@@ -126,4 +126,23 @@ Public Class CostsTests
         Assert.True(menu.Visible)
     End Sub
 
+    <Fact>
+    Public Sub CostsAndSuppliersFromTheMainMenuAfterAToDoScreensCostsBelongToTheMenu()
+        Dim menu = OpenClient()
+        Dim cake = CakeCosts(menu)
+        Ui.Click(Forms.frmCosts.btnBack)
+        Ui.Click(cake.btnMainMenu)
+        Ui.Click(Forms.frmToDoList.btnMainMenu3)
+
+        Session.Click(menu.lblCosts)
+        Assert.True(Forms.frmCosts.cboCategory.Enabled)
+        Assert.Equal(-1, Forms.frmCosts.cboCategory.SelectedIndex)
+        Ui.Click(Forms.frmCosts.btnBack)
+        Assert.True(menu.Visible)
+
+        Session.Click(menu.lblSupp)
+        Ui.Click(Forms.frmSuppliers.Button1) 'Back
+        Assert.True(menu.Visible)
+    End Sub
+
 End Class
