@@ -470,7 +470,9 @@ Partial Public Class frmClients
         btnUpdate.Visible = True
         btnSaveInvExp.Visible = False
         btnDeleteLine.Visible = False
-        btnBack.Visible = True
+        btnBack1.Visible = True
+        btnPrtInv.Visible = True
+        btnPrtExp.Visible = True
 
         grdInv.ReadOnly = True
         grdExp.ReadOnly = True

@@ -15,19 +15,38 @@ Public Class ClientsTests
         Return TestDb.Query(gsCtrlDBFile, "SELECT * FROM ClientDBs WHERE DBID = ?", dbid).Rows(0)
     End Function
 
+    ''' <summary>Signed in from the program's start, the company menu's Clients.</summary>
     Private Shared Function Open() As frmClients
-        Ui.Reset()
-        gsYourName = "Test Planner" : gsYourTel = "" : gsYourMob = "" : gsYourEmail = "" : gsYourWeb = ""
-        WEDDINGPLANNERS.My.MyProject.Forms.frmClients = Nothing
-        Dim f = WEDDINGPLANNERS.My.MyProject.Forms.frmClients
-        f.Show()
-        Ui.Pump()
-        Return f
+        Session.Click(Session.Menu.btnCli)
+        Return WEDDINGPLANNERS.My.MyProject.Forms.frmClients
+    End Function
+
+    ''' <summary>What the one open preview shows; it is closed.</summary>
+    Private Shared Function Previewed() As String
+        Dim preview = Application.OpenForms.OfType(Of frmPreview)().Single()
+        Dim shown = preview.CrystalReportViewer1.Controls(0).Text
+        preview.Dispose()
+        Return shown
+    End Function
+
+    ''' <summary>How much the desktop's opener (stubs/bin/xdg-open) has logged so far.</summary>
+    Private Shared Function OpenerLog() As String
+        Return If(File.Exists("opener.log"), File.ReadAllText("opener.log"), "")
+    End Function
+
+    ''' <summary>The request the opener logs after the given log; it runs on its own, so wait a little.</summary>
+    Private Shared Function Opened(before As String) As String
+        For i = 1 To 100
+            If OpenerLog().Length > before.Length Then Exit For
+            Threading.Thread.Sleep(50)
+        Next
+        Threading.Thread.Sleep(50)
+        Return OpenerLog().Substring(before.Length).Trim()
     End Function
 
     <Fact>
     Public Sub ListFiltersAllActiveAndProspectsWithTotals()
-        TestDb.Fresh()
+        Session.OpenCompany()
         AddRow("Anna", "Ben", "Live", "Y")
         AddRow("Cara", "Dan", "Live", "Y")
         AddRow("Eve", "Finn", "Prospect", "N")
@@ -46,7 +65,7 @@ Public Class ClientsTests
 
     <Fact>
     Public Sub AddRefusesNoNameAndCreatesTheCouplesDatabase()
-        TestDb.Fresh()
+        Session.OpenCompany()
         Dim f = Open()
         Ui.Click(f.btnAdd)
         Ui.Click(f.btnSave)
@@ -71,11 +90,18 @@ Public Class ClientsTests
         Assert.Equal(New Date(2031, 6, 14), details(0)("WedDat"))
         Assert.True(f.pnlClients.Visible)
         Assert.Equal(1, f.DataGridView1.RowCount)
+
+        Ui.Click(f.btnMainMenu)
+        Session.Click(Session.Menu.btnBack5)
+        Assert.Equal("Anna & Ben", Session.Menu.DataGridView1.Rows(0).Cells(2).Value)
+        Session.DoubleClickClient(0)
+        Assert.True(Session.Menu.pnlMain.Visible)
+        Assert.Equal(Path.Combine(TestDb.Folder, "Anna & Ben.mdb"), Path.GetFullPath(gsDBFile.Replace("\", "/")))
     End Sub
 
     <Fact>
     Public Sub EditSavesTheChangeAndKeepsTheRest()
-        TestDb.Fresh()
+        Session.OpenCompany()
         AddRow("Anna", "Ben", "Live", "Y")
         Dim f = Open()
         Ui.Click(f.btnEdi)
@@ -92,7 +118,7 @@ Public Class ClientsTests
 
     <Fact>
     Public Sub CreateDatabaseLaterForAClientWithoutOne()
-        TestDb.Fresh()
+        Session.OpenCompany()
         AddRow("Anna", "Ben", "Live", "Y")
         Dim f = Open()
         Ui.Click(f.btnEdi)
@@ -110,7 +136,7 @@ Public Class ClientsTests
 
     <Fact>
     Public Sub DeleteRemovesTheClientAndItsDatabase()
-        TestDb.Fresh()
+        Session.OpenCompany()
         TestDb.NewClient("Anna", "Ben")
         AddRow("Cara", "Dan", "Live", "Y")
         Dim f = Open()
@@ -122,6 +148,204 @@ Public Class ClientsTests
         Assert.Equal(1, rows.Count)
         Assert.Equal("Cara & Dan", rows(0)("DBDesc"))
         Assert.Equal(1, f.DataGridView1.RowCount)
+    End Sub
+
+    <Fact>
+    Public Sub PrintClientDetailsPreviewsThatClient()
+        Session.OpenCompany()
+        AddRow("Anna", "Ben", "Live", "Y")
+        Dim f = Open()
+        Ui.Click(f.btnEdi)
+        Ui.Click(f.btnPrintSup)
+        Dim shown = Previewed()
+        Assert.Contains("clidetails.rpt", shown)
+        Assert.Contains("Selection formula: {ClientDBs.DBID} = 1", shown)
+        Assert.Contains("Database: " & gsCtrlDBFile, shown)
+        Assert.True(f.pnlClients.Visible)
+    End Sub
+
+    <Theory>
+    <InlineData("radCli", "cliallcli.rpt")>
+    <InlineData("radActCli", "cliactcli.rpt")>
+    <InlineData("radAllPro", "cliallpro.rpt")>
+    <InlineData("radUns", "cliuns.rpt")>
+    <InlineData("radTot", "clitot.rpt")>
+    <InlineData("radUnp", "cliunp.rpt")>
+    <InlineData("radOve", "cliove.rpt")>
+    <InlineData("radLea", "clilea.rpt")>
+    <InlineData("radGen", "cligen.rpt")>
+    Public Sub EachClientReportPrints(radio As String, report As String)
+        Session.OpenCompany()
+        AddRow("Anna", "Ben", "Live", "Y")
+        TestDb.Execute(gsCtrlDBFile, "INSERT INTO Invoices (DBID, InvExpDat, InvExpVal, InvExpNot, InvDueDat, InvPaidDat) VALUES (1, '01/03/2031', 500, 'Deposit', '01/04/2031', '01/01/1980')")
+        TestDb.Execute(gsCtrlDBFile, "INSERT INTO Expenses (DBID, InvExpDat, InvExpVal, InvExpNot) VALUES (1, '02/03/2031', 120, 'Flowers')")
+        Dim f = Open()
+        Ui.Click(f.btnReports)
+        Assert.True(f.pnlClientReports.Visible)
+        CType(f.pnlClientReports.Controls(radio), RadioButton).Checked = True
+        Ui.Click(f.btnPrint)
+        Dim shown = Previewed()
+        Assert.Contains(report, shown)
+        If radio = "radTot" Then
+            Dim temp = TestDb.Query(gsCtrlDBFile, "SELECT * FROM TempFinPrint ORDER BY InvExpTyp DESC").Rows
+            Assert.Equal(2, temp.Count)
+            Assert.Equal("Invoice", temp(0)("InvExpTyp"))
+            Assert.Equal(-120.0, CDbl(temp(1)("InvExpVal")))
+        End If
+        Ui.Click(f.btnBack)
+        Assert.True(f.pnlClients.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub InvoicesAndExpensesChangeSaveTotalAndPrint()
+        Session.OpenCompany()
+        AddRow("Anna", "Ben", "Live", "Y")
+        For Each line In {"01/03/2031', 500, 'Deposit", "01/05/2031', 250, '"}
+            TestDb.Execute(gsCtrlDBFile, "INSERT INTO Invoices (DBID, InvExpDat, InvExpVal, InvExpNot, InvDueDat, InvPaidDat) VALUES (1, '" & line & "', '01/01/1980', '01/01/1980')")
+        Next
+        TestDb.Execute(gsCtrlDBFile, "INSERT INTO Expenses (DBID, InvExpDat, InvExpVal, InvExpNot) VALUES (1, '02/03/2031', 120, 'Flowers')")
+        Dim f = Open()
+        Ui.Click(f.btnCliFin)
+        Assert.True(f.pnlExpInv.Visible)
+        Assert.Equal("Anna & Ben", f.lblCliNam.Text)
+        Assert.Equal(2, f.grdInv.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+        Assert.Equal("Total Invoices Value: 750.00", f.lblTotInv.Text)
+        Assert.Equal("Profit/Loss: 630.00", f.lblProLos.Text)
+
+        Ui.Click(f.btnUpdate)
+        ClientScreens.Type(f.grdExp, 0, 2, "150")
+        ClientScreens.Type(f.grdInv, 1, 3, "Balance")
+        Ui.Click(f.btnSaveInvExp)
+        Dim invoices = TestDb.Query(gsCtrlDBFile, "SELECT * FROM Invoices WHERE DBID = 1 ORDER BY InvExpDat").Rows
+        Assert.Equal(2, invoices.Count)
+        Assert.Equal("Balance", invoices(1)("InvExpNot"))
+        Dim expenses = TestDb.Query(gsCtrlDBFile, "SELECT * FROM Expenses WHERE DBID = 1").Rows
+        Assert.Equal(1, expenses.Count)
+        Assert.Equal(150D, CDec(expenses(0)("InvExpVal")))
+        Assert.Equal("Profit/Loss: 600.00", f.lblProLos.Text)
+
+        Ui.Click(f.btnPrtInv)
+        Assert.Contains("cliinv.rpt", Previewed())
+        Ui.Click(f.btnPrtExp)
+        Assert.Contains("cliexp.rpt", Previewed())
+
+        'left in the middle of an update for the attached files, and opened again
+        Ui.Click(f.btnUpdate)
+        Ui.Click(f.btnAttFil2)
+        Ui.Click(f.btnBack4)
+        Ui.Click(f.btnCliFin)
+        Assert.True(f.btnBack1.Visible AndAlso f.btnPrtInv.Visible AndAlso f.btnPrtExp.Visible)
+        Ui.Click(f.btnBack1)
+        Assert.True(f.pnlClients.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub TimesheetLinesSaveAndPrint()
+        Session.OpenCompany()
+        AddRow("Anna", "Ben", "Live", "Y")
+        TestDb.Execute(gsCtrlDBFile, "INSERT INTO Timesheet (DBID, TimDat, NosHours, TimNot, TimNam) VALUES (1, '03/03/2031', 2, 'Venue visit', 'Jo')")
+        Dim f = Open()
+        Ui.Click(f.btnTimesheet)
+        Assert.True(f.pnlTimesheet.Visible)
+        Assert.False(f.grdTimesheet.Enabled)
+        Ui.Click(f.btnUpdateTimesheet)
+        ClientScreens.Type(f.grdTimesheet, 0, 2, "2.5")
+        Ui.Click(f.btnSaveTimesheet)
+        Dim rows = TestDb.Query(gsCtrlDBFile, "SELECT * FROM Timesheet WHERE DBID = 1").Rows
+        Assert.Equal(1, rows.Count)
+        Assert.Equal(2.5, CDbl(rows(0)("NosHours")))
+        Assert.Equal("Venue visit", rows(0)("TimNot"))
+        Ui.Click(f.btnPrintTimesheet)
+        Dim shown = Previewed()
+        Assert.Contains("clitime.rpt", shown)
+        Assert.Contains("{ClientDBs.DBID} = 1", shown)
+        Ui.Click(f.btnBack3)
+        Assert.True(f.pnlClients.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub AttachedFileSelectSaveViewAndDelete()
+        Session.OpenCompany()
+        AddRow("Anna", "Ben", "Live", "Y")
+        Dim doc = Path.Combine(TestDb.Folder, "contract.txt")
+        File.WriteAllText(doc, "signed")
+        Dim f = Open()
+        Ui.Click(f.btnAttFil)
+        Assert.True(f.pnlAttach.Visible)
+        Session.Pick(doc)
+        Ui.Click(f.btnSelectFile)
+        Assert.Equal(doc, f.txtFilePath.Text)
+        f.txtDocDes.Text = "Contract"
+        Ui.Click(f.btnSaveDoc)
+        Dim rows = TestDb.Query(gsCtrlDBFile, "SELECT * FROM ClientFiles WHERE DBID = 1").Rows
+        Assert.Equal(1, rows.Count)
+        Assert.Equal("Contract", rows(0)("DocDes"))
+        Assert.Equal(1, f.grdDocs.RowCount)
+
+        f.txtFilePath.Text = ""
+        f.grdDocs.CurrentCell = f.grdDocs.Rows(0).Cells(1)
+        ClientScreens.Raise(f.grdDocs, "OnCellClick", New DataGridViewCellEventArgs(1, 0))
+        Assert.Equal(doc, f.txtFilePath.Text)
+        Dim before = OpenerLog()
+        Ui.Click(f.btnViewDoc)
+        Assert.EndsWith(doc, Opened(before))
+        Ui.Click(f.btnDeleteDoc)
+        Assert.Equal(0, TestDb.Query(gsCtrlDBFile, "SELECT * FROM ClientFiles").Rows.Count)
+        Ui.Click(f.btnBack4)
+        Assert.True(f.pnlClients.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ExportWritesTheClientsToAFile()
+        Session.OpenCompany()
+        AddRow("Anna", "Ben", "Live", "Y")
+        Dim file = Path.Combine(TestDb.Folder, "clients.csv")
+        Dim f = Open()
+        Ui.Click(f.btnExp)
+        Assert.True(f.pnlExport.Visible)
+        Session.Pick(file)
+        Ui.Click(f.btnExport)
+        Dim lines = IO.File.ReadAllLines(file)
+        Assert.StartsWith("Name, Bride, Groom, Address", lines(0))
+        Assert.StartsWith("Anna & Ben,Anna,Ben,""1 High St"",AB1 2CD,", lines(1))
+        Assert.True(Ui.Said("created successfully"))
+        Ui.Click(f.btnBack5)
+        Assert.True(f.pnlClients.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub EmailWebsiteClipboardAndPostcodeSearch()
+        Session.OpenCompany()
+        AddRow("Anna", "Ben", "Live", "Y")
+        Dim f = Open()
+        Dim before = OpenerLog()
+        Ui.Click(f.btnEmail)
+        Assert.EndsWith("mailto:x@example.org", Opened(before))
+        before = OpenerLog()
+        Ui.Click(f.btnWebsite)
+        Assert.EndsWith("www.example.org", Opened(before))
+        before = OpenerLog()
+        Ui.Click(f.btnGoogleMap)
+        Assert.Contains("q=AB1 2CD&", Opened(before))
+        Ui.Click(f.btnCopy)
+        Assert.Equal("Anna & Ben" & vbCrLf & "1 High St" & vbCrLf & "AB1 2CD", Clipboard.GetText())
+    End Sub
+
+    <Fact>
+    Public Sub BackMainMenuAndHelp()
+        Session.OpenCompany()
+        Dim f = Open()
+        Dim before = OpenerLog()
+        Session.Click(f.picBoxHELP)
+        Assert.Contains(gsHelpFile & "::/topic files", Opened(before))
+        Ui.Click(f.Button1)
+        Assert.True(f.IsDisposed)
+        Assert.True(Session.Menu.Visible)
+        f = Open()
+        Ui.Click(f.btnAdd)
+        Ui.Click(f.btnMainMenu3)
+        Assert.True(f.IsDisposed)
+        Assert.True(Session.Menu.pnlCpyMenu.Visible)
     End Sub
 
 End Class
