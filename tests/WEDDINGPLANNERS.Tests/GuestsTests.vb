@@ -20,25 +20,13 @@ Public Class GuestsTests
         Return id
     End Function
 
-    ''' <summary>A client's database, then Guests opened on it.</summary>
+    ''' <summary>From the program's start, a client's menu, then Guests; seed fills the client's database first.</summary>
     Private Shared Function OpenGuests(Optional seed As Action = Nothing) As frmGuests
-        Ui.Reset()
-        TestDb.Fresh()
-        TestDb.NewClient("Anna", "Ben", New Date(2031, 6, 14))
+        Session.OpenClient(New Date(2031, 6, 14))
         If seed IsNot Nothing Then seed()
-        WEDDINGPLANNERS.My.MyProject.Forms.frmGuests = Nothing
-        Dim f = WEDDINGPLANNERS.My.MyProject.Forms.frmGuests
-        f.Show()
-        Ui.Pump()
-        Return f
+        Session.Click(Session.Menu.lblGuest)
+        Return WEDDINGPLANNERS.My.MyProject.Forms.frmGuests
     End Function
-
-    Private Shared Sub Done(f As Form)
-        If Not f.IsDisposed Then f.Dispose()
-        For Each p In Application.OpenForms.OfType(Of frmPreview)().ToList()
-            p.Dispose()
-        Next
-    End Sub
 
     ''' <summary>Raises a control's protected On... event as the user's action would.</summary>
     Private Shared Sub Raise(c As Control, onEvent As String, e As EventArgs)
@@ -63,62 +51,55 @@ Public Class GuestsTests
                                AddGuest("Dan", "Child=Y", "Attending=Y", "AttRec=Y", "Invite=Y")
                                AddGuest("Eve", "Baby=Y")
                            End Sub)
-        Try
-            Assert.True(f.pnlGuests.Visible)
-            Assert.Equal(3, f.DataGridView1.RowCount)
-            Assert.Equal("Name*", f.DataGridView1.Columns(1).HeaderText)
-            Assert.Equal("Total Invited Guests: 3", f.lblTotalInvited.Text)
-            Assert.Equal("RSVP's Pending: 1", f.lblRSVPsPending.Text)
-            Assert.Equal("Total Adults: 1", f.lblAdults.Text)
-            Assert.Equal("Total Children: 1", f.lblChildren.Text)
-            Assert.Equal("Total Babies: 0", f.lblBabies.Text)
-            Assert.Equal("Attending Ceremony: 1", f.lblCeremony.Text)
-            Assert.Equal("Attending Wedding Breakfast: 1", f.lblBreakfast.Text)
-            Assert.Equal("Attending Reception: 1", f.lblReception.Text)
-        Finally
-            Done(f)
-        End Try
+        Assert.True(f.pnlGuests.Visible)
+        Assert.Contains("Wedding of Ann and Bob" & vbNewLine & "on 14/06/2031", f.lblBrideGroom.Text)
+        Assert.Equal(3, f.DataGridView1.RowCount)
+        Assert.Equal("Name*", f.DataGridView1.Columns(1).HeaderText)
+        Assert.Equal("Total Invited Guests: 3", f.lblTotalInvited.Text)
+        Assert.Equal("RSVP's Pending: 1", f.lblRSVPsPending.Text)
+        Assert.Equal("Total Adults: 1", f.lblAdults.Text)
+        Assert.Equal("Total Children: 1", f.lblChildren.Text)
+        Assert.Equal("Total Babies: 0", f.lblBabies.Text)
+        Assert.Equal("Attending Ceremony: 1", f.lblCeremony.Text)
+        Assert.Equal("Attending Wedding Breakfast: 1", f.lblBreakfast.Text)
+        Assert.Equal("Attending Reception: 1", f.lblReception.Text)
     End Sub
 
     <Fact>
     Public Sub AGuestIsAddedAndEdited()
         Dim f = OpenGuests()
-        Try
-            Ui.Click(f.btnAdd)
-            Assert.True(f.pnlGuestMnt.Visible)
-            f.txtNam.Text = "Carol"
-            f.cboGender.Text = "Female"
-            f.cboVeget.Text = "Y"
-            f.cboInv.Text = "Y"
-            f.cboBrek.Text = "Y"
-            f.chkHeadofFamily.Checked = True
-            Ui.Click(f.btnSave)
-            Assert.True(Ui.Said("Data saved successfully"))
-            Dim g = Guest("Carol")
-            Assert.Equal("F V", g("GstKey"))
-            Assert.Equal("Y", g("Attending"))
-            Assert.Equal("Y", g("Adult"))
-            Assert.Equal("Carol", g("Head"))
-            Assert.Equal("Total Invited Guests: 1", f.lblTotalInvited.Text)
+        Ui.Click(f.btnAdd)
+        Assert.True(f.pnlGuestMnt.Visible)
+        f.txtNam.Text = "Carol"
+        f.cboGender.Text = "Female"
+        f.cboVeget.Text = "Y"
+        f.cboInv.Text = "Y"
+        f.cboBrek.Text = "Y"
+        f.chkHeadofFamily.Checked = True
+        Ui.Click(f.btnSave)
+        Assert.True(Ui.Said("Data saved successfully"))
+        Dim g = Guest("Carol")
+        Assert.Equal("F V", g("GstKey"))
+        Assert.Equal("Y", g("Attending"))
+        Assert.Equal("Y", g("Adult"))
+        Assert.Equal("Carol", g("Head"))
+        Assert.Equal("Total Invited Guests: 1", f.lblTotalInvited.Text)
 
-            Ui.Click(f.btnAdd)
-            f.txtNam.Text = "Dan"
-            f.cboHead.Text = "Carol"
-            Ui.Click(f.btnSave)
-            Assert.Equal("Carol", Guest("Dan")("Head"))
+        Ui.Click(f.btnAdd)
+        f.txtNam.Text = "Dan"
+        f.cboHead.Text = "Carol"
+        Ui.Click(f.btnSave)
+        Assert.Equal("Carol", Guest("Dan")("Head"))
 
-            SelectGuest(f, "Carol")
-            Ui.Click(f.btnEdi)
-            Assert.Equal("Y", f.cboVeget.Text)
-            f.txtMob.Text = "07700 900123"
-            f.cboBrek.Text = "N"
-            Ui.Click(f.btnSave)
-            g = Guest("Carol")
-            Assert.Equal("07700 900123", g("Mob"))
-            Assert.Equal("N", g("Attending"))
-        Finally
-            Done(f)
-        End Try
+        SelectGuest(f, "Carol")
+        Ui.Click(f.btnEdi)
+        Assert.Equal("Y", f.cboVeget.Text)
+        f.txtMob.Text = "07700 900123"
+        f.cboBrek.Text = "N"
+        Ui.Click(f.btnSave)
+        g = Guest("Carol")
+        Assert.Equal("07700 900123", g("Mob"))
+        Assert.Equal("N", g("Attending"))
     End Sub
 
     <Theory>
@@ -127,18 +108,14 @@ Public Class GuestsTests
     <InlineData("cboRSVP", "", "A guest cannot have RSVP'd until they have been invited")>
     Public Sub SavingAGuestRefusesWhatCannotBe(yes1 As String, yes2 As String, message As String)
         Dim f = OpenGuests()
-        Try
-            Ui.Click(f.btnAdd)
-            f.txtNam.Text = "Carol"
-            For Each c In {yes1, yes2}
-                If c <> "" Then CType(f.pnlGuestMnt.Controls(c), ComboBox).Text = "Y"
-            Next
-            Ui.Click(f.btnSave)
-            Assert.True(Ui.Said(message))
-            Assert.Equal(0, TestDb.Query(gsDBFile, "SELECT * FROM Guests").Rows.Count)
-        Finally
-            Done(f)
-        End Try
+        Ui.Click(f.btnAdd)
+        f.txtNam.Text = "Carol"
+        For Each c In {yes1, yes2}
+            If c <> "" Then CType(f.pnlGuestMnt.Controls(c), ComboBox).Text = "Y"
+        Next
+        Ui.Click(f.btnSave)
+        Assert.True(Ui.Said(message))
+        Assert.Equal(0, TestDb.Query(gsDBFile, "SELECT * FROM Guests").Rows.Count)
     End Sub
 
     <Fact>
@@ -149,16 +126,12 @@ Public Class GuestsTests
                                AddGuest("Dan")
                                TestDb.Execute(gsDBFile, "INSERT INTO GuestNotes (GuestID, Notes) VALUES (?, 'Needs a lift')", carol)
                            End Sub)
-        Try
-            SelectGuest(f, "Carol")
-            Ui.Click(f.btnDel)
-            Assert.True(Ui.Said("Are you sure you wish to continue?"))
-            Assert.Equal(1, f.DataGridView1.RowCount)
-            Assert.Equal("Dan", TestDb.Query(gsDBFile, "SELECT GstNam FROM Guests").Rows(0)(0))
-            Assert.Equal(0, TestDb.Query(gsDBFile, "SELECT * FROM GuestNotes").Rows.Count)
-        Finally
-            Done(f)
-        End Try
+        SelectGuest(f, "Carol")
+        Ui.Click(f.btnDel)
+        Assert.True(Ui.Said("Are you sure you wish to continue?"))
+        Assert.Equal(1, f.DataGridView1.RowCount)
+        Assert.Equal("Dan", TestDb.Query(gsDBFile, "SELECT GstNam FROM Guests").Rows(0)(0))
+        Assert.Equal(0, TestDb.Query(gsDBFile, "SELECT * FROM GuestNotes").Rows.Count)
     End Sub
 
     <Fact>
@@ -168,22 +141,18 @@ Public Class GuestsTests
                                AddGuest("Carol")
                                dan = AddGuest("Dan")
                            End Sub)
-        Try
-            SelectGuest(f, "Dan")
-            Ui.Click(f.btnNot)
-            Assert.True(f.pnlGuestNotes.Visible)
-            Assert.Equal("Dan", f.lblGuestNam.Text)
-            f.txtNotes.Text = "Vegetarian, sits near the door"
-            Ui.Click(f.btnSaveNotes)
-            Assert.Equal("Vegetarian, sits near the door", TestDb.Query(gsDBFile, "SELECT Notes FROM GuestNotes WHERE GuestID = ?", dan).Rows(0)(0))
+        SelectGuest(f, "Dan")
+        Ui.Click(f.btnNot)
+        Assert.True(f.pnlGuestNotes.Visible)
+        Assert.Equal("Dan", f.lblGuestNam.Text)
+        f.txtNotes.Text = "Vegetarian, sits near the door"
+        Ui.Click(f.btnSaveNotes)
+        Assert.Equal("Vegetarian, sits near the door", TestDb.Query(gsDBFile, "SELECT Notes FROM GuestNotes WHERE GuestID = ?", dan).Rows(0)(0))
 
-            Ui.Click(f.btnPrintNotes)
-            Assert.Equal("guestnotes.rpt", gsReportFile)
-            Assert.Equal("{Guests.GuestID} = " & dan, gsFormula)
-            Assert.NotEmpty(Application.OpenForms.OfType(Of frmPreview)())
-        Finally
-            Done(f)
-        End Try
+        Ui.Click(f.btnPrintNotes)
+        Assert.Equal("guestnotes.rpt", gsReportFile)
+        Assert.Equal("{Guests.GuestID} = " & dan, gsFormula)
+        Assert.NotEmpty(Application.OpenForms.OfType(Of frmPreview)())
     End Sub
 
     ''' <summary>Lines the desktop's opener (stubs/bin/xdg-open) has logged so far.</summary>
@@ -204,12 +173,8 @@ Public Class GuestsTests
     Public Sub DoubleClickingAGuestsEmailStartsAMessage()
         Dim f = OpenGuests(Sub() AddGuest("Carol"))
         Dim before = OpenerLines()
-        Try
-            Raise(f.DataGridView1, "OnCellDoubleClick", New DataGridViewCellEventArgs(4, 0))
-            Assert.EndsWith(" mailto:carol@example.com", Opened(before))
-        Finally
-            Done(f)
-        End Try
+        Raise(f.DataGridView1, "OnCellDoubleClick", New DataGridViewCellEventArgs(4, 0))
+        Assert.EndsWith(" mailto:carol@example.com", Opened(before))
     End Sub
 
     <Fact>
@@ -228,7 +193,6 @@ Public Class GuestsTests
             Assert.True(Ui.Said("created successfully"))
             Assert.Equal({"Title, Name, Address", ",Carol,""1 High St, Leeds""", ",Dan,"""""}, System.IO.File.ReadAllLines(file))
         Finally
-            Done(f)
             System.IO.File.Delete(file)
         End Try
     End Sub
@@ -251,45 +215,37 @@ Public Class GuestsTests
     <Fact>
     Public Sub AGuestReportIsPrinted()
         Dim f = OpenGuests(Sub() AddGuest("Carol"))
-        Try
-            Ui.Click(f.btnReports)
-            Assert.True(f.pnlGuestReports.Visible)
-            Assert.True(f.radGuests.Checked)
-            f.radRSVP.Checked = True
-            Ui.Click(f.btnPrint)
-            Assert.Equal("rsvp.rpt", gsReportFile)
-            Assert.Equal("{Guests.Invite} = 'Y' AND {Guests.RSVP} <> 'Y'", gsFormula)
-            Assert.Single(Application.OpenForms.OfType(Of frmPreview)())
-        Finally
-            Done(f)
-        End Try
+        Ui.Click(f.btnReports)
+        Assert.True(f.pnlGuestReports.Visible)
+        Assert.True(f.radGuests.Checked)
+        f.radRSVP.Checked = True
+        Ui.Click(f.btnPrint)
+        Assert.Equal("rsvp.rpt", gsReportFile)
+        Assert.Equal("{Guests.Invite} = 'Y' AND {Guests.RSVP} <> 'Y'", gsFormula)
+        Assert.Single(Application.OpenForms.OfType(Of frmPreview)())
     End Sub
 
     <Fact>
     Public Sub TablesAreSetUpAndNonNumbersRefused()
         Dim f = OpenGuests(Sub() AddGuest("Carol", "Attending=Y", "AttBrek=Y"))
-        Try
-            Ui.Click(f.btnSeatingPlan)
-            Assert.True(f.pnlTableSetup.Visible)
-            f.txtNosTab.Text = "six"
-            f.txtMaxTab.Text = "8"
-            Ui.Click(f.btnNext)
-            Assert.True(Ui.Said("The number of tables must be numeric."))
-            Assert.Equal(0, TestDb.Query(gsDBFile, "SELECT * FROM TabSetup").Rows.Count)
+        Ui.Click(f.btnSeatingPlan)
+        Assert.True(f.pnlTableSetup.Visible)
+        f.txtNosTab.Text = "six"
+        f.txtMaxTab.Text = "8"
+        Ui.Click(f.btnNext)
+        Assert.True(Ui.Said("The number of tables must be numeric."))
+        Assert.Equal(0, TestDb.Query(gsDBFile, "SELECT * FROM TabSetup").Rows.Count)
 
-            f.txtNosTab.Text = "6"
-            Ui.Click(f.btnNext)
-            Dim row = TestDb.Query(gsDBFile, "SELECT * FROM TabSetup").Rows(0)
-            Assert.Equal(6L, CLng(row("TabNum")))
-            Assert.Equal(8L, CLng(row("MaxGuest")))
-            Assert.True(f.pnlSeatingPlan.Visible)
-            Assert.Equal("Number of tables: 6", f.lblNosTables.Text)
-            Assert.Equal("Maximum guests per table: 8", f.lblGuestsPerTable.Text)
-            Assert.Equal(1, f.grdSeatingPlan.RowCount)
-            Assert.Equal("Unseated guests: 1", f.lblUnseatedGuests.Text)
-        Finally
-            Done(f)
-        End Try
+        f.txtNosTab.Text = "6"
+        Ui.Click(f.btnNext)
+        Dim row = TestDb.Query(gsDBFile, "SELECT * FROM TabSetup").Rows(0)
+        Assert.Equal(6L, CLng(row("TabNum")))
+        Assert.Equal(8L, CLng(row("MaxGuest")))
+        Assert.True(f.pnlSeatingPlan.Visible)
+        Assert.Equal("Number of tables: 6", f.lblNosTables.Text)
+        Assert.Equal("Maximum guests per table: 8", f.lblGuestsPerTable.Text)
+        Assert.Equal(1, f.grdSeatingPlan.RowCount)
+        Assert.Equal("Unseated guests: 1", f.lblUnseatedGuests.Text)
     End Sub
 
     <Fact>
@@ -301,29 +257,25 @@ Public Class GuestsTests
                                AddGuest("Eve", "Attending=Y", "AttBrek=Y")
                                AddGuest("Fred", "Attending=Y", "AttRec=Y")
                            End Sub)
-        Try
-            Ui.Click(f.btnSeatingPlan)
-            Assert.True(f.pnlSeatingPlan.Visible)
-            Dim grid = f.grdSeatingPlan
-            Assert.Equal(3, grid.RowCount)
-            Assert.Equal("Table no.", grid.Columns(6).HeaderText)
-            grid.Rows(0).Cells(6).Value = "1"
-            grid.Rows(1).Cells(6).Value = "1"
-            grid.Rows(2).Cells(6).Value = "top table"
-            Ui.Pump()
-            Assert.Equal("Guests at table 1: 2", f.lblTbl1.Text)
-            Assert.Equal(Drawing.Color.Red, f.lblTbl1.ForeColor)
-            Assert.Equal("Top table guests: 1", f.lblTopTbl.Text)
-            Assert.Equal("", f.lblTbl4.Text)
+        Ui.Click(f.btnSeatingPlan)
+        Assert.True(f.pnlSeatingPlan.Visible)
+        Dim grid = f.grdSeatingPlan
+        Assert.Equal(3, grid.RowCount)
+        Assert.Equal("Table no.", grid.Columns(6).HeaderText)
+        grid.Rows(0).Cells(6).Value = "1"
+        grid.Rows(1).Cells(6).Value = "1"
+        grid.Rows(2).Cells(6).Value = "top table"
+        Ui.Pump()
+        Assert.Equal("Guests at table 1: 2", f.lblTbl1.Text)
+        Assert.Equal(Drawing.Color.Red, f.lblTbl1.ForeColor)
+        Assert.Equal("Top table guests: 1", f.lblTopTbl.Text)
+        Assert.Equal("", f.lblTbl4.Text)
 
-            Ui.Click(f.btnSaveSeatingPlan)
-            Assert.True(Ui.Said("Data saved successfully"))
-            Assert.Equal("1", Guest("Carol")("TblNo"))
-            Assert.Equal("Top Table", Guest("Eve")("TblNo"))
-            Assert.True(f.pnlGuests.Visible)
-        Finally
-            Done(f)
-        End Try
+        Ui.Click(f.btnSaveSeatingPlan)
+        Assert.True(Ui.Said("Data saved successfully"))
+        Assert.Equal("1", Guest("Carol")("TblNo"))
+        Assert.Equal("Top Table", Guest("Eve")("TblNo"))
+        Assert.True(f.pnlGuests.Visible)
     End Sub
 
     <Fact>
@@ -333,53 +285,49 @@ Public Class GuestsTests
                                AddGuest("Carol", "Attending=Y", "AttBrek=Y", "TblNo=2")
                                AddGuest("Dan", "Attending=Y", "AttBrek=Y", "TblNo=1")
                            End Sub)
-        Try
-            Ui.Click(f.btnSeatingPlan)
-            Ui.Click(f.btnSeatReports)
-            Assert.True(f.pnlSeatingPlanReports.Visible)
-            Assert.False(f.cboTable.Enabled)
-            Ui.Click(f.btnPrintSeatPlan)
-            Assert.Equal("seat.rpt", gsReportFile)
-            f.radTable.Checked = True
-            Assert.True(f.cboTable.Enabled)
-            f.cboTable.SelectedIndex = 1
-            Ui.Click(f.btnPrintSeatPlan)
-            Assert.Equal("table.rpt", gsReportFile)
-            Assert.Equal("{Guests.TblNo} = ""2""", gsFormula)
-            Ui.Click(f.btnBack9)
+        Ui.Click(f.btnSeatingPlan)
+        Ui.Click(f.btnSeatReports)
+        Assert.True(f.pnlSeatingPlanReports.Visible)
+        Assert.False(f.cboTable.Enabled)
+        Ui.Click(f.btnPrintSeatPlan)
+        Assert.Equal("seat.rpt", gsReportFile)
+        f.radTable.Checked = True
+        Assert.True(f.cboTable.Enabled)
+        f.cboTable.SelectedIndex = 1
+        Ui.Click(f.btnPrintSeatPlan)
+        Assert.Equal("table.rpt", gsReportFile)
+        Assert.Equal("{Guests.TblNo} = ""2""", gsFormula)
+        Ui.Click(f.btnBack9)
 
-            Ui.Click(f.btnSeatNotes)
-            Assert.True(f.pnlSeatingPlanNotes.Visible)
-            f.txtSeatPlanNotes.Text = "Keep the aunts apart"
-            Ui.Click(f.btnSaveSeatNotes)
-            Assert.Equal("Keep the aunts apart", TestDb.Query(gsDBFile, "SELECT Notes FROM SeatNotes").Rows(0)(0))
-            Assert.True(f.pnlSeatingPlan.Visible)
-            Ui.Click(f.btnSeatNotes)
-            Assert.Equal("Keep the aunts apart", f.txtSeatPlanNotes.Text)
-            Ui.Click(f.btnPrintSeatNotes)
-            Assert.Equal("seatnotes.rpt", gsReportFile)
-            Assert.Equal("", gsFormula)
-            Assert.Equal(3, Application.OpenForms.OfType(Of frmPreview)().Count())
-        Finally
-            Done(f)
-        End Try
+        Ui.Click(f.btnSeatNotes)
+        Assert.True(f.pnlSeatingPlanNotes.Visible)
+        f.txtSeatPlanNotes.Text = "Keep the aunts apart"
+        Ui.Click(f.btnSaveSeatNotes)
+        Assert.Equal("Keep the aunts apart", TestDb.Query(gsDBFile, "SELECT Notes FROM SeatNotes").Rows(0)(0))
+        Assert.True(f.pnlSeatingPlan.Visible)
+        Ui.Click(f.btnSeatNotes)
+        Assert.Equal("Keep the aunts apart", f.txtSeatPlanNotes.Text)
+        Ui.Click(f.btnPrintSeatNotes)
+        Assert.Equal("seatnotes.rpt", gsReportFile)
+        Assert.Equal("", gsFormula)
+        Assert.Equal(3, Application.OpenForms.OfType(Of frmPreview)().Count())
     End Sub
 
     <Fact>
-    Public Sub BackAndHelp()
-        gsHelpFile = "help.chm"
+    Public Sub BackHelpAndMainMenu()
         Dim f = OpenGuests(Sub() AddGuest("Carol"))
-        Try
-            Ui.Click(f.btnAdd)
-            Ui.Click(f.btnBack2)
-            Assert.True(f.pnlGuests.Visible)
-            Assert.False(f.pnlGuestMnt.Visible)
-            Dim before = OpenerLines()
-            Raise(f.picBoxHELP, "OnClick", EventArgs.Empty)
-            Assert.EndsWith(" help.chm::/topic files\guests.htm", Opened(before))
-        Finally
-            Done(f)
-        End Try
+        Ui.Click(f.btnAdd)
+        Ui.Click(f.btnBack2)
+        Assert.True(f.pnlGuests.Visible)
+        Assert.False(f.pnlGuestMnt.Visible)
+        Dim before = OpenerLines()
+        Session.Click(f.picBoxHELP)
+        Assert.EndsWith(gsHelpFile & "::/topic files\guests.htm", Opened(before))
+
+        Ui.Click(f.btnMainMenu)
+        Assert.True(f.IsDisposed)
+        Assert.True(Session.Menu.pnlMain.Visible)
+        Assert.True(Session.Menu.Visible)
     End Sub
 
 End Class
