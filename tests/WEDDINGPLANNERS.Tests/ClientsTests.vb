@@ -303,7 +303,7 @@ Public Class ClientsTests
         Dim f = Open()
         Ui.Click(f.btnExp)
         Assert.True(f.pnlExport.Visible)
-        Session.Pick(file)
+        ToDo.ChooseFile(f.SaveFileDialog1, file)
         Ui.Click(f.btnExport)
         Dim lines = IO.File.ReadAllLines(file)
         Assert.StartsWith("Name, Bride, Groom, Address", lines(0))

@@ -25,6 +25,7 @@ Public Class DatabaseTests
     <InlineData("Client")>
     <InlineData("Company")>
     Public Sub DontShowAgainTurnsOffTheReminderInTheDatabaseOfTheReportType(reportType As String)
+        ToDo.CloseForms() 'a screen left by an earlier test, once activated, would set gsReportType itself
         Ui.Reset()
         TestDb.Fresh()
         TestDb.NewClient("Anna", "Ben")

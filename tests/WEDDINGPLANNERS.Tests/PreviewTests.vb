@@ -5,6 +5,7 @@ Public Class PreviewTests
 
     <Fact>
     Public Sub CompanyChecklistPrintPreviewsTheChosenChecklistFromTheControlDatabase()
+        ToDo.CloseForms() 'a preview left open by an earlier test would be found too
         Ui.Reset()
         TestDb.Fresh()
         TestDb.NewClient("Anna", "Ben")
