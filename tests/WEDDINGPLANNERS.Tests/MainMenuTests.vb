@@ -3,6 +3,11 @@ Imports WEDDINGPLANNERS
 
 ''' <summary>The main menu's jobs, from the program's start on fresh databases.</summary>
 Public Class MainMenuTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Session.CloseAll()
+    End Sub
 
     Private Const Refused As String = "The entered Activation Key is incorrect"
 

@@ -40,14 +40,11 @@ Public Module Session
             AddHandler mTimer.Tick, AddressOf AnswerDialogs
             mTimer.Start()
         End If
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            f.Hide()
-            f.Dispose() 'a disposed default instance is made anew on its next use
-        Next
+        CloseAll()
         IO.File.Delete(IO.Path.Combine(Environment.CurrentDirectory, "opener.log"))
         If fresh Then TestDb.Fresh()
         'the globals as a new process has them, so that the start sets them itself
-        gsAppPath = Nothing : gsCtrlDBFile = Nothing : gsBaseDBFile = Nothing : gsDBFile = Nothing
+        gsAppPath = Nothing : gsCtrlDBFile = Nothing : gsBaseDBFile = Nothing : gsDBFile = Nothing : gsReportPath = Nothing : gsHelpFile = Nothing
         gsYourName = Nothing : gsYourTel = Nothing : gsYourMob = Nothing : gsYourEmail = Nothing
         gsYourWeb = Nothing : gsPassword = Nothing : gbDemoMode = False : gbAddClient = False
         gsBride = Nothing : gsGroom = Nothing : gsWeddingDate = Nothing : glDaysLeft = Nothing
@@ -56,6 +53,14 @@ Public Module Session
         Ui.Pump()
         Return Menu
     End Function
+
+    ''' <summary>Close every open form (a disposed default instance is made anew on its next use).</summary>
+    Public Sub CloseAll()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Hide()
+            f.Dispose()
+        Next
+    End Sub
 
     ''' <summary>Skip activation, as a user on trial does; answers Yes to "are you sure".</summary>
     Public Function Skip() As frmMainMenu
@@ -142,7 +147,7 @@ Public Module Session
 
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not f.Visible Then Continue For
+            If Not f.Visible OrElse Not f.Modal Then Continue For 'only what the program shows modally
             If TypeOf f Is frmDingDong Then
                 Dim d = DirectCast(f, frmDingDong)
                 Reminders.Add(d.lblReminder.Text)
