@@ -25,6 +25,7 @@ Public Class DatabaseTests
     <InlineData("Client")>
     <InlineData("Company")>
     Public Sub DontShowAgainTurnsOffTheReminderInTheDatabaseOfTheReportType(reportType As String)
+        ToDo.CloseForms() 'a screen left by an earlier test, once activated, would set gsReportType itself
         Ui.Reset()
         TestDb.Fresh()
         TestDb.NewClient("Anna", "Ben")
@@ -34,6 +35,7 @@ Public Class DatabaseTests
         gsReportType = reportType
         glReminderID = TestDb.Query(gsDBFile, "SELECT ID FROM Remind").Rows(0)("ID")
 
+        Session.DontShowAgain = True 'Session's answerer, once an earlier test started it, may click OK first
         Dim popUp As New frmDingDong
         popUp.Show()
         Ui.Pump()
