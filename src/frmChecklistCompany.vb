@@ -431,7 +431,7 @@ Public Class frmChecklistCompany
         End If
 
         ' Removes the row from the grid only; the database changes when Save runs sbSaveData.
-        CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Delete() ' Mono's Rows.Remove drops only the grid row of a bound grid, not its data row
+        CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Delete() 'the bound row itself: Mono's Rows.Remove leaves it in the table
     End Sub
 
     Private Sub DataGridView1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick

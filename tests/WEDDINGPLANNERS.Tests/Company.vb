@@ -39,10 +39,7 @@ Public MustInherit Class CompanyScreenTests
     Implements IDisposable
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            f.Hide()
-            f.Dispose()
-        Next
+        Session.CloseAll()
     End Sub
 
 End Class

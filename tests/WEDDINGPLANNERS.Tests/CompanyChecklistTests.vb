@@ -72,12 +72,7 @@ Public Class CompanyChecklistTests
 
     <Fact>
     Public Sub TheClientsChecklistImportsATemplate()
-        'Session.OpenClient finds no client on the list after Skip on this branch, so the client is
-        'opened from the company menu's Back, which fills the list
-        Session.OpenCompany()
-        TestDb.NewClient("Anna", "Ben", Today.AddDays(100))
-        Ui.Click(Session.Menu.btnBack5)
-        Session.DoubleClickClient(0)
+        Session.OpenClient()
         TestDb.Execute(gsCtrlDBFile, "INSERT INTO Checklist (PlanNam, PlanTask, PlanTime) VALUES ('Summer', 'Book the venue', '12 months'), ('Summer', 'Order flowers', '6 months'), ('Winter', 'Buy gloves', '1 month')")
         TestDb.Execute(gsDBFile, "INSERT INTO Checklist (PlanNam, PlanTask, PlanTime) VALUES ('Ours', 'Choose the rings', '9 months')")
         Session.Click(Session.Menu.lblChecklist)

@@ -18,8 +18,7 @@ Public Module TestDb
     Private ReadOnly Made As String = Path.Combine(Path.GetDirectoryName(New Uri(GetType(frmMainMenu).Assembly.CodeBase).LocalPath), "Data")
 
     ''' <summary>Both databases as the build made them, no client databases, and the globals the
-    ''' start sets for them (gsAppPath, gsCtrlDBFile, gsBaseDBFile); gsDBFile and gsReportPath (which
-    ''' an earlier test's program start may have set) are cleared.</summary>
+    ''' start sets for them (gsAppPath, gsCtrlDBFile, gsBaseDBFile); gsDBFile is cleared.</summary>
     Public Sub Fresh()
         For Each f In Directory.GetFiles(Folder)
             If Path.GetExtension(f).ToLowerInvariant() = ".mdb" Then File.Delete(f)
@@ -31,7 +30,6 @@ Public Module TestDb
         gsCtrlDBFile = gsAppPath & "\WPControl.Mdb"
         gsBaseDBFile = gsAppPath & "\WPBaseData.mdb"
         gsDBFile = Nothing
-        gsReportPath = Nothing
     End Sub
 
     ''' <summary>
