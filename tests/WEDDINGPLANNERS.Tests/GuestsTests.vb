@@ -183,33 +183,18 @@ Public Class GuestsTests
                                AddGuest("Carol", "GstAdd=1 High St, Leeds")
                                AddGuest("Dan")
                            End Sub)
-        Dim file = Path.Combine(Path.GetTempPath(), "guests-" & Guid.NewGuid().ToString("N") & ".csv")
+        Dim file = Path.Combine(TestDb.Folder, "guests-" & Guid.NewGuid().ToString("N") & ".csv")
         Try
             Ui.Click(f.btnExp)
             Assert.True(f.pnlExport.Visible)
             f.radExpNam.Checked = True
-            PickFile(f.SaveFileDialog1, file)
+            ToDo.ChooseFile(f.SaveFileDialog1, file)
             Ui.Click(f.btnExport)
             Assert.True(Ui.Said("created successfully"))
             Assert.Equal({"Title, Name, Address", ",Carol,""1 High St, Leeds""", ",Dan,"""""}, System.IO.File.ReadAllLines(file))
         Finally
             System.IO.File.Delete(file)
         End Try
-    End Sub
-
-    ''' <summary>Answers the next file dialog with this file, as a user picking it would. Mono's dialog
-    ''' takes a plain close as Cancel, so that is turned off first.</summary>
-    Private Shared Sub PickFile(dialog As FileDialog, file As String)
-        Dim t As New Timer With {.Interval = 20}
-        AddHandler t.Tick, Sub()
-                               Dim form = CType(GetType(CommonDialog).GetField("form", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Form)
-                               If form Is Nothing OrElse Not form.Visible Then Exit Sub
-                               t.Stop()
-                               dialog.FileName = file
-                               GetType(FileDialog).GetField("disable_form_closed_event", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(dialog, True)
-                               form.DialogResult = DialogResult.OK
-                           End Sub
-        t.Start()
     End Sub
 
     <Fact>
