@@ -453,11 +453,11 @@ Public Class frmChecklist
             ' checklist is added. The grid's blank new-entry row holds Nothing, which VB compares
             ' equal to "", so the time and task check below skips it too.
             If Convert.IsDBNull(DataGridView1.Rows(Convert.ToInt32(iDate)).Cells(1).Value) = False Then
-                xPlanTime = DataGridView1.Rows(Convert.ToInt32(iDate)).Cells(2).Value
+                xPlanTime = Convert.ToString(DataGridView1.Rows(Convert.ToInt32(iDate)).Cells(2).Value)
                 'This puts the value of the planned time from the grid into the variable.
                 xPlanTask = DataGridView1.Rows(Convert.ToInt32(iDate)).Cells(1).Value
                 'This puts the value of the planned task from the grid into the variable.
-                xPlanDat = DataGridView1.Rows(Convert.ToInt32(iDate)).Cells(3).Value
+                xPlanDat = Convert.ToString(DataGridView1.Rows(Convert.ToInt32(iDate)).Cells(3).Value)
                 'This puts the value of the planned date from the grid into the variable. 
 
                 If xPlanDat = "" Then
@@ -466,7 +466,7 @@ Public Class frmChecklist
                     xPlanDat = "01/01/1980"
                 End If
 
-                xPlanCom = DataGridView1.Rows(Convert.ToInt32(iDate)).Cells(4).Value
+                xPlanCom = Convert.ToString(DataGridView1.Rows(Convert.ToInt32(iDate)).Cells(4).Value)
                 'This puts the value of the complete field from the grid into the variable.
                 If Not xPlanTime = "" And Not xPlanTask = "" Then
                     'This line uses the above variable in ANOTHER piece of SQL.

@@ -40,7 +40,7 @@ Partial Class frmChecklistCompany
         Me.btnBack = New System.Windows.Forms.Button()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.cboPlan = New System.Windows.Forms.ComboBox()
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.DataGridView1 = New MonoSafeDataGridView()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.btnDeleteLine = New System.Windows.Forms.Button()
         Me.btnUpdate = New System.Windows.Forms.Button()

@@ -327,13 +327,13 @@ Partial Public Class frmClients
             ' The uncommitted new-entry row is excluded because DataGridView throws when asked to
             ' remove it.
             If grdInv.CurrentRow IsNot Nothing AndAlso Not grdInv.CurrentRow.IsNewRow Then
-                grdInv.Rows.Remove(grdInv.CurrentRow)
+                CType(grdInv.CurrentRow.DataBoundItem, DataRowView).Delete() 'the bound row itself: Mono's Rows.Remove leaves it in the table
             End If
         End If
 
         If msInvExp = "Exp" Then
             If grdExp.CurrentRow IsNot Nothing AndAlso Not grdExp.CurrentRow.IsNewRow Then
-                grdExp.Rows.Remove(grdExp.CurrentRow)
+                CType(grdExp.CurrentRow.DataBoundItem, DataRowView).Delete() 'the bound row itself: Mono's Rows.Remove leaves it in the table
             End If
         End If
     End Sub
@@ -538,7 +538,7 @@ Partial Public Class frmClients
 
     Private Sub btnDeleteLineTimesheet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteLineTimesheet.Click
         If grdTimesheet.CurrentRow IsNot Nothing AndAlso Not grdTimesheet.CurrentRow.IsNewRow Then
-            grdTimesheet.Rows.Remove(grdTimesheet.CurrentRow)
+            CType(grdTimesheet.CurrentRow.DataBoundItem, DataRowView).Delete() 'the bound row itself: Mono's Rows.Remove leaves it in the table
         End If
     End Sub
     Private Sub btnMainMenu7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu7.Click

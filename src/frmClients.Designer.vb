@@ -172,9 +172,9 @@ Partial Class frmClients
         Me.Label42 = New System.Windows.Forms.Label
         Me.lblCliNam = New System.Windows.Forms.Label
         Me.lblInvoices = New System.Windows.Forms.Label
-        Me.grdInv = New System.Windows.Forms.DataGridView
+        Me.grdInv = New MonoSafeDataGridView
         Me.Label41 = New System.Windows.Forms.Label
-        Me.grdExp = New System.Windows.Forms.DataGridView
+        Me.grdExp = New MonoSafeDataGridView
         Me.lblTotInv = New System.Windows.Forms.Label
         Me.lblTotExp = New System.Windows.Forms.Label
         Me.lblProLos = New System.Windows.Forms.Label
@@ -190,7 +190,7 @@ Partial Class frmClients
         Me.btnMainMenu4 = New System.Windows.Forms.Button
         Me.Label30 = New System.Windows.Forms.Label
         Me.lblSupNam = New System.Windows.Forms.Label
-        Me.grdTimesheet = New System.Windows.Forms.DataGridView
+        Me.grdTimesheet = New MonoSafeDataGridView
         Me.Label29 = New System.Windows.Forms.Label
         Me.btnDeleteLineTimesheet = New System.Windows.Forms.Button
         Me.btnPrintTimesheet = New System.Windows.Forms.Button

@@ -42,7 +42,7 @@ Partial Class frmDayPlanner
         Me.Label3 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
         Me.cboPlan = New System.Windows.Forms.ComboBox
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView
+        Me.DataGridView1 = New MonoSafeDataGridView
         Me.Label1 = New System.Windows.Forms.Label
         Me.btnUpdate = New System.Windows.Forms.Button
         Me.btnSaver = New System.Windows.Forms.Button

@@ -38,7 +38,7 @@ Public Class ChecklistTests
     End Sub
 
     <Fact>
-    Public Sub LinesAreEditedDeletedMarkedCompleteAndSaved()
+    Public Sub LinesAreAddedEditedDeletedMarkedCompleteAndSaved()
         Dim checklist = ClientScreens.Open(Of frmChecklist)(AddressOf OurList)
         checklist.cboPlan.SelectedIndex = 0
         ClientScreens.ClickAt(checklist.btnUpdate)
@@ -47,14 +47,13 @@ Public Class ChecklistTests
         ClientScreens.Type(grid, row("Book the venue"), 1, "Book the church")
         grid.CurrentCell = grid.Rows(row("Collect the dress")).Cells(1)
         ClientScreens.ClickAt(checklist.btnDeleteLine)
-        'Double-click on Complete with the line's first cell current: on Mono a current cell in the
-        'last columns scrolls the grid, and its paint fails once Save clears the columns.
-        grid.CurrentCell = grid.Rows(row("Order the cake")).Cells(1)
-        ClientScreens.Raise(grid, "OnCellDoubleClick", New DataGridViewCellEventArgs(4, row("Order the cake")))
+        ClientScreens.DoubleClickCell(grid, row("Order the cake"), 4)
+        ClientScreens.Type(grid, grid.NewRowIndex, 1, "Buy the rings")
+        ClientScreens.Type(grid, grid.CurrentCell.RowIndex, 2, "2 months")
         ClientScreens.ClickAt(checklist.btnSaver)
 
         Assert.True(Ui.Said("Data saved successfully"))
-        Assert.Equal({"Our list|Book the church|12 months|N", "Our list|Order the cake|3 months|Y"}, Lines())
+        Assert.Equal({"Our list|Book the church|12 months|N", "Our list|Buy the rings|2 months|", "Our list|Order the cake|3 months|Y"}, Lines())
     End Sub
 
     <Fact>

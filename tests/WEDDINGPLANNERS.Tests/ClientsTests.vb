@@ -197,7 +197,7 @@ Public Class ClientsTests
     End Sub
 
     <Fact>
-    Public Sub InvoicesAndExpensesChangeSaveTotalAndPrint()
+    Public Sub InvoicesAndExpensesAddChangeDeleteSaveTotalAndPrint()
         Session.OpenCompany()
         AddRow("Anna", "Ben", "Live", "Y")
         For Each line In {"01/03/2031', 500, 'Deposit", "01/05/2031', 250, '"}
@@ -215,14 +215,19 @@ Public Class ClientsTests
         Ui.Click(f.btnUpdate)
         ClientScreens.Type(f.grdExp, 0, 2, "150")
         ClientScreens.Type(f.grdInv, 1, 3, "Balance")
+        ClientScreens.Type(f.grdInv, f.grdInv.NewRowIndex, 1, "01/06/2031")
+        ClientScreens.Type(f.grdInv, f.grdInv.CurrentCell.RowIndex, 2, "100")
+        ClientScreens.Type(f.grdExp, f.grdExp.NewRowIndex, 1, "03/03/2031")
+        ClientScreens.Type(f.grdExp, f.grdExp.CurrentCell.RowIndex, 2, "30")
+        f.grdInv.CurrentCell = f.grdInv.Rows(0).Cells(1)
+        ClientScreens.Raise(f.grdInv, "OnGotFocus", EventArgs.Empty)
+        Ui.Click(f.btnDeleteLine)
         Ui.Click(f.btnSaveInvExp)
         Dim invoices = TestDb.Query(gsCtrlDBFile, "SELECT * FROM Invoices WHERE DBID = 1 ORDER BY InvExpDat").Rows
-        Assert.Equal(2, invoices.Count)
-        Assert.Equal("Balance", invoices(1)("InvExpNot"))
-        Dim expenses = TestDb.Query(gsCtrlDBFile, "SELECT * FROM Expenses WHERE DBID = 1").Rows
-        Assert.Equal(1, expenses.Count)
-        Assert.Equal(150D, CDec(expenses(0)("InvExpVal")))
-        Assert.Equal("Profit/Loss: 600.00", f.lblProLos.Text)
+        Assert.Equal({"01/05/2031|250|Balance", "01/06/2031|100|"}, invoices.Cast(Of DataRow)().Select(Function(r) r("InvExpDat") & "|" & r("InvExpVal") & "|" & r("InvExpNot")))
+        Dim expenses = TestDb.Query(gsCtrlDBFile, "SELECT * FROM Expenses WHERE DBID = 1 ORDER BY InvExpDat").Rows
+        Assert.Equal({150D, 30D}, expenses.Cast(Of DataRow)().Select(Function(r) CDec(r("InvExpVal"))))
+        Assert.Equal("Profit/Loss: 170.00", f.lblProLos.Text)
 
         Ui.Click(f.btnPrtInv)
         Assert.Contains("cliinv.rpt", Previewed())
@@ -240,7 +245,7 @@ Public Class ClientsTests
     End Sub
 
     <Fact>
-    Public Sub TimesheetLinesSaveAndPrint()
+    Public Sub TimesheetLinesAreAddedSavedAndPrinted()
         Session.OpenCompany()
         AddRow("Anna", "Ben", "Live", "Y")
         TestDb.Execute(gsCtrlDBFile, "INSERT INTO Timesheet (DBID, TimDat, NosHours, TimNot, TimNam) VALUES (1, '03/03/2031', 2, 'Venue visit', 'Jo')")
@@ -250,11 +255,12 @@ Public Class ClientsTests
         Assert.False(f.grdTimesheet.Enabled)
         Ui.Click(f.btnUpdateTimesheet)
         ClientScreens.Type(f.grdTimesheet, 0, 2, "2.5")
+        ClientScreens.Type(f.grdTimesheet, f.grdTimesheet.NewRowIndex, 1, "04/03/2031")
+        ClientScreens.Type(f.grdTimesheet, f.grdTimesheet.CurrentCell.RowIndex, 2, "1")
+        ClientScreens.Type(f.grdTimesheet, f.grdTimesheet.CurrentCell.RowIndex, 3, "Tasting")
         Ui.Click(f.btnSaveTimesheet)
-        Dim rows = TestDb.Query(gsCtrlDBFile, "SELECT * FROM Timesheet WHERE DBID = 1").Rows
-        Assert.Equal(1, rows.Count)
-        Assert.Equal(2.5, CDbl(rows(0)("NosHours")))
-        Assert.Equal("Venue visit", rows(0)("TimNot"))
+        Dim rows = TestDb.Query(gsCtrlDBFile, "SELECT * FROM Timesheet WHERE DBID = 1 ORDER BY TimDat").Rows
+        Assert.Equal({"03/03/2031|2.5|Venue visit|Jo", "04/03/2031|1|Tasting|"}, rows.Cast(Of DataRow)().Select(Function(r) CDate(r("TimDat")).ToString("dd/MM/yyyy") & "|" & r("NosHours") & "|" & r("TimNot") & "|" & r("TimNam")))
         Ui.Click(f.btnPrintTimesheet)
         Dim shown = Previewed()
         Assert.Contains("clitime.rpt", shown)

@@ -13,20 +13,14 @@ Public Class CompanyChecklistTests
             Select(Function(r) String.Join("|", r.ItemArray)).ToArray()
     End Function
 
-    ''' <summary>
-    ''' Enter a line's task and time into a row of the grid by giving the cells their values. The
-    ''' current cell is not moved into the time column and the grid's new row is not used: under
-    ''' Mono the first scrolls the grid (its hidden first column is miscounted) so that the paint
-    ''' after Save's Columns.Clear throws and the program closes, and a line begun in the new row
-    ''' of this bound grid came out mixed with the line before it. See the report of issue 13.
-    ''' </summary>
+    ''' <summary>Type a line's task and time into a row of the grid.</summary>
     Private Shared Sub Line(g As DataGridView, row As Integer, task As String, time As String)
-        g.Rows(row).Cells(1).Value = task
-        g.Rows(row).Cells(2).Value = time
+        ClientScreens.Type(g, row, 1, task)
+        ClientScreens.Type(g, row, 2, time)
     End Sub
 
     <Fact>
-    Public Sub ATemplateIsAddedWithItsFirstLine()
+    Public Sub ATemplateIsAddedWithItsLines()
         Dim f = Open()
         Ui.Click(f.btnAdd)
         Assert.True(f.pnlPlanMnt.Visible)
@@ -39,10 +33,11 @@ Public Class CompanyChecklistTests
         Company.Choose(f.cboPlan, "Summer")
         Ui.Click(f.btnUpdate)
         Line(f.DataGridView1, 0, "Book the venue", "12 months")
+        Line(f.DataGridView1, 1, "Order flowers", "6 months")
         Ui.Messages.Clear()
         Ui.Click(f.btnSaver)
         Assert.True(Ui.Said("Data saved successfully"))
-        Assert.Equal({"Summer|Book the venue|12 months"}, Lines(gsCtrlDBFile))
+        Assert.Equal({"Summer|Book the venue|12 months", "Summer|Order flowers|6 months"}, Lines(gsCtrlDBFile))
     End Sub
 
     <Fact>

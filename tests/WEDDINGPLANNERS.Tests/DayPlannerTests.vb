@@ -22,13 +22,13 @@ Public Class DayPlannerTests
 
         ClientScreens.ClickAt(planner.btnUpdate)
         ClientScreens.Type(planner.DataGridView1, 0, 1, "10:00")
-        'Not typed into the Task cell: on Mono a current cell in the last column scrolls the grid,
-        'and its paint fails once Save clears the columns (see the report of issue 12).
-        planner.DataGridView1.Rows(0).Cells(2).Value = "Hair and makeup"
+        ClientScreens.Type(planner.DataGridView1, 0, 2, "Hair and makeup")
+        ClientScreens.Type(planner.DataGridView1, 1, 1, "14:00")
+        ClientScreens.Type(planner.DataGridView1, 1, 2, "Ceremony")
         ClientScreens.ClickAt(planner.btnSaver)
 
         Assert.True(Ui.Said("Data saved successfully"))
-        Assert.Equal({"Wedding day|10:00|Hair and makeup"}, Lines())
+        Assert.Equal({"Wedding day|10:00|Hair and makeup", "Wedding day|14:00|Ceremony"}, Lines())
     End Sub
 
     <Fact>
