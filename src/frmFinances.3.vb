@@ -107,7 +107,7 @@ Partial Public Class frmFinances
         pnlFinancialNotes.Visible = False
     End Sub
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click, Button2.Click
         ' The main menu takes this form's position and size so it appears in the same place, then
         ' this form is disposed.
         frmMainMenu.Show()

@@ -117,6 +117,9 @@ Public Class FinancesTests
         Ui.Click(f.btnPrintNotes)
         Assert.Equal({"VAT return due in August"}, TestDb.Query(gsCtrlDBFile, "SELECT FinNot FROM FinNotes").Rows.Cast(Of DataRow)().Select(Function(r) r(0)))
         Assert.EndsWith("finnotes.rpt" & vbNewLine & "Selection formula: {FinNotes.FinNot} <> ''" & vbNewLine & "Database: " & gsCtrlDBFile, Assert.Single(ToDo.Previews()))
+        Ui.Click(f.Button2)
+        Assert.True(f.IsDisposed)
+        Assert.True(Session.Menu.Visible)
     End Sub
 
     <Fact>
