@@ -45,7 +45,7 @@ Partial Class frmCountdownCalendar
         Me.datFromDat = New System.Windows.Forms.DateTimePicker()
         Me.optSelMon = New System.Windows.Forms.RadioButton()
         Me.optAllTim = New System.Windows.Forms.RadioButton()
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.DataGridView1 = New MonoSafeDataGridView()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.btnUpdate = New System.Windows.Forms.Button()

@@ -176,8 +176,8 @@ Public Class frmCountdownCalendar
 
         For Each dr As DataGridViewRow In DataGridView1.Rows
             Dim strAutoYN As Object = Convert.ToString(DataGridView1.Rows(i).Cells(2).Value)
-            Dim strSiteID As String = CType(DataGridView1.Rows(i).Cells(1).Value, String)
-            Dim varItems As Object = DataGridView1.Rows(i).Cells(4).Value
+            Dim strSiteID As String = Convert.ToString(DataGridView1.Rows(i).Cells(1).Value)
+            Dim varItems As Object = Convert.ToString(DataGridView1.Rows(i).Cells(4).Value)
             Dim lCCID As Long
 
             ' A blank date or task skips the row in both loops. This also skips the grid's empty
@@ -229,8 +229,8 @@ Public Class frmCountdownCalendar
 
             Dim strAutoYN As Object = Convert.ToString(DataGridView1.Rows(i).Cells(2).Value)
             Dim strAutoSource As String = Convert.ToString(DataGridView1.Rows(i).Cells(3).Value)
-            Dim strSiteID As String = CType(DataGridView1.Rows(i).Cells(1).Value, String)
-            Dim varItems As Object = DataGridView1.Rows(i).Cells(4).Value
+            Dim strSiteID As String = Convert.ToString(DataGridView1.Rows(i).Cells(1).Value)
+            Dim varItems As Object = Convert.ToString(DataGridView1.Rows(i).Cells(4).Value)
 
 
             Dim strCCComFlg As String

@@ -46,6 +46,49 @@ Public Class CountdownCalendarTests
     End Sub
 
     <Fact>
+    Public Sub AddedEditedAndDeletedLinesAreSavedAsTheGridShowsThem()
+        Session.OpenClient(ClientScreens.Wedding)
+        TwoEntries()
+        Session.Click(Session.Menu.lblCount)
+        Dim calendar = WEDDINGPLANNERS.My.MyProject.Forms.frmCountdownCalendar
+        Dim grid = calendar.DataGridView1
+        ClientScreens.ClickAt(calendar.btnUpdate)
+        ClientScreens.Type(grid, grid.NewRowIndex, 1, "20/02/2029")
+        ClientScreens.Type(grid, grid.NewRowIndex - 1, 4, "Cake tasting")
+        ClientScreens.Type(grid, grid.NewRowIndex, 1, "01/03/2029")
+        ClientScreens.Type(grid, grid.NewRowIndex - 1, 4, "Dress fitting")
+        ClientScreens.Type(grid, 2, 1, "23/06/2029")
+        grid.CurrentCell = grid.Rows(1).Cells(4)
+        ClientScreens.ClickAt(calendar.btnDeleteLine)
+        ClientScreens.ClickAt(calendar.btnSaver)
+
+        Assert.True(Ui.Said("Data saved successfully"))
+        Dim rows = TestDb.Query(gsDBFile, "SELECT CCDate, CCText, CCAutoUser FROM CountdownCalendar WHERE CCInclude = 'Y' ORDER BY CCDate").Rows
+        Assert.Equal({"05/12/2028|Send the invitations|", "20/02/2029|Cake tasting|", "01/03/2029|Dress fitting|", "23/06/2029|Wedding Date|AUTO"},
+                     rows.Cast(Of DataRow)().Select(Function(r) Strings.Left(CStr(r(0)), 10) & "|" & r(1) & "|" & r(2)).ToArray())
+        Ui.Click(calendar.btnMainMenu)
+        Session.Click(Session.Menu.lblCount)
+        calendar = WEDDINGPLANNERS.My.MyProject.Forms.frmCountdownCalendar
+        Assert.Equal({"Send the invitations", "Cake tasting", "Dress fitting", "Wedding Date"}, Tasks(calendar))
+        Ui.Click(calendar.btnPrintMonth)
+        Assert.Contains("calmonth.rpt", ToDo.Previews().Single())
+    End Sub
+
+    <Fact>
+    Public Sub ALineWithoutADateOrWithoutATaskIsLeftOutAndTheOthersKept()
+        Dim calendar = ClientScreens.Open(Of frmCountdownCalendar)(AddressOf TwoEntries)
+        Dim grid = calendar.DataGridView1
+        ClientScreens.ClickAt(calendar.btnUpdate)
+        ClientScreens.Type(grid, grid.NewRowIndex, 4, "Cake tasting")
+        ClientScreens.Type(grid, grid.NewRowIndex, 1, "01/03/2029")
+        ClientScreens.ClickAt(calendar.btnSaver)
+
+        Assert.True(Ui.Said("Data saved successfully"))
+        Assert.Equal({"Send the invitations", "Book the band", "Wedding Date"}, Tasks(calendar))
+        Assert.Equal(3, TestDb.Query(gsDBFile, "SELECT * FROM CountdownCalendar WHERE CCInclude = 'Y'").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub PrintGivesTheShownDatesOrAllTime()
         Dim calendar = ClientScreens.Open(Of frmCountdownCalendar)(AddressOf TwoEntries)
         Ui.Click(calendar.btnPrintMonth)
