@@ -128,7 +128,7 @@ Public Class frmCosts
                 If TypeOf grdCosts.Columns(sCol) Is DataGridViewCheckBoxColumn Then
                     row.Cells(sCol).Value = (dr(sCol) <> "")
                 Else
-                    row.Cells(sCol).Value = dr(sCol)
+                    row.Cells(sCol).Value = Convert.ToString(dr(sCol)) 'as text: Mono's grid parses what is typed into the type of the value shown, so a Decimal cell dropped "abc" before Save saw it
                 End If
             Next
         Next

@@ -98,6 +98,36 @@ Public Class CostsTests
     End Sub
 
     <Fact>
+    Public Sub AnAmountAndATickTypedLastInTheRightHandColumnsAreSavedOrANonNumberRefused()
+        Dim cake = CakeCosts(OpenClient("INSERT INTO Costs (CatID, TotCos) VALUES (14, 300)"))
+        Dim costs = Forms.frmCosts
+        Dim grid = costs.grdCosts
+        ClientScreens.Type(grid, 0, grid.Columns("AddPay2").Index, "75")
+        grid.CurrentCell = grid.Rows(0).Cells("AddPay2Paid")
+        For Each m In {"OnKeyDown", "OnKeyUp"} 'the space bar ticks the box
+            ClientScreens.Raise(grid, m, New KeyEventArgs(Keys.Space))
+        Next
+        Ui.Click(costs.btnSave)
+        Assert.True(Ui.Said("Data saved successfully"))
+        Dim saved = TestDb.Query(gsDBFile, "SELECT TotCos, AddPay2, AddPay2Paid FROM Costs").Rows
+        Assert.Equal({"300|75|Y"}, saved.Cast(Of DataRow)().Select(Function(r) CDec(r(0)) & "|" & CDec(r(1)) & "|" & r(2)).ToArray())
+        Ui.Pump()
+        Assert.Equal(1, grid.Rows.Count - 1)
+        Assert.Equal("75", grid.Rows(0).Cells("AddPay2").Value)
+
+        ClientScreens.Type(grid, 0, grid.Columns("AddPay3").Index, "12")
+        grid.CurrentCell = grid.Rows(0).Cells("AddPay2")
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = "abc"
+        grid.NotifyCurrentCellDirty(True)
+        Ui.Click(costs.btnSave)
+        Assert.True(Ui.Said("Please enter the costs without the currency symbol"))
+        Assert.Equal(0D, CDec(TestDb.Query(gsDBFile, "SELECT AddPay3 FROM Costs").Rows(0)(0)))
+        Ui.Click(costs.btnBack)
+        Assert.True(cake.Visible)
+    End Sub
+
+    <Fact>
     Public Sub CostsFromTheMainMenuLetsTheUserChooseTheCategoryThenChangeAndDeleteItsRows()
         Dim menu = OpenClient("INSERT INTO Costs (CatID, TotCos) VALUES (14, 300)",
                               "INSERT INTO Costs (CatID, TotCos) VALUES (14, 450)",
