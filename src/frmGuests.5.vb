@@ -601,24 +601,25 @@ Partial Public Class frmGuests
     ''' This enforces the table-number rules. An empty value is left alone. A number above glTables
     ''' is blanked. Any text other than exactly "Top Table" is blanked. For example, with glTables =
     ''' 12, an entry of 13 becomes "". glTables has to be loaded first, which the Seating plan and
-    ''' table setup handlers do.
+    ''' table setup handlers do. It runs as a row's column 5 is formatted and checks that row's table
+    ''' number (column 6): TotalColumn formats column 6, and would call back into itself from there.
     ''' </summary>
     Private Sub grdSeatingPlan_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles grdSeatingPlan.CellFormatting
         If e.ColumnIndex = 5 Then
 
             'Check to see if the table number entered is within the range set in the Tables class
-            If DataGridView1.Rows(e.RowIndex).Cells(5).Value = "" Then Exit Sub
+            If Convert.ToString(grdSeatingPlan.Rows(e.RowIndex).Cells(6).Value) = "" Then Exit Sub
             'Check to see whether data is numeric (i.e. a table num) or text
             'If it's text (e.g. "Top table") do nothing
-            If IsNumeric(DataGridView1.Rows(e.RowIndex).Cells(5).Value) Then
+            If IsNumeric(grdSeatingPlan.Rows(e.RowIndex).Cells(6).Value) Then
                 ' Only the upper bound is compared here, against the saved table count.
-                If DataGridView1.Rows(e.RowIndex).Cells(5).Value > glTables Then
-                    DataGridView1.Rows(e.RowIndex).Cells(5).Value = ""
+                If grdSeatingPlan.Rows(e.RowIndex).Cells(6).Value > glTables Then
+                    grdSeatingPlan.Rows(e.RowIndex).Cells(6).Value = ""
                     Exit Sub
                 End If
             Else
-                If DataGridView1.Rows(e.RowIndex).Cells(5).Value <> "Top Table" Then
-                    DataGridView1.Rows(e.RowIndex).Cells(5).Value = ""
+                If grdSeatingPlan.Rows(e.RowIndex).Cells(6).Value <> "Top Table" Then
+                    grdSeatingPlan.Rows(e.RowIndex).Cells(6).Value = ""
                 End If
                 If grdSeatingPlan.Rows.Count > 0 Then
                     TotalColumn()

@@ -280,8 +280,8 @@ Partial Public Class frmGuests
 
     ''' <summary>
     ''' Clears a table entry that is neither a number up to glTables nor exactly "Top Table". This
-    ''' check is case-sensitive, unlike the count in TotalColumn. The cell read is column 5 of
-    ''' DataGridView1 at the edited row index.
+    ''' check is case-sensitive, unlike the count in TotalColumn. The cell read is the table number,
+    ''' column 6 of grdSeatingPlan, at the edited row index.
     ''' </summary>
     Private Sub grdSeatingPlan_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdSeatingPlan.CellValueChanged
 
@@ -289,15 +289,15 @@ Partial Public Class frmGuests
         If e.RowIndex = -1 Then
             Exit Sub
         End If
-        If IsNumeric(DataGridView1.Rows(e.RowIndex).Cells(5).Value) Then
+        If IsNumeric(grdSeatingPlan.Rows(e.RowIndex).Cells(6).Value) Then
             ' A number above glTables is cleared and the handler ends without recounting.
-            If DataGridView1.Rows(e.RowIndex).Cells(5).Value > glTables Then
-                DataGridView1.Rows(e.RowIndex).Cells(5).Value = ""
+            If grdSeatingPlan.Rows(e.RowIndex).Cells(6).Value > glTables Then
+                grdSeatingPlan.Rows(e.RowIndex).Cells(6).Value = ""
                 Exit Sub
             End If
         Else
-            If DataGridView1.Rows(e.RowIndex).Cells(5).Value <> "Top Table" Then
-                DataGridView1.Rows(e.RowIndex).Cells(5).Value = ""
+            If Convert.ToString(grdSeatingPlan.Rows(e.RowIndex).Cells(6).Value) <> "Top Table" Then
+                grdSeatingPlan.Rows(e.RowIndex).Cells(6).Value = ""
             End If
             ' The totals are recounted only on this path. A valid number leaves the labels as they
             ' were.

@@ -249,7 +249,7 @@ Public Class GuestsTests
         Assert.Equal("Table no.", grid.Columns(6).HeaderText)
         grid.Rows(0).Cells(6).Value = "1"
         grid.Rows(1).Cells(6).Value = "1"
-        grid.Rows(2).Cells(6).Value = "top table"
+        grid.Rows(2).Cells(6).Value = "Top Table"
         Ui.Pump()
         Assert.Equal("Guests at table 1: 2", f.lblTbl1.Text)
         Assert.Equal(Drawing.Color.Red, f.lblTbl1.ForeColor)
@@ -261,6 +261,19 @@ Public Class GuestsTests
         Assert.Equal("1", Guest("Carol")("TblNo"))
         Assert.Equal("Top Table", Guest("Eve")("TblNo"))
         Assert.True(f.pnlGuests.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ATableNumberTooHighIsClearedAndTheRolesStay()
+        Dim f = OpenGuests(Sub()
+                               TestDb.Execute(gsDBFile, "INSERT INTO TabSetup (TabNum, MaxGuest) VALUES (3, 8)")
+                               AddGuest("Carol", "Attending=Y", "AttBrek=Y", "GstRole=Father of the bride")
+                           End Sub)
+        Ui.Click(f.btnSeatingPlan)
+        ClientScreens.Type(f.grdSeatingPlan, 0, 6, "4")
+        Assert.Equal("", CStr(f.grdSeatingPlan.Rows(0).Cells(6).Value))
+        Ui.Click(f.btnBack4)
+        Assert.Equal("Father of the bride", CStr(f.DataGridView1.Rows(0).Cells(5).Value))
     End Sub
 
     <Fact>
