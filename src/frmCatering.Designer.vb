@@ -804,7 +804,7 @@ Partial Class frmCatering
         '
         Me.Label27.AutoSize = True
         Me.Label27.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label27.Location = New System.Drawing.Point(130, 528)
+        Me.Label27.Location = New System.Drawing.Point(130, 551)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(222, 18)
         Me.Label27.TabIndex = 129
@@ -933,7 +933,7 @@ Partial Class frmCatering
         '
         Me.Label15.AutoSize = True
         Me.Label15.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label15.Location = New System.Drawing.Point(130, 551)
+        Me.Label15.Location = New System.Drawing.Point(130, 528)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(180, 18)
         Me.Label15.TabIndex = 116

@@ -120,6 +120,17 @@ Public Class ToDoScreenTests
         Assert.Equal(1, TestDb.Query(gsDBFile, "SELECT * FROM " & Items(name).Table).Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub CateringWhoWillDeliverIsSavedAsWhoDelivers()
+        Dim item = Open("frmCatering")
+        Enter(item)
+        Dim label = Record(item).Controls.OfType(Of Label)().Single(Function(l) l.Text = "Who will deliver / collect?")
+        Dim middle = label.Top + label.Height \ 2
+        Record(item).Controls.OfType(Of TextBox)().Single(Function(t) t.Top <= middle AndAlso middle < t.Bottom AndAlso t.Left > label.Left).Text = "Uncle Jim"
+        Click(item, "btnSave")
+        Assert.Equal("Uncle Jim", TestDb.Query(gsDBFile, "SELECT DelWho FROM Cater").Rows(0)(0))
+    End Sub
+
     <Theory>
     <MemberData(NameOf(Screens))>
     Public Sub SavedDatesReachTheCountdownCalendar(name As String)
