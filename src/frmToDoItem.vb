@@ -68,6 +68,8 @@ Public Class frmToDoItem
             txtNotes.Text = rowData(msTable & "Notes")
         Else
             cboSupplier.SelectedIndex = -1
+            ' From another supplier, a bound list goes to its first one at -1; set again, it shows none.
+            cboSupplier.SelectedIndex = -1
             txtNotes.Text = ""
         End If
         Call SetEditing(False)

@@ -43,6 +43,17 @@ Public Class ToDoItemTests
     End Sub
 
     <Fact>
+    Public Sub AfterDeleteNoSupplierIsShown()
+        Dim item = CType(ToDo.OpenScreen(ToDo.OpenList(), "lblHoney", "frmHoneymoon"), frmToDoItem)
+        Ui.Click(item.btnUpdate)
+        item.cboSupplier.SelectedIndex = 1
+        Ui.Click(item.btnSave)
+        Ui.Click(item.btnDelete)
+        Assert.Equal(-1, item.cboSupplier.SelectedIndex)
+        Assert.Equal("", item.cboSupplier.Text)
+    End Sub
+
+    <Fact>
     Public Sub SavingWithoutASupplierIsRefused()
         Dim item = CType(ToDo.OpenScreen(ToDo.OpenList(), "lblMakeup", "frmMakeup"), frmToDoItem)
         Ui.Click(item.btnUpdate)
