@@ -184,7 +184,7 @@ Public Class frmBudgetPlanner
             ' budget is 0, including those with no Budget row.
             If Not decBud = 0 Or optAll.Checked Then
                 cell = New DataGridViewTextBoxCell
-                cell.Value = decBud
+                cell.Value = Convert.ToString(decBud) 'as text: Mono's grid parses what is typed into the type of the value shown, and a Decimal refuses "2,500.00"
                 row.Cells.Add(cell)
                 ' In AUTO mode the stored Act value is replaced by the sum of TotCos over this
                 ' category's Costs rows. In OWN mode the stored Act value is kept.
@@ -207,7 +207,7 @@ Public Class frmBudgetPlanner
                 End If
 
                 cell = New DataGridViewTextBoxCell
-                cell.Value = decAct
+                cell.Value = Convert.ToString(decAct)
                 row.Cells.Add(cell)
                 ' Difference is always recalculated here as Budget minus Actual; the stored Diff
                 ' value is never shown. For example, a budget of 2000 and an actual of 2350 give
@@ -217,10 +217,10 @@ Public Class frmBudgetPlanner
                 cell.Value = decDif
                 row.Cells.Add(cell)
                 cell = New DataGridViewTextBoxCell
-                cell.Value = decPaid
+                cell.Value = Convert.ToString(decPaid)
                 row.Cells.Add(cell)
                 cell = New DataGridViewTextBoxCell
-                cell.Value = decDue
+                cell.Value = Convert.ToString(decDue)
                 row.Cells.Add(cell)
                 cell = New DataGridViewTextBoxCell
                 cell.Value = drRow("CatID")

@@ -31,6 +31,19 @@ Public Class BudgetPlannerTests
     End Sub
 
     <Fact>
+    Public Sub ASavedBudgetEditedAsShownIsSavedAndANonNumberCountsAsNought()
+        Dim planner = ClientScreens.Open(Of frmBudgetPlanner)(AddressOf CakeCostsAndBudget)
+        ClientScreens.ClickAt(planner.btnUpdate)
+        Dim cakeRow = Line(planner, "Wedding Cake").Index
+        ClientScreens.Type(planner.DataGridView1, cakeRow, 1, "2,500.00")
+        ClientScreens.Type(planner.DataGridView1, cakeRow, 4, "abc")
+        ClientScreens.ClickAt(planner.btnSave)
+
+        Dim saved = TestDb.Query(gsDBFile, "SELECT * FROM Budget WHERE CatID = ?", Cake).Rows.Cast(Of DataRow)().Single()
+        Assert.Equal({2500D, 0D}, {CDec(saved("Bud")), CDec(saved("Paid"))})
+    End Sub
+
+    <Fact>
     Public Sub ActualCostsComeFromCostsWithTheDifferencePaidAndToPay()
         Dim planner = ClientScreens.Open(Of frmBudgetPlanner)(AddressOf CakeCostsAndBudget)
         Dim cakeRow = Line(planner, "Wedding Cake")
