@@ -30,13 +30,16 @@ Public Class frmDingDong
 
             cmdSQL = New OleDbCommand(Qry, objCon)
 
-            objCon.Open()
-            iSrcCB_Add = New OleDbCommand(Qry, objCon)
-            ' OLE DB binds "?" placeholders by position, so the name "@ID" is ignored; the
-            ' parameter order must match the query.
-            iSrcCB_Add.Parameters.AddWithValue("@ID", glReminderID)
-            iSrcCB_Add.ExecuteNonQuery()
-            objCon.Close()
+            Try
+                objCon.Open()
+                iSrcCB_Add = New OleDbCommand(Qry, objCon)
+                ' OLE DB binds "?" placeholders by position, so the name "@ID" is ignored; the
+                ' parameter order must match the query.
+                iSrcCB_Add.Parameters.AddWithValue("@ID", glReminderID)
+                iSrcCB_Add.ExecuteNonQuery()
+            Finally
+                objCon.Close()
+            End Try
         End If
 
         Me.Close()
