@@ -464,13 +464,13 @@ Public Class frmBudgetPlanner
 
 
         Dim wkCmdX As OleDb.OleDbCommand
-        ' Saving replaces everything rather than updating. Both tables are cleared first and then
-        ' rebuilt from the grid in the loop below.
+        ' Saving replaces rather than updates. BudgetOption, and Budget when all categories are
+        ' shown, are cleared first and then rebuilt from the grid in the loop below.
         strSQL = "DELETE * FROM Budget"
         wkCmdX = New OleDb.OleDbCommand(strSQL, dbDest)
         dbDest.Open()
         wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
-        wkCmd.ExecuteNonQuery()
+        If optAll.Checked Then wkCmd.ExecuteNonQuery()
 
         strSQL = "DELETE * FROM BudgetOption"
         wkCmdX = New OleDb.OleDbCommand(strSQL, dbDest)
@@ -498,14 +498,17 @@ Public Class frmBudgetPlanner
             wkDif = Convert.ToDecimal(DataGridView1.Rows(Convert.ToInt32(wkX)).Cells(3).FormattedValue)
             wkPai = Convert.ToDecimal(DataGridView1.Rows(Convert.ToInt32(wkX)).Cells(4).FormattedValue)
             wkDue = Convert.ToDecimal(DataGridView1.Rows(Convert.ToInt32(wkX)).Cells(5).FormattedValue)
-            ' The Budget table was emptied above, so after this loop it holds exactly one row per
-            ' grid row. Categories hidden by "Display budgets set" are not written back. The
+            ' Each category's old Budget rows are deleted just before its insert, so after this
+            ' loop the table holds exactly one row per grid row. Categories hidden by "Display
+            ' budgets set" are not written back and keep their stored rows. The
             ' values come from FormattedValue, the two-decimal string set in CellFormatting, and
             ' are converted back here: a budget of 1500 is shown as "1,500.00" and read back as
             ' 1500.
-            strSQL = "INSERT INTO Budget (CatID, Bud, Act, Diff, Paid, ToPay, Opt) VALUES " & "(" & CatID & "," & wkBud & "," & wkAct & "," & wkDif & "," & wkPai & "," & wkDue & ",'" & strOpt & "')"
+            strSQL = "INSERT INTO Budget (CatID, Bud, Act, Diff, Paid, ToPay, Opt) VALUES " & "(" & CatID & "," & wkBud.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & wkAct.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & wkDif.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & wkPai.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & wkDue.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & strOpt & "')"
             wkCmdX = New OleDb.OleDbCommand(strSQL, dbDest)
             dbDest.Open()
+            wkCmd = New OleDb.OleDbCommand("DELETE * FROM Budget WHERE CatID = " & CatID, dbDest)
+            wkCmd.ExecuteNonQuery()
             wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
             wkCmd.ExecuteNonQuery()
             ' One BudgetOption row is inserted per grid row, all with the same value. The Load
@@ -518,6 +521,13 @@ Public Class frmBudgetPlanner
             dbDest.Close()
             wkX = wkX + 1
         Next
+        If wkX = 0 Then
+            strSQL = "INSERT INTO BudgetOption (BudgetOption) VALUES " & "(""" & IIf(radAuto.Checked, "AUTO", "OWN") & """)"
+            dbDest.Open()
+            wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
+            wkCmd.ExecuteNonQuery()
+            dbDest.Close()
+        End If
 
         DataGridView1.ReadOnly = True
         btnMainMenu.Enabled = True
@@ -609,6 +619,7 @@ Public Class frmBudgetPlanner
         dbDest.Open()
         wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
         wkCmd.ExecuteNonQuery()
+        dbDest.Close()
         Application.DoEvents()
         FillTempTable()
 
@@ -696,7 +707,7 @@ Public Class frmBudgetPlanner
             dt = New DataTable()
             da.Fill(dt)
             If dt.Rows.Count = 0 Then
-
+                dbDest.Close()
                 Exit Sub
             Else
 
@@ -711,7 +722,7 @@ Public Class frmBudgetPlanner
                             ' The category name goes in as the ? parameter. The other values are
                             ' concatenated into the SQL text, and the date goes in quoted.
                             strSQL = "INSERT INTO TempBudgetReport (CatNam, CatID, AmountDue, PayType, DueDate) VALUES " & _
-                                "(?," & drRow(1) & "," & drRow("DepVal") & ",'Deposit'," & _
+                                "(?," & drRow(1) & "," & Convert.ToDecimal(drRow("DepVal")).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'Deposit'," & _
                                 "'" & Convert.ToDateTime(drRow("DepDue")) & "'" & ")"
                             wkCmdX = New OleDb.OleDbCommand(strSQL, dbDest)
                             wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
@@ -722,7 +733,7 @@ Public Class frmBudgetPlanner
                     If drRow("BalDue") <> "" And drRow("RemBal") <> 0 Then
                         If drRow("BalPayBG") = "Y" And drRow("BalFullPaid") = "" Then
                             strSQL = "INSERT INTO TempBudgetReport (CatNam, CatID, AmountDue, PayType, DueDate) VALUES " & _
-                                "(?," & drRow(1) & "," & drRow("RemBal") & ",'Remaining Balance'," & _
+                                "(?," & drRow(1) & "," & Convert.ToDecimal(drRow("RemBal")).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'Remaining Balance'," & _
                                 "'" & Convert.ToDateTime(drRow("BalDue")) & "'" & ")"
                             wkCmdX = New OleDb.OleDbCommand(strSQL, dbDest)
                             wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
@@ -733,7 +744,7 @@ Public Class frmBudgetPlanner
                     If drRow("AddPay1Due") <> "" And drRow("AddPay1") <> 0 Then
                         If drRow("AddPay1BG") = "Y" And drRow("AddPay1Paid") = "" Then
                             strSQL = "INSERT INTO TempBudgetReport (CatNam, CatID, AmountDue, PayType, DueDate) VALUES " & _
-                                "(?," & drRow(1) & "," & drRow("AddPay1") & ",'1st Additional'," & _
+                                "(?," & drRow(1) & "," & Convert.ToDecimal(drRow("AddPay1")).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'1st Additional'," & _
                                 "'" & Convert.ToDateTime(drRow("AddPay1Due")) & "'" & ")"
                             wkCmdX = New OleDb.OleDbCommand(strSQL, dbDest)
                             wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
@@ -744,7 +755,7 @@ Public Class frmBudgetPlanner
                     If drRow("AddPay2Due") <> "" And drRow("AddPay2") <> 0 Then
                         If drRow("AddPay2BG") = "Y" And drRow("AddPay2Paid") = "" Then
                             strSQL = "INSERT INTO TempBudgetReport (CatNam, CatID, AmountDue, PayType, DueDate) VALUES " & _
-                                "(?," & drRow(1) & "," & drRow("AddPay2") & ",'2st Additional'," & _
+                                "(?," & drRow(1) & "," & Convert.ToDecimal(drRow("AddPay2")).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'2st Additional'," & _
                                 "'" & Convert.ToDateTime(drRow("AddPay2Due")) & "'" & ")"
                             wkCmdX = New OleDb.OleDbCommand(strSQL, dbDest)
                             wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
@@ -755,7 +766,7 @@ Public Class frmBudgetPlanner
                     If drRow("AddPay3Due") <> "" And drRow("AddPay3") <> 0 Then
                         If drRow("AddPay3BG") = "Y" And drRow("AddPay3Paid") = "" Then
                             strSQL = "INSERT INTO TempBudgetReport (CatNam, CatID, AmountDue, PayType, DueDate) VALUES " & _
-                                "(?," & drRow(1) & "," & drRow("AddPay3") & ",'3st Additional'," & _
+                                "(?," & drRow(1) & "," & Convert.ToDecimal(drRow("AddPay3")).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'3st Additional'," & _
                                 "'" & Convert.ToDateTime(drRow("AddPay3Due")) & "'" & ")"
                             wkCmdX = New OleDb.OleDbCommand(strSQL, dbDest)
                             wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
@@ -766,7 +777,7 @@ Public Class frmBudgetPlanner
                     If drRow("AddPay4Due") <> "" And drRow("AddPay4") <> 0 Then
                         If drRow("AddPay4BG") = "Y" And drRow("AddPay4Paid") = "" Then
                             strSQL = "INSERT INTO TempBudgetReport (CatNam, CatID, AmountDue, PayType, DueDate) VALUES " & _
-                                "(?," & drRow(1) & "," & drRow("AddPay4") & ",'4st Additional'," & _
+                                "(?," & drRow(1) & "," & Convert.ToDecimal(drRow("AddPay4")).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'4st Additional'," & _
                                 "'" & Convert.ToDateTime(drRow("AddPay4Due")) & "'" & ")"
                             wkCmdX = New OleDb.OleDbCommand(strSQL, dbDest)
                             wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
@@ -797,7 +808,7 @@ Public Class frmBudgetPlanner
             dt = New DataTable()
             da.Fill(dt)
             If dt.Rows.Count = 0 Then
-
+                dbDest.Close()
                 Exit Sub
             Else
 
@@ -809,7 +820,7 @@ Public Class frmBudgetPlanner
                         ' groom, and due today or earlier.
                         If drRow("DepPayBG") <> "Y" And drRow("DepPaid") = "" And Convert.ToDateTime(drRow("DepDue")) <= Today Then
                             strSQL = "INSERT INTO TempBudgetReport (CatNam, CatID, AmountDue, PayType, DueDate) VALUES " & _
-                                "(?," & drRow(1) & "," & drRow("DepVal") & ",'Deposit'," & _
+                                "(?," & drRow(1) & "," & Convert.ToDecimal(drRow("DepVal")).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'Deposit'," & _
                                 "'" & Convert.ToDateTime(drRow("DepDue")) & "'" & ")"
                             wkCmdX = New OleDb.OleDbCommand(strSQL, dbDest)
                             wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
@@ -820,7 +831,7 @@ Public Class frmBudgetPlanner
                     If drRow("BalDue") <> "" And drRow("RemBal") <> 0 Then
                         If drRow("BalPayBG") <> "Y" And drRow("BalFullPaid") = "" And Convert.ToDateTime(drRow("BalDue")) <= Today Then
                             strSQL = "INSERT INTO TempBudgetReport (CatNam, CatID, AmountDue, PayType, DueDate) VALUES " & _
-                                "(?," & drRow(1) & "," & drRow("RemBal") & ",'Remaining Balance'," & _
+                                "(?," & drRow(1) & "," & Convert.ToDecimal(drRow("RemBal")).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'Remaining Balance'," & _
                                 "'" & Convert.ToDateTime(drRow("BalDue")) & "'" & ")"
                             wkCmdX = New OleDb.OleDbCommand(strSQL, dbDest)
                             wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
@@ -831,7 +842,7 @@ Public Class frmBudgetPlanner
                     If drRow("AddPay1Due") <> "" And drRow("AddPay1") <> 0 Then
                         If drRow("AddPay1BG") <> "Y" And drRow("AddPay1Paid") = "" And Convert.ToDateTime(drRow("AddPay1Due")) <= Today Then
                             strSQL = "INSERT INTO TempBudgetReport (CatNam, CatID, AmountDue, PayType, DueDate) VALUES " & _
-                                "(?," & drRow(1) & "," & drRow("AddPay1") & ",'1st Additional'," & _
+                                "(?," & drRow(1) & "," & Convert.ToDecimal(drRow("AddPay1")).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'1st Additional'," & _
                                 "'" & Convert.ToDateTime(drRow("AddPay1Due")) & "'" & ")"
                             wkCmdX = New OleDb.OleDbCommand(strSQL, dbDest)
                             wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
@@ -842,7 +853,7 @@ Public Class frmBudgetPlanner
                     If drRow("AddPay2Due") <> "" And drRow("AddPay2") <> 0 Then
                         If drRow("AddPay2BG") <> "Y" And drRow("AddPay2Paid") = "" And Convert.ToDateTime(drRow("AddPay2Due")) <= Today Then
                             strSQL = "INSERT INTO TempBudgetReport (CatNam, CatID, AmountDue, PayType, DueDate) VALUES " & _
-                                "(?," & drRow(1) & "," & drRow("AddPay2") & ",'2st Additional'," & _
+                                "(?," & drRow(1) & "," & Convert.ToDecimal(drRow("AddPay2")).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'2st Additional'," & _
                                 "'" & Convert.ToDateTime(drRow("AddPay2Due")) & "'" & ")"
                             wkCmdX = New OleDb.OleDbCommand(strSQL, dbDest)
                             wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
@@ -853,7 +864,7 @@ Public Class frmBudgetPlanner
                     If drRow("AddPay3Due") <> "" And drRow("AddPay3") <> 0 Then
                         If drRow("AddPay3BG") <> "Y" And drRow("AddPay3Paid") = "" And Convert.ToDateTime(drRow("AddPay3Due")) <= Today Then
                             strSQL = "INSERT INTO TempBudgetReport (CatNam, CatID, AmountDue, PayType, DueDate) VALUES " & _
-                                "(?," & drRow(1) & "," & drRow("AddPay3") & ",'3st Additional'," & _
+                                "(?," & drRow(1) & "," & Convert.ToDecimal(drRow("AddPay3")).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'3st Additional'," & _
                                 "'" & Convert.ToDateTime(drRow("AddPay3Due")) & "'" & ")"
                             wkCmdX = New OleDb.OleDbCommand(strSQL, dbDest)
                             wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
@@ -864,7 +875,7 @@ Public Class frmBudgetPlanner
                     If drRow("AddPay4Due") <> "" And drRow("AddPay4") <> 0 Then
                         If drRow("AddPay4BG") <> "Y" And drRow("AddPay4Paid") = "" And Convert.ToDateTime(drRow("AddPay4Due")) <= Today Then
                             strSQL = "INSERT INTO TempBudgetReport (CatNam, CatID, AmountDue, PayType, DueDate) VALUES " & _
-                                "(?," & drRow(1) & "," & drRow("AddPay4") & ",'4st Additional'," & _
+                                "(?," & drRow(1) & "," & Convert.ToDecimal(drRow("AddPay4")).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'4st Additional'," & _
                                "'" & Convert.ToDateTime(drRow("AddPay4Due")) & "'" & ")"
                             wkCmdX = New OleDb.OleDbCommand(strSQL, dbDest)
                             wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
@@ -892,7 +903,7 @@ Public Class frmBudgetPlanner
             dt = New DataTable()
             da.Fill(dt)
             If dt.Rows.Count = 0 Then
-
+                dbDest.Close()
                 Exit Sub
             Else
 
@@ -947,7 +958,7 @@ Public Class frmBudgetPlanner
                     ' Rows are inserted even when both totals are 0, unlike the branch for other
                     ' payers.
                     strSQL = "INSERT INTO TempBudgetReport (CatNam, CatID, Paid, ToPay) VALUES " & _
-                            "(?," & drRow(1) & "," & decPaid & "," & decToPay & ")"
+                            "(?," & drRow(1) & "," & decPaid.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & decToPay.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
                     wkCmdX = New OleDb.OleDbCommand(strSQL, dbDest)
                     wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
                     wkCmd.Parameters.AddWithValue("@CatNam", drRow("CatNam"))
@@ -973,7 +984,7 @@ Public Class frmBudgetPlanner
             dt = New DataTable()
             da.Fill(dt)
             If dt.Rows.Count = 0 Then
-
+                dbDest.Close()
                 Exit Sub
             Else
 
@@ -1024,7 +1035,7 @@ Public Class frmBudgetPlanner
                     ' report.
                     If Not decPaid = 0 Or Not decToPay = 0 Then
                         strSQL = "INSERT INTO TempBudgetReport (CatNam, CatID, Paid, ToPay) VALUES " & _
-                                "(?," & drRow(1) & "," & decPaid & "," & decToPay & ")"
+                                "(?," & drRow(1) & "," & decPaid.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & decToPay.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
                         wkCmdX = New OleDb.OleDbCommand(strSQL, dbDest)
                         wkCmd = New OleDb.OleDbCommand(strSQL, dbDest)
                         wkCmd.Parameters.AddWithValue("@CatNam", drRow("CatNam"))
@@ -1039,6 +1050,7 @@ Public Class frmBudgetPlanner
 
         ElseIf radBgmonth.Checked Then
         End If
+        dbDest.Close()
 
     End Sub
 

@@ -101,4 +101,14 @@ Public Class BudgetPlannerTests
         Return If(IsDBNull(v), "", CDec(v).ToString("0"))
     End Function
 
+    <Fact>
+    Public Sub SavingWithOnlyBudgetsSetShownKeepsTheOtherCategoriesAmounts()
+        Dim planner = ClientScreens.Open(Of frmBudgetPlanner)(Sub() TestDb.Execute(gsDBFile, "INSERT INTO Budget (CatID, Bud, Act, Diff, Paid, ToPay, Opt) VALUES (?, 0, 0, 0, 500, 1850, 'AUTO')", Cake))
+        planner.optBudSet.Checked = True
+        ClientScreens.ClickAt(planner.btnUpdate)
+        ClientScreens.ClickAt(planner.btnSave)
+        Dim kept = TestDb.Query(gsDBFile, "SELECT * FROM Budget WHERE CatID = ?", Cake).Rows.Cast(Of DataRow)().Single()
+        Assert.Equal({500D, 1850D}, {CDec(kept("Paid")), CDec(kept("ToPay"))})
+    End Sub
+
 End Class
