@@ -176,7 +176,7 @@ Public Class frmCamMnt
         SearchItem2 = ""
         ' Only a double click on the code column opens a campaign, matching the asterisk header
         ' and the hint under the grid.
-        If e.ColumnIndex = 0 Then
+        If e.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then
             If DataGridView1.RowCount < 1 Then
                 MessageBox.Show("There are no Campaigns.  Please add a Campaign first.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
@@ -345,6 +345,7 @@ Public Class frmCamMnt
 
         cmdSupplierMaint = New OleDb.OleDbCommand(strSQL, connection)
         connection.Open()
+        Try
 
         cmdSupplierMaint = New OleDb.OleDbCommand(strSQL, connection)
         ' OLE DB parameters are positional. The order of these calls must match the order of the ?
@@ -355,7 +356,9 @@ Public Class frmCamMnt
         cmdSupplierMaint.Parameters.AddWithValue("?", txtMoneySpent.Text)
         cmdSupplierMaint.Parameters.AddWithValue("?", txtCamNotes.Text)
         cmdSupplierMaint.ExecuteNonQuery()
-        connection.Close()
+        Finally
+            connection.Close()
+        End Try
 
         dbConnection = "Provider=Microsoft.Jet.OLEDB.4.0;" & _
             "Data Source=" & gsCtrlDBFile & _
@@ -388,6 +391,7 @@ Public Class frmCamMnt
 
         Dim cmdCamOpen As New System.Data.OleDb.OleDbCommand(strSQL, connection)
         connection.Open()
+        Try
 
         cmdCamCont = New System.Data.OleDb.OleDbCommand(strSQL, connection)
         ' Positional parameters: the five new values come first, then the key for WHERE.
@@ -401,7 +405,9 @@ Public Class frmCamMnt
         ' runs.
         cmdCamCont.Parameters.AddWithValue("?", DataGridView1.CurrentRow.Cells.Item(0).Value)
         cmdCamCont.ExecuteNonQuery()
-        connection.Close()
+        Finally
+            connection.Close()
+        End Try
     End Sub
 
     Private Sub btnMainMenu3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu3.Click
