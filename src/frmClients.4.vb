@@ -41,7 +41,7 @@ Partial Public Class frmClients
       End With
 
       ' Column 8 of the grid holds the DBID used as the key into ClientDBs.
-      iDBID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value)
+      iDBID = Convert.ToInt64(DataGridView1.CurrentRow.Cells(8).Value)
       miDBID = iDBID
 
       sConnect = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsCtrlDBFile & _
@@ -234,9 +234,9 @@ Partial Public Class frmClients
       MessageBox.Show("Please select the Client you wish to edit.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
       Exit Sub
     Else
-      iDBID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value)
+      iDBID = Convert.ToInt64(DataGridView1.CurrentRow.Cells(8).Value)
     End If
-    iDBID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value)
+    iDBID = Convert.ToInt64(DataGridView1.CurrentRow.Cells(8).Value)
     miDBID = iDBID
 
     sConnect = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsCtrlDBFile & _
