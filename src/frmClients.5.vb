@@ -51,9 +51,14 @@ Partial Public Class frmClients
         If txtBudget.Text = "" Then
             budget = 0
         Else
-            ' The text is converted to Decimal implicitly, so text that is not a number throws
-            ' here, after the user has already answered the prompts above.
-            budget = txtBudget.Text
+            ' Text that is not a number stops the save here, after the user has already answered
+            ' the prompts above.
+            If Not Decimal.TryParse(txtBudget.Text, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, budget) Then
+                MessageBox.Show("Please enter a valid budget", "Confetti And Cake", MessageBoxButtons.OK, MessageBoxIcon.Question)
+                txtBudget.Focus()
+                mbStop = True
+                Exit Sub
+            End If
         End If
 
         Dim newdb As String = "N"
@@ -94,7 +99,7 @@ Partial Public Class frmClients
         ' take no parameter.
         sqlString = "INSERT INTO ClientDBs (DBDesc, Bride, Groom, WedDat, Address, CliPcd, Tel, Tel2, Mob, Email, TotalBudget, Active, CliNotes, CliShoNam, CliWeb, CliFax, OriDat, CamCod, CliSta, ConSenDat, ConSigDat, DBCreated) values(" & _
         "?,?,?,'" & welcomedate & "',?," & _
-        "?,?,?,?,?," & budget & _
+        "?,?,?,?,?," & budget.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
                "," & """" & vActive & """" & ",?,?,?,?,'" & Strings.Left(datOriDat.Value, 10) & "'" & _
                ",?,?,'" & condate & "'" & ",'" & consig & "'" & ",""" & newdb & """" & ");"
         mycommand_user = New OleDb.OleDbCommand(sqlString, myConnection_user)
@@ -142,7 +147,16 @@ Partial Public Class frmClients
             ' File.Copy is called without overwrite, so it throws for a second client with the
             ' same bride and groom names. It also throws for names holding characters not allowed
             ' in file names.
-            System.IO.File.Copy(dbSourceFile, dbDestFile)
+            Try
+                System.IO.File.Copy(dbSourceFile, dbDestFile)
+            Catch ex As Exception
+                Dim resetcmd As New OleDb.OleDbCommand("Update ClientDBs SET DBCreated = ""N"" WHERE DBID = " & miDBID & ";", myConnection_user)
+                myConnection_user.Open()
+                resetcmd.ExecuteNonQuery()
+                myConnection_user.Close()
+                MessageBox.Show("The client was saved, but the client database could not be created.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            End Try
 
             dbFileName = gsAppPath & "\" & txtBride.Text & " & " & txtGroom.Text & ".mdb"
 
@@ -303,7 +317,12 @@ Partial Public Class frmClients
         If txtBudget.Text = "" Then
             budget = 0
         Else
-            budget = txtBudget.Text
+            If Not Decimal.TryParse(txtBudget.Text, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, budget) Then
+                MessageBox.Show("Please enter a valid budget", "Confetti And Cake", MessageBoxButtons.OK, MessageBoxIcon.Question)
+                txtBudget.Focus()
+                mbStop = True
+                Exit Sub
+            End If
         End If
 
         Dim vActive As String
@@ -350,7 +369,7 @@ Partial Public Class frmClients
         sqlString = sqlString & "Tel2  = ?, "
         sqlString = sqlString & "Mob  = ?, "
         sqlString = sqlString & "Email  = ?, "
-        sqlString = sqlString & "TotalBudget  = " & budget & ", "
+        sqlString = sqlString & "TotalBudget  = " & budget.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", "
         sqlString = sqlString & "Active  = " & """" & vActive & """" & ", "
         sqlString = sqlString & "CliNotes  = ?, "
         sqlString = sqlString & "CliShoNam  = ?, "
@@ -457,9 +476,8 @@ Partial Public Class frmClients
             Exit Sub
         End If
 
-        ' Column 8 of the grid holds DBID and column 0 the client name. Convert.ToInt16 throws
-        ' OverflowException for a DBID above 32767.
-        miDBID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value)
+        ' Column 8 of the grid holds DBID and column 0 the client name.
+        miDBID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(8).Value)
         lblCliNam.Text = DataGridView1.CurrentRow.Cells(0).Value
 
         GetInvExpGridData()
