@@ -136,4 +136,12 @@ Module TalleTroDecs
         wsDtFor = Replace(wsDtFor, MonthName(1, True), "MMM")
         DateFormat = wsDtFor
     End Function
+
+    Public Function CsvField(ByVal sValue As String) As String
+        ' A field holding a comma, a quote or a line break is quoted, with its quotes doubled.
+        If sValue.Contains(",") OrElse sValue.Contains("""") OrElse sValue.Contains(vbCr) OrElse sValue.Contains(vbLf) Then
+            Return """" & sValue.Replace("""", """""") & """"
+        End If
+        Return sValue
+    End Function
 End Module

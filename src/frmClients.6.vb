@@ -18,12 +18,12 @@ Partial Public Class frmClients
         ' A zero in column 8 is taken to mean no client is selected. That column holds the DBID
         ' used as the key everywhere on this form.
         If DataGridView1.CurrentRow.Cells(8).Value <> 0 Then
-            lDBID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value)
+            lDBID = Convert.ToInt64(DataGridView1.CurrentRow.Cells(8).Value)
         Else
             MessageBox.Show("Please select the Client you wish to delete.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
-        lDBID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value)
+        lDBID = Convert.ToInt64(DataGridView1.CurrentRow.Cells(8).Value)
 
         'Ask if they really want to go on
         If MessageBox.Show("Are you sure you wish to delete the Client?", "Confetti and Cake Professional", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
@@ -86,7 +86,7 @@ Partial Public Class frmClients
         SaveTimesheetData()  'Save Details
 
         Dim lDBID As Long
-        lDBID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value)
+        lDBID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(8).Value)
 
         gsReportFile = "clitime.rpt"
         ' For DBID 42 this gives the record selection formula {ClientDBs.DBID} = 42.
@@ -128,12 +128,12 @@ Partial Public Class frmClients
         Dim dbConn As String
         Dim dt1 As DataTable
         If DataGridView1.CurrentRow.Cells(8).Value <> 0 Then
-            lDBID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value)
+            lDBID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(8).Value)
         Else
             MessageBox.Show("Please select the Client first", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
-        lDBID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value)
+        lDBID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(8).Value)
 
         lblSupNam2.Text = DataGridView1.CurrentRow.Cells(0).Value
 
@@ -223,7 +223,7 @@ Partial Public Class frmClients
         Dim dt1 As DataTable
         Dim dr1 As DataRow
 
-        lDBID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value)
+        lDBID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(8).Value)
         ' The copied client becomes the form's current client in miDBID.
         miDBID = lDBID
         dbConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsCtrlDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
@@ -259,7 +259,7 @@ Partial Public Class frmClients
 
         ' Column 11 holds the postcode, and an empty one stops the lookup with a message.
         If DataGridView1.CurrentRow.Cells(11).Value <> "" Then
-            Process.Start("http://www.google.com/search?num=100&hl=en&safe=off&q=" & DataGridView1.CurrentRow.Cells(11).Value & "&btnG=Search&meta=")
+            Process.Start("http://www.google.com/search?num=100&hl=en&safe=off&q=" & Uri.EscapeDataString(DataGridView1.CurrentRow.Cells(11).Value.ToString) & "&btnG=Search&meta=")
         Else
             MessageBox.Show("The Client needs a postcode to look up on Google Maps.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
@@ -297,9 +297,11 @@ Partial Public Class frmClients
 
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
         'Show open file dialog
-        OpenFileDialog1.ShowDialog()
-        ' If the dialog is cancelled, FileName keeps its earlier value, which may be empty.
-        txtFilePath.Text = OpenFileDialog1.FileName
+        ' The path is taken only when a file is chosen. If the dialog is cancelled, the box is
+        ' left as it is.
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
 
     End Sub
 
@@ -331,7 +333,7 @@ Partial Public Class frmClients
         'first, let's delete the record
         o_Cmd = New OleDbCommand
         dbConn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsCtrlDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
-        strDRcmd = "DELETE * FROM ClientFiles WHERE DBID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value) & " AND FilePath = ?"
+        strDRcmd = "DELETE * FROM ClientFiles WHERE DBID = " & Convert.ToInt32(DataGridView1.CurrentRow.Cells(8).Value) & " AND FilePath = ?"
         Dim orders_Command As New OleDbCommand(strDRcmd, dbConn)
         dbConn.Open()
         o_Cmd = New OleDbCommand(strDRcmd, dbConn)
@@ -343,7 +345,7 @@ Partial Public Class frmClients
 
         'Now add the details:
         strcmd = "INSERT INTO ClientFiles (DBID, FilePath, DocDes)" & _
-           " VALUES (" & Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value) & _
+           " VALUES (" & Convert.ToInt32(DataGridView1.CurrentRow.Cells(8).Value) & _
            ",?" & _
            ",?)"
 
@@ -372,7 +374,7 @@ Partial Public Class frmClients
         strconn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsCtrlDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
 
         sSQL = "Select * from ClientFiles" & _
-        " WHERE DBID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value)
+        " WHERE DBID = " & Convert.ToInt32(DataGridView1.CurrentRow.Cells(8).Value)
 
         o_Adapt = New OleDbDataAdapter(sSQL, strconn)
         dt1 = New DataTable
@@ -414,7 +416,7 @@ Partial Public Class frmClients
         o_Cmd = New OleDbCommand
         ' Only the attachment record is removed. The document itself stays on disk.
         dbConn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsCtrlDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
-        strDRcmd = "DELETE * FROM ClientFiles WHERE DBID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value) & " AND FilePath = ?"
+        strDRcmd = "DELETE * FROM ClientFiles WHERE DBID = " & Convert.ToInt32(DataGridView1.CurrentRow.Cells(8).Value) & " AND FilePath = ?"
         Dim orders_Command As New OleDbCommand(strDRcmd, dbConn)
 
         dbConn.Open()
@@ -433,7 +435,7 @@ Partial Public Class frmClients
         strconn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsCtrlDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
 
         sSQL = "Select * from ClientFiles" & _
-        " WHERE DBID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value)
+        " WHERE DBID = " & Convert.ToInt32(DataGridView1.CurrentRow.Cells(8).Value)
 
         o_Adapt = New OleDbDataAdapter(sSQL, strconn)
         dt1 = New DataTable
@@ -559,24 +561,24 @@ Partial Public Class frmClients
             My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, sToWrite, True)
 
             For Each dr1 In dt1.Rows
-                sToWrite = dr1.Item("DBDesc").ToString & "," & _
-                dr1.Item("Bride").ToString & "," & _
-                dr1.Item("Groom").ToString & ",""" & _
-                dr1.Item("Address").ToString & """," & _
-                dr1.Item("CliPcd").ToString & "," & _
-                dr1.Item("Tel").ToString & "," & _
-                dr1.Item("CliFax").ToString & "," & _
-                dr1.Item("Email").ToString & "," & _
-                dr1.Item("CliWeb").ToString & "," & _
-                dr1.Item("Mob").ToString & "," & _
-                dr1.Item("Tel2").ToString & "," & _
-                dr1.Item("WedDat").ToString & "," & _
-                dr1.Item("Active").ToString & "," & _
-                dr1.Item("CamCod").ToString & "," & _
-                dr1.Item("CliSta").ToString & "," & _
-                dr1.Item("ConSenDat").ToString & "," & _
-                dr1.Item("ConSigDat").ToString & "," & _
-                dr1.Item("DBCreated").ToString & Chr(13) & Chr(10)
+                sToWrite = CsvField(dr1.Item("DBDesc").ToString) & "," & _
+                CsvField(dr1.Item("Bride").ToString) & "," & _
+                CsvField(dr1.Item("Groom").ToString) & "," & _
+                """" & dr1.Item("Address").ToString.Replace("""", """""") & """," & _
+                CsvField(dr1.Item("CliPcd").ToString) & "," & _
+                CsvField(dr1.Item("Tel").ToString) & "," & _
+                CsvField(dr1.Item("CliFax").ToString) & "," & _
+                CsvField(dr1.Item("Email").ToString) & "," & _
+                CsvField(dr1.Item("CliWeb").ToString) & "," & _
+                CsvField(dr1.Item("Mob").ToString) & "," & _
+                CsvField(dr1.Item("Tel2").ToString) & "," & _
+                CsvField(dr1.Item("WedDat").ToString) & "," & _
+                CsvField(dr1.Item("Active").ToString) & "," & _
+                CsvField(dr1.Item("CamCod").ToString) & "," & _
+                CsvField(dr1.Item("CliSta").ToString) & "," & _
+                CsvField(dr1.Item("ConSenDat").ToString) & "," & _
+                CsvField(dr1.Item("ConSigDat").ToString) & "," & _
+                CsvField(dr1.Item("DBCreated").ToString) & Chr(13) & Chr(10)
 
                 ' Each row is appended with a separate call, and each call opens and closes the
                 ' file.
@@ -589,9 +591,9 @@ Partial Public Class frmClients
             My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, sToWrite, True)
 
             For Each dr1 In dt1.Rows
-                sToWrite = dr1.Item("DBDesc").ToString & ",""" & _
-                dr1.Item("Address").ToString & """," & _
-                dr1.Item("CliPcd").ToString & Chr(13) & Chr(10)
+                sToWrite = CsvField(dr1.Item("DBDesc").ToString) & "," & _
+                """" & dr1.Item("Address").ToString.Replace("""", """""") & """," & _
+                CsvField(dr1.Item("CliPcd").ToString) & Chr(13) & Chr(10)
 
                 My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, sToWrite, True)
 

@@ -332,7 +332,7 @@ Public Class ClientsTests
         Assert.EndsWith("www.example.org", Opened(before))
         before = OpenerLog()
         Ui.Click(f.btnGoogleMap)
-        Assert.Contains("q=AB1 2CD&", Opened(before))
+        Assert.Contains("q=AB1%202CD&", Opened(before))
         Ui.Click(f.btnCopy)
         Assert.Equal("Anna & Ben" & vbCrLf & "1 High St" & vbCrLf & "AB1 2CD", Clipboard.GetText())
     End Sub

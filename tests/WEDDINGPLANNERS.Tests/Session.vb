@@ -154,12 +154,17 @@ Public Module Session
                 d.chkDontShow.Checked = DontShowAgain
                 d.btnOK.PerformClick()
             ElseIf f.GetType().Name = "DialogForm" AndAlso Picks.Count > 0 Then
-                'Mono's file and folder dialogs: the dialog takes the path, as if picked, and closes with OK
-                '(not by its own OK button, which writes Mono's shared list of recent files)
+                'Mono's file and folder dialogs: the path is picked and the dialog closes with OK (a file
+                'dialog by its own Open/Save button, as only that makes its ShowDialog give OK)
                 Dim owner = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-                If TypeOf owner Is FileDialog Then DirectCast(owner, FileDialog).FileName = Picks.Dequeue()
-                If TypeOf owner Is FolderBrowserDialog Then DirectCast(owner, FolderBrowserDialog).SelectedPath = Picks.Dequeue()
-                f.DialogResult = DialogResult.OK
+                If TypeOf owner Is FileDialog Then
+                    CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), ComboBox).Text = Picks.Dequeue()
+                    CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), Button).PerformClick()
+                End If
+                If TypeOf owner Is FolderBrowserDialog Then
+                    DirectCast(owner, FolderBrowserDialog).SelectedPath = Picks.Dequeue()
+                    f.DialogResult = DialogResult.OK
+                End If
             End If
         Next
     End Sub
