@@ -116,7 +116,7 @@ Partial Public Class frmClients
 				lcinvexpid = lsrow.Item("InvExpID")
 				ldinvexpdat = lsrow.Item("InvExpDat")
 				lcInvexpval = lsrow.Item("InvExpVal")
-				lcpurdet = lsrow.Item("InvExpNot")
+				lcpurdet = If(lsrow.IsNull("InvExpNot"), "", lsrow.Item("InvExpNot"))
 				' In VB, a string compared with = Nothing is also true when it is "", so both
 				' cases end up as "".
 				If lcpurdet = Nothing Then
@@ -130,10 +130,11 @@ Partial Public Class frmClients
 				Else
 					'   update temp print table with invoice record
 					inscommand = "INSERT INTO TempFinPrint (InvExpTyp, DBID, InvExpID, InvExpDat, InvExpVal, InvExpNot, InvDueDat, InvPaidDat, DBDesc) " _
-					 & "VALUES (?," & 0 & "," & lcinvexpid & ",?," & lcInvexpval & ",?,?,?,?);"
+					 & "VALUES (?," & 0 & "," & lcinvexpid & ",?," & lcInvexpval.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",?,?,?,?);"
 					DBCommand2 = New OleDbCommand(inscommand, conn5)
 					' The connection is opened and closed once for each inserted row.
 					conn5.Open()
+					Try
 					DBCommand2 = New OleDbCommand(inscommand, conn5)
 					DBCommand2.Parameters.AddWithValue("InvExpTyp", invype)
 					DBCommand2.Parameters.AddWithValue("InvExpDat", ldinvexpdat)
@@ -142,7 +143,9 @@ Partial Public Class frmClients
 					DBCommand2.Parameters.AddWithValue("InvPaidDat", ldinvpaiddat)
 					DBCommand2.Parameters.AddWithValue("DBDesc", dbped)
 					DBCommand2.ExecuteNonQuery()
-					conn5.Close()
+					Finally
+						conn5.Close()
+					End Try
 				End If
 				cnt = cnt + 1
 			Next lsrow
@@ -207,7 +210,7 @@ Partial Public Class frmClients
 				' Expenses are stored with the opposite sign to invoices. An expense of 120.5
 				' becomes -120.5, so summing InvExpVal gives invoices minus expenses.
 				lcInvexpval = -lsrow.Item("InvExpVal")
-				lcpurdet = lsrow.Item("InvExpNot")
+				lcpurdet = If(lsrow.IsNull("InvExpNot"), "", lsrow.Item("InvExpNot"))
 				If lcpurdet = Nothing Then
 					lcpurdet = ""
 				End If
@@ -216,16 +219,19 @@ Partial Public Class frmClients
 				Else
 					'   update temp print table with expense record
 					inscommand = "INSERT INTO TempFinPrint (InvExpTyp, DBID, InvExpID, InvExpDat, InvExpVal, InvExpNot, DBDesc) " _
-					 & "VALUES (?," & 0 & "," & lcinvexpid & ",?," & lcInvexpval & ",?,?);"
+					 & "VALUES (?," & 0 & "," & lcinvexpid & ",?," & lcInvexpval.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",?,?);"
 					DBCommand2 = New OleDbCommand(inscommand, conn5)
 					conn5.Open()
+					Try
 					DBCommand2 = New OleDbCommand(inscommand, conn5)
 					DBCommand2.Parameters.AddWithValue("InvExpTyp", invype)
 					DBCommand2.Parameters.AddWithValue("InvExpDat", ldinvexpdat)
 					DBCommand2.Parameters.AddWithValue("InvExpNot", lcpurdet)
 					DBCommand2.Parameters.AddWithValue("DBDesc", dbped)
 					DBCommand2.ExecuteNonQuery()
-					conn5.Close()
+					Finally
+						conn5.Close()
+					End Try
 				End If
 				cnt = cnt + 1
 			Next lsrow
@@ -342,9 +348,8 @@ Partial Public Class frmClients
 			newDBID = miDBID
 		ElseIf mMode = "EDIT" Then
 			UpdateClient()
-			' Column 8 of the grid holds the DBID. Convert.ToInt16 throws OverflowException for
-			' values above 32767.
-			newDBID = Convert.ToInt16(Me.DataGridView1.CurrentRow.Cells(8).Value)
+			' Column 8 of the grid holds the DBID.
+			newDBID = Convert.ToInt32(Me.DataGridView1.CurrentRow.Cells(8).Value)
 		End If
 
 		gsReportFile = "clidetails.rpt"
@@ -381,6 +386,12 @@ Partial Public Class frmClients
 		Dim cdDateNow As Date
 		Dim cdinterval As System.TimeSpan
 		Dim cndays As Integer
+
+		If txtBride.Text.IndexOfAny(Path.GetInvalidFileNameChars()) >= 0 OrElse txtGroom.Text.IndexOfAny(Path.GetInvalidFileNameChars()) >= 0 _
+		 OrElse File.Exists(TalleTroDecs.gsAppPath & "\" & txtBride.Text & " & " & txtGroom.Text & ".mdb") Then
+			MessageBox.Show("A database with this name already exists, or the names contain characters that cannot be used in a file name.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+			Exit Sub
+		End If
 
 		' The supplier name field gets the same "Bride & Groom" text that is used for the file
 		' name and DBDesc.
@@ -511,8 +522,8 @@ Partial Public Class frmClients
 		Dim DBID As Long
 		Dim frmPreviewInvoice As frmPreview
 
-		' Same column 8 DBID lookup and Int16 range as in btnPrintSup_Click.
-		DBID = Convert.ToInt16(Me.DataGridView1.CurrentRow.Cells(8).Value)
+		' Same column 8 DBID lookup as in btnPrintSup_Click.
+		DBID = Convert.ToInt32(Me.DataGridView1.CurrentRow.Cells(8).Value)
 		gsFormula = "{ClientDBs.DBID} = " & DBID
 		gsReportFile = "cliinv.rpt"
 		frmPreviewInvoice = New frmPreview
@@ -523,7 +534,7 @@ Partial Public Class frmClients
 		Dim DBID As Long
 		Dim frmPreviewInvoice As frmPreview
 
-		DBID = Convert.ToInt16(Me.DataGridView1.CurrentRow.Cells(8).Value)
+		DBID = Convert.ToInt32(Me.DataGridView1.CurrentRow.Cells(8).Value)
 		gsFormula = "{ClientDBs.DBID} = " & DBID
 		gsReportFile = "cliexp.rpt"
 		frmPreviewInvoice = New frmPreview
