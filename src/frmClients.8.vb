@@ -24,14 +24,15 @@ Partial Public Class frmClients
         Dim SQLString As String
         ' Saving replaces rather than merges. Every Invoices row for this client is deleted here,
         ' then each remaining grid row is inserted again below, so a line removed from the grid
-        ' leaves the table on save. The delete and the inserts run as separate commands with no
-        ' transaction: if an insert throws, the rows already deleted are not restored.
+        ' leaves the table on save. The delete and the inserts run in one transaction: if an
+        ' insert throws, it is rolled back and the rows already deleted are restored.
         Dim SQLDelDBIDString As String = "DELETE * FROM(Invoices) WHERE DBID = " & miDBID
         SQLcmdDelData = New OleDb.OleDbCommand(SQLDelDBIDString, DBConnLocal)
         DBConnLocal.Open()
-        DBConncmdDelDB = New OleDb.OleDbCommand(SQLDelDBIDString, DBConnLocal)
+        Dim DelTrans As OleDb.OleDbTransaction = DBConnLocal.BeginTransaction()
+        Try
+        DBConncmdDelDB = New OleDb.OleDbCommand(SQLDelDBIDString, DBConnLocal, DelTrans)
         DBConncmdDelDB.ExecuteNonQuery()
-        DBConnLocal.Close()
 
         RecNo = 0
 
@@ -102,7 +103,7 @@ Partial Public Class frmClients
                 SQLcmdUpdateData = New OleDb.OleDbCommand(SQLString, DBConncmdDelDBID)
                 ' One connection object is opened and closed once for every inserted row.
                 DBConncmdDelDBID.Open()
-                DBUpdateData = New OleDb.OleDbCommand(SQLString, DBConncmdDelDBID)
+                DBUpdateData = New OleDb.OleDbCommand(SQLString, DBConnLocal, DelTrans)
                 ' OleDb binds the ? placeholders by position, not by name, so these AddWithValue
                 ' calls must stay in the same order as the column list in SQLString.
                 DBUpdateData.Parameters.AddWithValue("@DBID", miDBID)
@@ -118,6 +119,13 @@ Partial Public Class frmClients
 
             RecNo = RecNo + 1
         Next row
+        DelTrans.Commit()
+        Catch
+        DelTrans.Rollback()
+        Throw
+        Finally
+        DBConnLocal.Close()
+        End Try
 
     End Sub
     ''' <summary>
@@ -147,9 +155,10 @@ Partial Public Class frmClients
         Dim SQLDelDBIDString As String = "DELETE * FROM(Expenses) WHERE DBID = " & miDBID
         SQLcmdDelData = New OleDb.OleDbCommand(SQLDelDBIDString, DBConnLocal)
         DBConnLocal.Open()
-        DBConncmdDelDB = New OleDb.OleDbCommand(SQLDelDBIDString, DBConnLocal)
+        Dim DelTrans As OleDb.OleDbTransaction = DBConnLocal.BeginTransaction()
+        Try
+        DBConncmdDelDB = New OleDb.OleDbCommand(SQLDelDBIDString, DBConnLocal, DelTrans)
         DBConncmdDelDB.ExecuteNonQuery()
-        DBConnLocal.Close()
 
         RecNo = 0
 
@@ -193,7 +202,7 @@ Partial Public Class frmClients
                 SQLString = "INSERT INTO Expenses (DBID, InvExpDat, InvExpVal, InvExpNot) VALUES (?, ?, ?, ?);"
                 SQLcmdUpdateData = New OleDb.OleDbCommand(SQLString, DBConncmdDelDBID)
                 DBConncmdDelDBID.Open()
-                DBUpdateData = New OleDb.OleDbCommand(SQLString, DBConncmdDelDBID)
+                DBUpdateData = New OleDb.OleDbCommand(SQLString, DBConnLocal, DelTrans)
                 DBUpdateData.Parameters.AddWithValue("@DBID", miDBID)
                 DBUpdateData.Parameters.AddWithValue("@InvExpDat", InvExpDat)
                 DBUpdateData.Parameters.AddWithValue("@InvExpVal", InvVal)
@@ -204,6 +213,13 @@ Partial Public Class frmClients
             End If
             RecNo = RecNo + 1
         Next row
+        DelTrans.Commit()
+        Catch
+        DelTrans.Rollback()
+        Throw
+        Finally
+        DBConnLocal.Close()
+        End Try
 
     End Sub
 
@@ -362,9 +378,8 @@ Partial Public Class frmClients
 
         Dim DBIDLong As Long
         ' Cells(8) supplies the DBID that every load and save keys on through miDBID.
-        ' Convert.ToInt16 limits it to -32768..32767; a DBID of 40000, for example, throws
-        ' OverflowException.
-        DBIDLong = Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value)
+        ' Convert.ToInt32 accepts any DBID that fits in miDBID.
+        DBIDLong = Convert.ToInt32(DataGridView1.CurrentRow.Cells(8).Value)
         miDBID = CType(DBIDLong, Integer)
 
         pnlTimesheet.Visible = True
@@ -451,9 +466,10 @@ Partial Public Class frmClients
         Dim SQLDelDBIDString As String = "DELETE * FROM(Timesheet) WHERE DBID = " & miDBID
         SQLcmdDelData = New OleDb.OleDbCommand(SQLDelDBIDString, DBConnLocal)
         DBConnLocal.Open()
-        DBConncmdDelDB = New OleDb.OleDbCommand(SQLDelDBIDString, DBConnLocal)
+        Dim DelTrans As OleDb.OleDbTransaction = DBConnLocal.BeginTransaction()
+        Try
+        DBConncmdDelDB = New OleDb.OleDbCommand(SQLDelDBIDString, DBConnLocal, DelTrans)
         DBConncmdDelDB.ExecuteNonQuery()
-        DBConnLocal.Close()
 
         RecNo = 0
 
@@ -501,7 +517,7 @@ Partial Public Class frmClients
                 SQLString = "INSERT INTO Timesheet (DBID, TimDat, NosHours, TimNot, TimNam) VALUES (?, ?, ?, ?, ?);"
                 SQLcmdUpdateData = New OleDb.OleDbCommand(SQLString, DBConncmdDelDBID)
                 DBConncmdDelDBID.Open()
-                DBUpdateData = New OleDb.OleDbCommand(SQLString, DBConncmdDelDBID)
+                DBUpdateData = New OleDb.OleDbCommand(SQLString, DBConnLocal, DelTrans)
                 DBUpdateData.Parameters.AddWithValue("@DBID", miDBID)
                 DBUpdateData.Parameters.AddWithValue("@TimDat", TimDat)
                 DBUpdateData.Parameters.AddWithValue("@NosHours", NosHours)
@@ -513,6 +529,13 @@ Partial Public Class frmClients
             End If
             RecNo = RecNo + 1
         Next row
+        DelTrans.Commit()
+        Catch
+        DelTrans.Rollback()
+        Throw
+        Finally
+        DBConnLocal.Close()
+        End Try
 
     End Sub
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -556,14 +579,14 @@ Partial Public Class frmClients
         Dim DBIDLong As Long
 
         ' A DBID of 0 is treated as no client selected.
-        If DataGridView1.CurrentRow.Cells(8).Value <> 0 Then
-            DBIDLong = Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value)
+        If DataGridView1.CurrentRow IsNot Nothing AndAlso DataGridView1.CurrentRow.Cells(8).Value <> 0 Then
+            DBIDLong = Convert.ToInt32(DataGridView1.CurrentRow.Cells(8).Value)
         Else
             MessageBox.Show("Please select the Client first", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
 
-        DBIDLong = Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value)
+        DBIDLong = Convert.ToInt32(DataGridView1.CurrentRow.Cells(8).Value)
         lblSupNam2.Text = DataGridView1.CurrentRow.Cells(0).Value
         grdDocs.Columns.Clear()
         Dim DBConnLocal As String
@@ -612,7 +635,7 @@ Partial Public Class frmClients
     ''' </summary>
     Private Sub btnCancelUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelUpdate.Click
         Dim DBIDLong As Long
-        DBIDLong = Convert.ToInt16(DataGridView1.CurrentRow.Cells(8).Value)
+        DBIDLong = Convert.ToInt32(DataGridView1.CurrentRow.Cells(8).Value)
         miDBID = CType(DBIDLong, Integer)
         lblCliNam.Text = DataGridView1.CurrentRow.Cells(0).Value
         GetInvExpGridData()

@@ -45,6 +45,8 @@ Namespace Global.System.Data.OleDb
         Friend Db As SqliteConnection
         ''' <summary>The tables whose column types are kept on this connection (Jet.KeepTypes).</summary>
         Friend ReadOnly Kept As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+        ''' <summary>The transaction begun on this connection and not yet committed or rolled back.</summary>
+        Friend Pending As OleDbTransaction
 
         ''' <summary>Takes the Jet connection string: Data Source is the file; the provider and the
         ''' password are ignored (a SQLite file has none).</summary>
@@ -62,9 +64,38 @@ Namespace Global.System.Data.OleDb
 
         Public Sub Close()
             If Db Is Nothing Then Exit Sub
+            ' Closing with a transaction pending rolls it back, as Jet does.
             Db.Dispose()
             Db = Nothing
+            Pending = Nothing
             Kept.Clear()
+        End Sub
+
+        Public Function BeginTransaction() As OleDbTransaction
+            If Db Is Nothing Then Throw New InvalidOperationException("BeginTransaction requires an open and available Connection. The connection's current state is closed.")
+            If Pending IsNot Nothing Then Throw New InvalidOperationException("OleDbConnection does not support parallel transactions.")
+            Pending = New OleDbTransaction(Me, Db.BeginTransaction())
+            Return Pending
+        End Function
+    End Class
+
+    Public Class OleDbTransaction
+        Private ReadOnly Connection As OleDbConnection
+        Private ReadOnly Work As SqliteTransaction
+
+        Friend Sub New(connection As OleDbConnection, work As SqliteTransaction)
+            Me.Connection = connection
+            Me.Work = work
+        End Sub
+
+        Public Sub Commit()
+            Work.Commit()
+            Connection.Pending = Nothing
+        End Sub
+
+        Public Sub Rollback()
+            Work.Rollback()
+            Connection.Pending = Nothing
         End Sub
     End Class
 
@@ -72,6 +103,7 @@ Namespace Global.System.Data.OleDb
         Friend ReadOnly Sql As String
         Friend ReadOnly Connection As OleDbConnection
         Public ReadOnly Property Parameters As New OleDbParameterCollection
+        Public Property Transaction As OleDbTransaction
 
         Public Sub New()
         End Sub
@@ -79,6 +111,11 @@ Namespace Global.System.Data.OleDb
         Public Sub New(cmdText As String, connection As OleDbConnection)
             Sql = cmdText
             Me.Connection = connection
+        End Sub
+
+        Public Sub New(cmdText As String, connection As OleDbConnection, transaction As OleDbTransaction)
+            Me.New(cmdText, connection)
+            Me.Transaction = transaction
         End Sub
 
         Public Function ExecuteNonQuery() As Integer
@@ -92,6 +129,7 @@ Namespace Global.System.Data.OleDb
         Friend Function ToSqlite(method As String) As SqliteCommand
             If Connection Is Nothing Then Throw New InvalidOperationException(method & ": Connection property has not been initialized.")
             If Connection.Db Is Nothing Then Throw New InvalidOperationException(method & " requires an open and available Connection. The connection's current state is closed.")
+            If Connection.Pending IsNot Nothing AndAlso Connection.Pending IsNot Transaction Then Throw New InvalidOperationException(method & " requires the command to have a transaction when the connection assigned to the command is in a pending local transaction.")
             Dim count As Integer
             Dim text = Jet.Translate(Sql, count)
             Jet.KeepTypes(Connection, text)

@@ -354,4 +354,27 @@ Public Class ClientsTests
         Assert.True(Session.Menu.pnlCpyMenu.Visible)
     End Sub
 
+    <Fact>
+    Public Sub AClientWhoseIdIsPast32767OpensForEditing()
+        Session.OpenCompany()
+        AddRow("Anna", "Ben", "Live", "Y")
+        TestDb.Execute(gsCtrlDBFile, "UPDATE ClientDBs SET DBID = 40000")
+        Dim f = Open()
+        Ui.Click(f.btnEdi)
+        Assert.True(f.pnlSupMnt.Visible)
+        Assert.Equal("Anna", f.txtBride.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ExportQuotesANameHoldingAComma()
+        Session.OpenCompany()
+        AddRow("Smith, Anna", "Ben", "Live", "Y")
+        Dim file = Path.Combine(TestDb.Folder, "clients.csv")
+        Dim f = Open()
+        Ui.Click(f.btnExp)
+        ToDo.ChooseFile(f.SaveFileDialog1, file)
+        Ui.Click(f.btnExport)
+        Assert.StartsWith("""Smith, Anna & Ben"",""Smith, Anna"",Ben,""1 High St"",AB1 2CD,", IO.File.ReadAllLines(file)(1))
+    End Sub
+
 End Class
