@@ -244,7 +244,7 @@ Partial Class frmDayPlanner
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(625, 56)
         Me.Label3.TabIndex = 68
-        Me.Label3.Text = "Please use 24hr clock for the time, e.g. 8pm would be 22:00 and 9:30am would be 0" & _
+        Me.Label3.Text = "Please use 24hr clock for the time, e.g. 8pm would be 20:00 and 9:30am would be 0" & _
             "9:30" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Use Add a Plan" & _
             " to enter another day planner for a different person"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
