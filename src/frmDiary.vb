@@ -84,7 +84,7 @@ Public Class frmDiary
             Dim Reg1ForSearch As String
             ' Jet reads #...# date literals as month/day/year whatever the locale, so day 3 of
             ' month 4 must be written 04/03.
-            Reg1ForSearch = Format(Today, "MM/dd/yyyy")
+            Reg1ForSearch = Format(Today, "MM\/dd\/yyyy")
             strSQL = "SELECT * FROM Diary WHERE (((DryDat) >= #" & Reg1ForSearch & "#)) ORDER BY DryDat;"
         ElseIf optDatBet.Checked Then
             Dim Reg1ForSearch As String, Reg2ForSearch As String
@@ -95,8 +95,8 @@ Public Class frmDiary
             ' Format drops the pickers' time of day, so both bounds are whole dates and Between
             ' includes both ends.
             strSQL = "SELECT * FROM Diary WHERE (((DryDat) Between #" & _
-             Format(datFromDat.Value, "MM/dd/yyyy") & "# AND #" & _
-             Format(datToDat.Value, "MM/dd/yyyy") & "#))  ORDER BY DryDat;"
+             Format(datFromDat.Value, "MM\/dd\/yyyy") & "# AND #" & _
+             Format(datToDat.Value, "MM\/dd\/yyyy") & "#))  ORDER BY DryDat;"
 
         End If
         odaNote = New OleDb.OleDbDataAdapter(strSQL, strConnNote)
@@ -195,7 +195,7 @@ Public Class frmDiary
         Dim DryIDForSearch As Long
 
         ' The key comes from the hidden first column of the row that has the focus.
-        DryIDForSearch = Convert.ToInt16(Me.DataGridView1.CurrentRow.Cells(0).Value)
+        DryIDForSearch = Convert.ToInt32(Me.DataGridView1.CurrentRow.Cells(0).Value)
 
         strConnDry = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
         gsCtrlDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
@@ -265,8 +265,8 @@ Public Class frmDiary
         Dim DryIDForSearch As Long
 
         ' An ID of 0 is treated as no entry selected.
-        If Convert.ToInt16(Me.DataGridView1.CurrentRow.Cells(0).Value) <> 0 Then
-            DryIDForSearch = Convert.ToInt16(Me.DataGridView1.CurrentRow.Cells(0).Value)
+        If Convert.ToInt32(Me.DataGridView1.CurrentRow.Cells(0).Value) <> 0 Then
+            DryIDForSearch = Convert.ToInt32(Me.DataGridView1.CurrentRow.Cells(0).Value)
         Else
             MessageBox.Show("Please select the Diary Entry you wish to edit.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
@@ -316,6 +316,7 @@ Public Class frmDiary
             strSQL = strSQLInsert
             Dim commUR As OleDb.OleDbCommand
             commUR = New OleDb.OleDbCommand(strSQL, connWEDDINGPLANNERS)
+            Try
             connWEDDINGPLANNERS.Open()
 
             cmdInsert = New OleDb.OleDbCommand(strSQL, connWEDDINGPLANNERS)
@@ -327,7 +328,9 @@ Public Class frmDiary
             cmdInsert.Parameters.AddWithValue("@DryNotes", txtDryNotes.Text)
             cmdInsert.ExecuteNonQuery()
 
+            Finally
             connWEDDINGPLANNERS.Close()
+            End Try
             ' The reminder is written on its own connection after the diary row has already been
             ' committed. The two inserts are not one transaction.
             If strCreInd = "Y" Then
@@ -340,6 +343,7 @@ Public Class frmDiary
                 strSQLInsert = "INSERT INTO Remind (Dat, Txt, Start) VALUES (?, ?, ""Y"")"
                 strSQL = strSQLInsert
                 commUR = New OleDb.OleDbCommand(strSQL, connWEDDINGPLANNERS)
+                Try
                 connWEDDINGPLANNERS.Open()
 
                 cmdInsert2 = New OleDb.OleDbCommand(strSQL, connWEDDINGPLANNERS)
@@ -347,7 +351,9 @@ Public Class frmDiary
                 cmdInsert2.Parameters.AddWithValue("@Txt", cboDryNam.Text & " - " & txtDryTask.Text)
                 cmdInsert2.ExecuteNonQuery()
 
+                Finally
                 connWEDDINGPLANNERS.Close()
+                End Try
             End If
 
             MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
@@ -372,9 +378,10 @@ Public Class frmDiary
             ' The row to update is taken from the grid's current row at save time. This relies on
             ' the selection not changing while the entry panel covers the grid.
             strSQL1 = "Update Diary SET DryDat = ?, DryNam = ?, DryTask = ?, DryNotes = ?" & _
-             " WHERE DryID = " & Convert.ToInt16(Me.DataGridView1.CurrentRow.Cells(0).Value) & ";"
+             " WHERE DryID = " & Convert.ToInt32(Me.DataGridView1.CurrentRow.Cells(0).Value) & ";"
             Dim commUR As OleDb.OleDbCommand
             commUR = New OleDb.OleDbCommand(strSQL1, connWEDDINGPLANNERS1)
+            Try
             connWEDDINGPLANNERS1.Open()
 
             ' Same rule as the insert: order must match DryDat, DryNam, DryTask, DryNotes in the
@@ -386,7 +393,9 @@ Public Class frmDiary
             commUR1.Parameters.AddWithValue("@DryNotes", txtDryNotes.Text)
             commUR1.ExecuteNonQuery()
 
+            Finally
             connWEDDINGPLANNERS1.Close()
+            End Try
             MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
             mMode = ""
             pnlReminders.Visible = True
@@ -418,8 +427,8 @@ Public Class frmDiary
         Dim strSQLDelete As String
         Dim strSQL As String
         Dim DryIDForDelete As Long
-        If Convert.ToInt16(Me.DataGridView1.CurrentRow.Cells(0).Value) <> 0 Then
-            DryIDForDelete = Convert.ToInt16(Me.DataGridView1.CurrentRow.Cells(0).Value)
+        If Convert.ToInt32(Me.DataGridView1.CurrentRow.Cells(0).Value) <> 0 Then
+            DryIDForDelete = Convert.ToInt32(Me.DataGridView1.CurrentRow.Cells(0).Value)
         Else
             MessageBox.Show("Please select the Diary Entry you wish to delete.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
@@ -428,7 +437,7 @@ Public Class frmDiary
         ' The key is read again after confirmation. The earlier read only checks that a row is
         ' selected.
         If MessageBox.Show("Are you sure you wish to delete this Diary Entry?", "Confetti and Cake Professional", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.No Then Exit Sub
-        DryIDForDelete = Convert.ToInt16(Me.DataGridView1.CurrentRow.Cells(0).Value)
+        DryIDForDelete = Convert.ToInt32(Me.DataGridView1.CurrentRow.Cells(0).Value)
 
         cmdDelete = New OleDb.OleDbCommand
         connWEDDINGPLANNERS = New _
@@ -440,12 +449,15 @@ Public Class frmDiary
         strSQL = strSQLDelete
         Dim commUR As OleDb.OleDbCommand
         commUR = New OleDb.OleDbCommand(strSQL, connWEDDINGPLANNERS)
+        Try
         connWEDDINGPLANNERS.Open()
 
         cmdDelete = New OleDb.OleDbCommand(strSQL, connWEDDINGPLANNERS)
         cmdDelete.ExecuteNonQuery()
 
+        Finally
         connWEDDINGPLANNERS.Close()
+        End Try
         DisplayData()
     End Sub
 
