@@ -416,11 +416,19 @@ Partial Public Class frmDress
         Dim sSQL As String = "UPDATE Dress SET DressNotes = ?"
         Dim cmditem As OleDbCommand = New OleDbCommand(sSQL, DBCONN)
 
-        DBCONN.Open()
-        CMD = New OleDbCommand(sSQL, DBCONN)
-        CMD.Parameters.AddWithValue("@DressNotes", txtNotes.Text)
-        CMD.ExecuteNonQuery()
-        DBCONN.Close()
+        Dim lRows As Integer
+        Try
+            DBCONN.Open()
+            CMD = New OleDbCommand(sSQL, DBCONN)
+            CMD.Parameters.AddWithValue("@DressNotes", txtNotes.Text)
+            lRows = CMD.ExecuteNonQuery()
+        Finally
+            DBCONN.Close()
+        End Try
+        If lRows = 0 Then
+            MessageBox.Show("The notes could not be saved because no dress details have been saved yet." & vbCrLf & "Please save the dress details first.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
     End Sub
@@ -428,6 +436,7 @@ Partial Public Class frmDress
     Private Sub btnNot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNot.Click
         pnlNotes.Visible = True
         pnlNotes.BringToFront()
+        pnlAttach.Visible = False
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
     End Sub
@@ -511,10 +520,10 @@ Partial Public Class frmDress
 
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
 
-        ' The dialog result is not checked. The text box takes whatever FileName holds after the
-        ' dialog closes.
-        OpenFileDialog1.ShowDialog()
-        txtFilePath.Text = OpenFileDialog1.FileName
+        ' The text box takes the chosen file only when the dialog is closed with OK.
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
 
     End Sub
 
@@ -546,10 +555,9 @@ Partial Public Class frmDress
         Dim sConnectionString As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         DBCONN = New OleDbConnection(sConnectionString)
 
-        ' From here to the end of the method, any statement that throws is skipped and the next
-        ' one still runs. The success message below therefore appears whether or not the delete
-        ' and insert worked.
-        On Error Resume Next
+        ' If the delete or insert throws, the handler at the end of the method closes the
+        ' connection and reports the failure instead of the success message.
+        On Error GoTo SaveDocErr
         ' Deleting first keeps one row per category and file path. Attaching the same file again
         ' replaces its description instead of adding a duplicate row.
         sSQL = "DELETE * FROM ToDoFiles WHERE CatID = " & mlCatID & " AND FilePath = ?"
@@ -574,6 +582,7 @@ Partial Public Class frmDress
         CMD.ExecuteNonQuery()
         DBCONN.Close()
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
+        On Error Resume Next
 
         ' Clearing the old columns lets the rebound table create its own columns at indexes 0 to
         ' 3.
@@ -597,6 +606,11 @@ Partial Public Class frmDress
         Else
             grdDocs.Visible = False
         End If
+        Exit Sub
+
+SaveDocErr:
+        DBCONN.Close()
+        MessageBox.Show("The file could not be attached." & vbCrLf & Err.Description, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
     End Sub
 
