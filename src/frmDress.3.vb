@@ -26,11 +26,13 @@ Partial Public Class frmDress
 
         Dim cmd As New OleDb.OleDbCommand(s, cn)
         cn.Open()
-        c = New OleDb.OleDbCommand(s, cn)
-        c.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-        c.ExecuteNonQuery()
-
-        cn.Close()
+        Try
+            c = New OleDb.OleDbCommand(s, cn)
+            c.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
+            c.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
         ' Columns are cleared so the grid builds them afresh from the reloaded table. Columns 2
         ' and 3 must stay the file path and description, because CellClick reads them by index.
         grdDocs.Columns.Clear()
@@ -162,6 +164,10 @@ Partial Public Class frmDress
 
     Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
+        If cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         Dim c As New OleDb.OleDbCommand
         Dim s As String
         Dim cn As Object
@@ -171,10 +177,9 @@ Partial Public Class frmDress
 
         Dim sOrdDat As String
         If chkOrdDat.Checked Then
-            sOrdDat = datOrdDat.Value
-            ' The DateTime value is turned into text in the current culture and cut to its first
-            ' 10 characters to drop the time. The cut assumes a 10-character short date such as
-            ' dd/MM/yyyy. Under another format it lands elsewhere in the text.
+            sOrdDat = datOrdDat.Value.ToShortDateString()
+            ' The date is turned into short-date text in the current culture, which carries no
+            ' time, and is kept to at most 10 characters.
             sOrdDat = Strings.Left(sOrdDat, 10)
         Else
             ' An unchecked date is stored, and later sent to the calendar, as an empty string.
@@ -183,7 +188,7 @@ Partial Public Class frmDress
 
         Dim sOrdDat2 As String
         If chkOrdDat2.Checked Then
-            sOrdDat2 = datOrdDat2.Value
+            sOrdDat2 = datOrdDat2.Value.ToShortDateString()
             sOrdDat2 = Strings.Left(sOrdDat2, 10)
         Else
             sOrdDat2 = ""
@@ -191,7 +196,7 @@ Partial Public Class frmDress
 
         Dim sFitDat As String
         If chkFitDat.Checked Then
-            sFitDat = datFitDat.Value
+            sFitDat = datFitDat.Value.ToShortDateString()
             sFitDat = Strings.Left(sFitDat, 10)
         Else
             sFitDat = ""
@@ -199,7 +204,7 @@ Partial Public Class frmDress
 
         Dim sFitDat2 As String
         If chkFitDat2.Checked Then
-            sFitDat2 = datFitDat2.Value
+            sFitDat2 = datFitDat2.Value.ToShortDateString()
             sFitDat2 = Strings.Left(sFitDat2, 10)
         Else
             sFitDat2 = ""
@@ -207,7 +212,7 @@ Partial Public Class frmDress
 
         Dim sAltDat As String
         If chkAltDat.Checked Then
-            sAltDat = datAltDat.Value
+            sAltDat = datAltDat.Value.ToShortDateString()
             sAltDat = Strings.Left(sAltDat, 10)
         Else
             sAltDat = ""
@@ -215,7 +220,7 @@ Partial Public Class frmDress
 
         Dim sAltDat2 As String
         If chkAltDat2.Checked Then
-            sAltDat2 = datAltDat2.Value
+            sAltDat2 = datAltDat2.Value.ToShortDateString()
             sAltDat2 = Strings.Left(sAltDat2, 10)
         Else
             sAltDat2 = ""
@@ -223,7 +228,7 @@ Partial Public Class frmDress
 
         Dim sAltFitDat As String
         If chkAltFitDat.Checked Then
-            sAltFitDat = datAltFitDat.Value
+            sAltFitDat = datAltFitDat.Value.ToShortDateString()
             sAltFitDat = Strings.Left(sAltFitDat, 10)
         Else
             sAltFitDat = ""
@@ -231,7 +236,7 @@ Partial Public Class frmDress
 
         Dim sAltFitDat2 As String
         If chkAltFitDat2.Checked Then
-            sAltFitDat2 = datAltFitDat2.Value
+            sAltFitDat2 = datAltFitDat2.Value.ToShortDateString()
             sAltFitDat2 = Strings.Left(sAltFitDat2, 10)
         Else
             sAltFitDat2 = ""
@@ -239,7 +244,7 @@ Partial Public Class frmDress
 
         Dim sDelDat As String
         If chkDelDat.Checked Then
-            sDelDat = datDelDat.Value
+            sDelDat = datDelDat.Value.ToShortDateString()
             sDelDat = Strings.Left(sDelDat, 10)
         Else
             sDelDat = ""
@@ -307,8 +312,8 @@ Partial Public Class frmDress
         If txtBVeilCos.Text = "" Then
             txtBVeilCos.Text = "0"
         End If
-        ' Only these five costs are tested. The other amounts and all counts reach CDec untested,
-        ' and non-numeric text there makes CDec throw instead of showing this message.
+        ' These five costs are tested here and the other amounts and counts in the loop below, so
+        ' non-numeric text shows a message before CDec runs.
         If IsNumeric(txtBDressCos.Text) = False Then
             MessageBox.Show("Please enter the costs without the currency symbol", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtBDressCos.Focus()
@@ -334,6 +339,13 @@ Partial Public Class frmDress
             txtBMDressCos.Focus()
             Exit Sub
         End If
+        For Each tb As Control In New Control() {txtBMDressNum, txtBMHairCos, txtBMHairNum, txtBMJewelCos, txtBMJewelNum, txtBMShoeCos, txtBMShoeNum, txtBShoeCos, txtBTiaCos, txtBVeilCos}
+            If IsNumeric(tb.Text) = False Then
+                MessageBox.Show("Please enter the costs and numbers as figures without the currency symbol", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                tb.Focus()
+                Exit Sub
+            End If
+        Next
 
         ' CDec parses with the current culture, so the decimal separator follows the user's
         ' regional settings. Counts are held as Decimal as well.
@@ -354,14 +366,15 @@ Partial Public Class frmDress
         Dim BVeilCos As Decimal = CDec(txtBVeilCos.Text)
 
         ' This form keeps Dress to one row: every save removes all rows and inserts a fresh one.
-        ' The delete and the insert run on separate opens with no transaction between them, so if
-        ' the insert throws, the table is left with no row.
+        ' The delete and the insert run in one transaction on one open, so if the insert throws,
+        ' the delete is rolled back and the old row stays.
         s = "DELETE * FROM Dress"
         Dim cmd As New OleDb.OleDbCommand(s, cn)
         cn.Open()
-        c = New OleDb.OleDbCommand(s, cn)
+        Try
+        Dim tr As OleDbTransaction = cn.BeginTransaction()
+        c = New OleDb.OleDbCommand(s, cn, tr)
         c.ExecuteNonQuery()
-        cn.Close()
 
         ' There are forty columns, four rows of ten ? markers and forty parameters below. Adding
         ' or moving a column means changing all three together.
@@ -372,8 +385,7 @@ Partial Public Class frmDress
         "?,?,?,?,?,?,?,?,?,?)"
 
         cmd = New OleDb.OleDbCommand(s, cn)
-        cn.Open()
-        c = New OleDb.OleDbCommand(s, cn)
+        c = New OleDb.OleDbCommand(s, cn, tr)
         ' OLE DB binds the ? markers by position, not by name, so these AddWithValue calls must
         ' follow the column list above one for one, and the names given here are ignored. AltDat,
         ' AltFitDat, AltDat2 and AltFitDat2 follow the column order, which differs from the order
@@ -419,7 +431,10 @@ Partial Public Class frmDress
         c.Parameters.AddWithValue("@DelInfo", txtDelInfo.Text)
         c.Parameters.AddWithValue("@DressNotes", txtNotes.Text)
         c.ExecuteNonQuery()
+        tr.Commit()
+        Finally
         cn.Close()
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
