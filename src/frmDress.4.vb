@@ -100,9 +100,12 @@ Partial Public Class frmDress
         Dim sSQL As String = "DELETE * FROM Dress"
         Dim MyCommand As New OleDbCommand(sSQL, myConnection)
         myConnection.Open()
-        myCmd = New OleDbCommand(sSQL, myConnection)
-        myCmd.ExecuteNonQuery()
-        myConnection.Close()
+        Try
+            myCmd = New OleDbCommand(sSQL, myConnection)
+            myCmd.ExecuteNonQuery()
+        Finally
+            myConnection.Close()
+        End Try
 
         'clear to do date
         UpdateCountDownCalendar("", "AUTO", "Dress.OrdDat", "", 0)
