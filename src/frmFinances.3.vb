@@ -82,7 +82,7 @@ Partial Public Class frmFinances
             sToday = Today
             ' Jet reads #...# date literals as month/day/year whatever the Windows locale, so
             ' today is formatted MM/dd/yyyy. This replaces the value assigned on the line above.
-            sToday = Format(Today, "MM/dd/yyyy")
+            sToday = Format(Today, "MM\/dd\/yyyy")
             ' An invoice is overdue only if its due date is strictly before today and it is still
             ' unpaid. An invoice due today is not counted.
             strOWnRecs = "SELECT Sum([InvExpVal]) AS TotOverdueInv FROM Invoices WHERE InvDueDat < #" & sToday & "# AND  (((Invoices.InvPaidDat)=#1/1/1980#));"
@@ -178,7 +178,7 @@ Partial Public Class frmFinances
         Else
             strOutstandGrid = "SELECT ClientDBs.DBDesc, Invoices.InvExpID, Invoices.InvExpDat, Invoices.InvExpVal, Invoices.InvExpNot, Invoices.InvDueDat, Invoices.InvPaidDat " & _
                  "FROM Invoices LEFT JOIN ClientDBs ON Invoices.DBID = ClientDBs.DBID " & _
-                  "WHERE (((Invoices.InvExpDat) Between #" & Format(datInvFromDat.Value, "MM/dd/yyyy") & "# AND #" & Format(datInvToDat.Value, "MM/dd/yyyy") & "#))"
+                  "WHERE (((Invoices.InvExpDat) Between #" & Format(datInvFromDat.Value, "MM\/dd\/yyyy") & "# AND #" & Format(datInvToDat.Value, "MM\/dd\/yyyy") & "#))"
         End If
 
         dacOutstandGrid = New System.Data.OleDb.OleDbDataAdapter(strOutstandGrid, strConnection)
@@ -243,7 +243,7 @@ Partial Public Class frmFinances
         Else
             strExpenseGrid = "SELECT ClientDBs.DBDesc, Expenses.InvExpID, Expenses.InvExpDat, Expenses.InvExpVal, Expenses.InvExpNot " & _
                  "FROM Expenses LEFT JOIN ClientDBs ON Expenses.DBID = ClientDBs.DBID " & _
-                  "WHERE (((Expenses.InvExpDat) Between #" & Format(datExpFromDat.Value, "MM/dd/yyyy") & "# AND #" & Format(datExpToDat.Value, "MM/dd/yyyy") & "#))"
+                  "WHERE (((Expenses.InvExpDat) Between #" & Format(datExpFromDat.Value, "MM\/dd\/yyyy") & "# AND #" & Format(datExpToDat.Value, "MM\/dd\/yyyy") & "#))"
         End If
 
         dacExpenseGrid = New System.Data.OleDb.OleDbDataAdapter(strExpenseGrid, strConnection)

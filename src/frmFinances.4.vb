@@ -462,7 +462,7 @@ Partial Public Class frmFinances
             If Mid(myDat2, 9, 1) = " " Then myDat2 = Strings.Left(myDat2, 8)
 
             SQLstr = "SELECT ClientDBs.DBDesc, Timesheet.TimDat, Timesheet.NosHours, Timesheet.TimNot, Timesheet.TimNam FROM ClientDBs INNER JOIN Timesheet ON ClientDBs.DBID = Timesheet.DBID" _
-            & " " & "WHERE (((Timesheet.[TimDat]) Between #" & Format(Me.datTimFrom.Value, "MM/dd/yyyy") & "# AND #" & Format(Me.datTimTo.Value, "MM/dd/yyyy") & "#));"
+            & " " & "WHERE (((Timesheet.[TimDat]) Between #" & Format(Me.datTimFrom.Value, "MM\/dd\/yyyy") & "# AND #" & Format(Me.datTimTo.Value, "MM\/dd\/yyyy") & "#));"
         Else
             SQLstr = "SELECT ClientDBs.DBDesc, Timesheet.TimDat, Timesheet.NosHours, Timesheet.TimNot, Timesheet.TimNam FROM ClientDBs INNER JOIN Timesheet ON ClientDBs.DBID = Timesheet.DBID;"
             Me.optTimAllTim.Checked = True
