@@ -484,8 +484,11 @@ Partial Public Class frmFinances
             If lstrInvNot = Nothing Then
                 lstrInvNot = ""
             End If
-            lstrInvPae = grdInv.Rows(CInt(nRecIndex)).Cells(5).Value
-            lstrInvDae = grdInv.Rows(CInt(nRecIndex)).Cells(6).Value
+            ' An invoice with no due or paid date gets 01/01/1980, as expenses do.
+            lstrInvPae = Convert.ToString(grdInv.Rows(CInt(nRecIndex)).Cells(5).Value)
+            If lstrInvPae = "" Then lstrInvPae = "01/01/1980"
+            lstrInvDae = Convert.ToString(grdInv.Rows(CInt(nRecIndex)).Cells(6).Value)
+            If lstrInvDae = "" Then lstrInvDae = "01/01/1980"
 
             Dim InvDat As Date
             ' The date is converted before the ID check, so unreadable date text in any row stops
@@ -497,7 +500,7 @@ Partial Public Class frmFinances
 
                 lstrSQLCmd = "INSERT INTO TempFinPrint (InvExpTyp, DBID, InvExpID, InvExpDat, InvExpVal, InvExpNot, InvDueDat, InvPaidDat, DBDesc) "
                 lstrSQLCmd = lstrSQLCmd & "VALUES (""" & lstrInvTyp & """,0," & lInvidn & _
-                             ",?," & lInvAmt & ",?,?,?,?);"
+                             ",?," & lInvAmt.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",?,?,?,?);"
 
                 oDatacommand = New OleDbCommand(lstrSQLCmd, oConnection)
                 oConnection.Open()
@@ -584,7 +587,7 @@ Partial Public Class frmFinances
                 ' The amount is negated, so an expense of 150 is stored as -150 and added to an
                 ' invoice of 500 gives 350.
                 lSQLCmd = lSQLCmd & "VALUES (""" & lstrInvTyp & """,0," & lInvidn & _
-                             ",?," & -lInvAmt & ",?,""" & lstrInvPae & _
+                             ",?," & (-lInvAmt).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",?,""" & lstrInvPae & _
                              """,""" & lstrInvDae & """,?);"
 
                 oDatacommand = New OleDbCommand(lSQLCmd, oConnection)

@@ -157,4 +157,11 @@ Public Class FinancesTests
                      TestDb.Query(gsCtrlDBFile, "SELECT InvExpTyp, DBDesc, InvExpVal, InvExpNot FROM TempFinPrint").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
     End Sub
 
+    <Fact>
+    Public Sub AnInvoiceWithNoDueOrPaidDateIsPrinted()
+        Dim f = Open(Sub() TestDb.Execute(gsCtrlDBFile, "INSERT INTO Invoices (DBID, InvExpDat, InvExpVal, InvExpNot) VALUES (?, ?, 200, 'Deposit')", TestDb.NewClient("Anna", "Ben"), New Date(2030, 1, 10)))
+        Ui.Click(f.btnPrtFin)
+        Assert.Equal({"Invoice|Anna & Ben|200|Deposit"}, TestDb.Query(gsCtrlDBFile, "SELECT InvExpTyp, DBDesc, InvExpVal, InvExpNot FROM TempFinPrint").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
+    End Sub
+
 End Class
