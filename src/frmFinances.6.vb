@@ -18,14 +18,17 @@ Partial Public Class frmFinances
         & ",?,?,?);"
         Dim dbInsertCommand As New OleDbCommand(sInsertQuery, dbConnection)
         dbConnection.Open()
+        Try
         dbCommand = New OleDbCommand(sInsertQuery, dbConnection)
         ' OleDb ignores parameter names and binds each ? by position, so these three must stay in
         ' the order InvExpDat, InvExpVal, InvExpNot used in the insert.
-        dbCommand.Parameters.AddWithValue("?", Strings.Left(datExpDat.Value, 10))
+        dbCommand.Parameters.AddWithValue("?", datExpDat.Value.Date)
         dbCommand.Parameters.AddWithValue("?", txtInvExpVal.Text)
         dbCommand.Parameters.AddWithValue("?", txtInvExpNot.Text)
         dbCommand.ExecuteNonQuery()
+        Finally
         dbConnection.Close()
+        End Try
         MessageBox.Show("Data saved successfully", _
             "Confetti and Cake Professional", _
         MessageBoxButtons.OK, MessageBoxIcon.None)
