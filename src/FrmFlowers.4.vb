@@ -12,10 +12,10 @@ Partial Public Class frmFlowers
         Dim sConDat As String
 
         ' An unchecked box stores an empty string, and the same empty value is passed to
-        ' UpdateCountDownCalendar below. The picker value is converted to text in the current
-        ' culture and cut to its first ten characters.
+        ' UpdateCountDownCalendar below. The picker value is converted to short date text in the
+        ' current culture and cut to its first ten characters.
         If chkConDat.Checked = True Then
-            sConDat = datConDat.Value
+            sConDat = datConDat.Value.ToShortDateString()
             sConDat = Strings.Left(sConDat, 10)
         Else
             sConDat = ""
@@ -23,7 +23,7 @@ Partial Public Class frmFlowers
 
         Dim sProvBkDat As String
         If chkProvBkDat.Checked = True Then
-            sProvBkDat = datProvBkDat.Value
+            sProvBkDat = datProvBkDat.Value.ToShortDateString()
             sProvBkDat = Strings.Left(sProvBkDat, 10)
         Else
             sProvBkDat = ""
@@ -31,7 +31,7 @@ Partial Public Class frmFlowers
 
         Dim sBkCon As String
         If chkBkCon.Checked = True Then
-            sBkCon = datBkCon.Value
+            sBkCon = datBkCon.Value.ToShortDateString()
             sBkCon = Strings.Left(sBkCon, 10)
         Else
             sBkCon = ""
@@ -39,7 +39,7 @@ Partial Public Class frmFlowers
 
         Dim sDelDat As String
         If chkDelDat.Checked = True Then
-            sDelDat = datDelDat.Value
+            sDelDat = datDelDat.Value.ToShortDateString()
             sDelDat = Strings.Left(sDelDat, 10)
         Else
             sDelDat = ""
@@ -78,29 +78,40 @@ Partial Public Class frmFlowers
             txtPewNum.Text = "0"
         End If
 
+        If cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+
         'Delete existing entry
         sData = "DELETE * FROM Flowers"
         Dim cmdDelete As New OleDb.OleDbCommand(sData, conx)
         ' Flowers is treated as a single-row table: every row is deleted and the current screen is
         ' inserted fresh, so there is no key or WHERE clause.
         conx.Open()
-        cmdInsert = New OleDb.OleDbCommand(sData, conx)
-        cmdInsert.ExecuteNonQuery()
-        conx.Close()
+        Try
+            cmdInsert = New OleDb.OleDbCommand(sData, conx)
+            cmdInsert.ExecuteNonQuery()
+        Finally
+            conx.Close()
+        End Try
 
         sData = "INSERT INTO Flowers (SupID, BBouNum, BBouDes, BMBouNum, BMBouDes, FGPosNum, FGPosDes, ButNum, ButDes, RegNum, RegDes, RecNum, RecDes, TableNum, TableDes, CakeNum, CakeDes, AltarNum, AltarDes, PewNum, PewDes, ConDat, ProvBkDat, BkCon, DelDat, DelCol, DelWho, DelInfo, FlowerNotes) "
         sData = sData & "VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
 
         cmdDelete = New OleDb.OleDbCommand(sData, conx)
         conx.Open()
-        cmdInsert = New OleDb.OleDbCommand(sData, conx)
-        ' Values bind by position, not by name: this list must keep the same order and count (29)
-        ' as the column list and the ? placeholders above.
-        For Each oValue As Object In New Object() {cboSupplier.SelectedValue, txtBBouNum.Text, txtBBouDes.Text, txtBMBouNum.Text, txtBMBouDes.Text, txtFGPosNum.Text, txtFGPosDes.Text, txtButNum.Text, txtButDes.Text, txtRegNum.Text, txtRegDes.Text, txtRecNum.Text, txtRecDes.Text, txtTableNum.Text, txtTableDes.Text, txtCakeNum.Text, txtCakeDes.Text, txtAltarNum.Text, txtAltarDes.Text, txtPewNum.Text, txtPewDes.Text, sConDat, sProvBkDat, sBkCon, sDelDat, cboDelCol.Text, txtDelWho.Text, txtDelInfo.Text, txtNotes.Text}
-            cmdInsert.Parameters.AddWithValue("?", oValue)
-        Next
-        cmdInsert.ExecuteNonQuery()
-        conx.Close()
+        Try
+            cmdInsert = New OleDb.OleDbCommand(sData, conx)
+            ' Values bind by position, not by name: this list must keep the same order and count (29)
+            ' as the column list and the ? placeholders above.
+            For Each oValue As Object In New Object() {cboSupplier.SelectedValue, txtBBouNum.Text, txtBBouDes.Text, txtBMBouNum.Text, txtBMBouDes.Text, txtFGPosNum.Text, txtFGPosDes.Text, txtButNum.Text, txtButDes.Text, txtRegNum.Text, txtRegDes.Text, txtRecNum.Text, txtRecDes.Text, txtTableNum.Text, txtTableDes.Text, txtCakeNum.Text, txtCakeDes.Text, txtAltarNum.Text, txtAltarDes.Text, txtPewNum.Text, txtPewDes.Text, sConDat, sProvBkDat, sBkCon, sDelDat, cboDelCol.Text, txtDelWho.Text, txtDelInfo.Text, txtNotes.Text}
+                cmdInsert.Parameters.AddWithValue("?", oValue)
+            Next
+            cmdInsert.ExecuteNonQuery()
+        Finally
+            conx.Close()
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -267,9 +278,12 @@ Partial Public Class frmFlowers
         sData = "DELETE * FROM Flowers"
         Dim cmdDeleteRec As New OleDb.OleDbCommand(sData, conx)
         conx.Open()
-        cmdDelete = New OleDb.OleDbCommand(sData, conx)
-        cmdDelete.ExecuteNonQuery()
-        conx.Close()
+        Try
+            cmdDelete = New OleDb.OleDbCommand(sData, conx)
+            cmdDelete.ExecuteNonQuery()
+        Finally
+            conx.Close()
+        End Try
 
         'If Count Down Dates changed then update calendar...
         UpdateCountDownCalendar("", "AUTO", "Flowers.ConDat", "", 0)

@@ -251,13 +251,25 @@ Partial Public Class frmFlowers
         sUpdate = "UPDATE Flowers SET FlowerNotes = ?"
         daComm = New OleDbCommand(sUpdate, cnCN)
 
+        Dim lRows As Integer
         cnCN.Open()
-        ' OLE DB parameters are matched by position to each ?, not by name; the name given here is
-        ' only a label.
-        daComm1 = New OleDbCommand(sUpdate, cnCN)
-        daComm1.Parameters.AddWithValue("@FlowerNotes", txtNotes.Text)
-        daComm1.ExecuteNonQuery()
-        cnCN.Close()
+        Try
+            ' OLE DB parameters are matched by position to each ?, not by name; the name given here is
+            ' only a label.
+            daComm1 = New OleDbCommand(sUpdate, cnCN)
+            daComm1.Parameters.AddWithValue("@FlowerNotes", txtNotes.Text)
+            lRows = daComm1.ExecuteNonQuery()
+        Catch ex As Exception
+            MessageBox.Show("The notes could not be saved." & vbCrLf & ex.Message, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        Finally
+            cnCN.Close()
+        End Try
+
+        If lRows = 0 Then
+            MessageBox.Show("Please save the flower details before saving notes.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
     End Sub
@@ -265,6 +277,7 @@ Partial Public Class frmFlowers
     Private Sub btnNot_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNot.Click
         pnlNotes.Visible = True
         pnlNotes.BringToFront()
+        pnlAttach.Visible = False
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
     End Sub
@@ -346,9 +359,9 @@ Partial Public Class frmFlowers
     End Sub
 
     Private Sub btnSelectFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
-        OpenFileDialog1.ShowDialog()
-
-        txtFilePath.Text = OpenFileDialog1.FileName
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
     End Sub
 
     Private Sub btnSaveDoc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveDoc.Click
@@ -385,33 +398,35 @@ Partial Public Class frmFlowers
         sConnet = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         cnCN = New OleDbConnection(sConnet)
 
-        ' From here to the end of the method, any failing statement is skipped and the next one
-        ' runs, so the insert, the message and the grid reload all still happen if the delete or
-        ' the insert raises an error.
-        On Error Resume Next
+        ' The delete and the insert run in one transaction; if either raises an error, both are
+        ' undone, the existing row is kept and no success message is shown.
+        Dim txTrans As OleDbTransaction = Nothing
+        On Error GoTo SaveFailed
         ' Any existing row with the same category and path is removed first, so attaching the same
         ' file again replaces its description instead of adding a second row.
         sDel = "DELETE * FROM ToDoFiles WHERE CatID = " & mlCatID & " AND FilePath = ?"
         daComm2 = New OleDbCommand(sDel, cnCN)
         cnCN.Open()
+        txTrans = cnCN.BeginTransaction()
         daComm1 = New OleDbCommand(sDel, cnCN)
+        daComm1.Transaction = txTrans
         daComm1.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
         daComm1.ExecuteNonQuery()
-        cnCN.Close()
 
         sCommand = "INSERT INTO ToDoFiles (CatID, FilePath, DocDes) VALUES (" & mlCatID & ",?,?)"
         daComm = New OleDbCommand(sCommand, cnCN)
-        'Open the connection
-        cnCN.Open()
         'Execute the command
         daComm1 = New OleDbCommand(sCommand, cnCN)
+        daComm1.Transaction = txTrans
         ' The order of these two parameters must match the order of FilePath and DocDes in the
         ' column list above.
         daComm1.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
         daComm1.Parameters.AddWithValue("@DocDes", txtDocDes.Text)
         daComm1.ExecuteNonQuery()
+        txTrans.Commit()
         'Close the connection
         cnCN.Close()
+        On Error GoTo 0
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -441,7 +456,12 @@ Partial Public Class frmFlowers
         Else
             grdDocs.Visible = False
         End If
+        Exit Sub
 
+SaveFailed:
+        ' Closing the connection rolls back the uncommitted delete and insert.
+        cnCN.Close()
+        MessageBox.Show("The file could not be attached.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
     End Sub
 
     Private Sub btnDeleteDoc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteDoc.Click
@@ -474,10 +494,16 @@ Partial Public Class frmFlowers
         sDel = "DELETE * FROM ToDoFiles WHERE CatID = " & mlCatID & " AND FilePath = ?"
         daComm2 = New OleDbCommand(sDel, cnCN)
         cnCN.Open()
-        daComm1 = New OleDbCommand(sDel, cnCN)
-        daComm1.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-        daComm1.ExecuteNonQuery()
-        cnCN.Close()
+        Try
+            daComm1 = New OleDbCommand(sDel, cnCN)
+            daComm1.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
+            daComm1.ExecuteNonQuery()
+        Catch ex As Exception
+            MessageBox.Show("The file could not be deleted." & vbCrLf & ex.Message, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        Finally
+            cnCN.Close()
+        End Try
 
         grdDocs.Columns.Clear()
 
