@@ -325,7 +325,11 @@ Public Class frmGiftList
         loadNotCon.Open()
         loadNotCmd1 = New OleDb.OleDbCommand(loadNotCmdStr, loadNotCon)
         loadNotCmd1.Parameters.AddWithValue("@GiftListNotes", txtNotes.Text)
-        loadNotCmd1.ExecuteNonQuery()
+        If loadNotCmd1.ExecuteNonQuery() = 0 Then
+            loadNotCon.Close()
+            MessageBox.Show("Please save the gift list information before adding notes.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         loadNotCon.Close()
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
@@ -340,6 +344,7 @@ Public Class frmGiftList
         ' *********************
         pnlNotes.Visible = True
         pnlNotes.BringToFront()
+        pnlAttach.Visible = False
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
 
@@ -438,8 +443,9 @@ Public Class frmGiftList
         '   Select File
         '
         ' *********************
-        OpenFileDialog1.ShowDialog()
-        txtFilePath.Text = OpenFileDialog1.FileName
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
 
     End Sub
 
@@ -483,7 +489,7 @@ Public Class frmGiftList
         '
         ' *********************************************
         delToDoDocConn = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
-        On Error Resume Next
+        On Error GoTo SaveDocError
         delToDoDocCmdStr = "DELETE * " & _
                     "FROM ToDoFiles " & _
                     "WHERE CatID = " & mlCatID & " AND " & _
@@ -541,6 +547,12 @@ Public Class frmGiftList
         Else
             grdDocs.Visible = False
         End If
+        Exit Sub
+
+SaveDocError:
+        delToDoDocConn.Close()
+        If addToDoDocConn IsNot Nothing Then addToDoDocConn.Close()
+        MessageBox.Show("The file could not be attached." & vbCrLf & Err.Description, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
     End Sub
 
@@ -580,10 +592,13 @@ Public Class frmGiftList
                     "FilePath = ?"
         delToDoDoc = New OleDb.OleDbCommand(delToDoDocCmdStr, delToDoDocConn)
         delToDoDocConn.Open()
-        delToDoDocCM = New OleDb.OleDbCommand(delToDoDocCmdStr, delToDoDocConn)
-        delToDoDocCM.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-        delToDoDocCM.ExecuteNonQuery()
-        delToDoDocConn.Close()
+        Try
+            delToDoDocCM = New OleDb.OleDbCommand(delToDoDocCmdStr, delToDoDocConn)
+            delToDoDocCM.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
+            delToDoDocCM.ExecuteNonQuery()
+        Finally
+            delToDoDocConn.Close()
+        End Try
 
         ' *********************
         '
@@ -742,37 +757,41 @@ Public Class frmGiftList
             MonVou = "N"
         End If
         If chkConDat.Checked = True Then
-            ConDat = datConDat.Value
-            ConDat = Strings.Left(ConDat, 10)
+            ConDat = datConDat.Value.ToShortDateString()
         Else
             ConDat = ""
         End If
         If chkOrdDat.Checked = True Then
-            OrdDat = datOrdDat.Value
-            OrdDat = Strings.Left(OrdDat, 10)
+            OrdDat = datOrdDat.Value.ToShortDateString()
         Else
             OrdDat = ""
         End If
         If chkAvailDat.Checked = True Then
-            AvailDat = datAvailDat.Value
-            AvailDat = Strings.Left(AvailDat, 10)
+            AvailDat = datAvailDat.Value.ToShortDateString()
         Else
             AvailDat = ""
         End If
         If chkDelDat.Checked = True Then
-            DelDat = datDelDat.Value
-            DelDat = Strings.Left(DelDat, 10)
+            DelDat = datDelDat.Value.ToShortDateString()
         Else
             DelDat = ""
+        End If
+
+        If cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
         End If
 
         ' First, delete entry if it's already in table
         loadToDoCmdStr = "DELETE * FROM GiftList"
         loadToDoCmd = New OleDb.OleDbCommand(loadToDoCmdStr, loadToDoCon)
         loadToDoCon.Open()
-        loadToDoCmd1 = New OleDb.OleDbCommand(loadToDoCmdStr, loadToDoCon)
-        loadToDoCmd1.ExecuteNonQuery()
-        loadToDoCon.Close()
+        Try
+            loadToDoCmd1 = New OleDb.OleDbCommand(loadToDoCmdStr, loadToDoCon)
+            loadToDoCmd1.ExecuteNonQuery()
+        Finally
+            loadToDoCon.Close()
+        End Try
 
         ' Second, add entry to table
         loadToDoCmdStr = "INSERT INTO GiftList (SupID, ListComp, MonVou, VouComp, ConDat, OrdDat, AvailDat, DelDat, GiftListNotes, ListRef) "
@@ -790,8 +809,11 @@ Public Class frmGiftList
         loadToDoCmd1 = New OleDb.OleDbCommand(loadToDoCmdStr, loadToDoCon)
         loadToDoCmd1.Parameters.AddWithValue("@GiftListNotes", txtNotes.Text)
         loadToDoCmd1.Parameters.AddWithValue("@ListRef", txtListRef.Text)
-        loadToDoCmd1.ExecuteNonQuery()
-        loadToDoCon.Close()
+        Try
+            loadToDoCmd1.ExecuteNonQuery()
+        Finally
+            loadToDoCon.Close()
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -1047,9 +1069,12 @@ Public Class frmGiftList
         loadToDoCmdStr = "DELETE * FROM GiftList"
         loadToDoCmd = New OleDb.OleDbCommand(loadToDoCmdStr, loadToDoCon)
         loadToDoCon.Open()
-        loadToDoCmd1 = New OleDb.OleDbCommand(loadToDoCmdStr, loadToDoCon)
-        loadToDoCmd1.ExecuteNonQuery()
-        loadToDoCon.Close()
+        Try
+            loadToDoCmd1 = New OleDb.OleDbCommand(loadToDoCmdStr, loadToDoCon)
+            loadToDoCmd1.ExecuteNonQuery()
+        Finally
+            loadToDoCon.Close()
+        End Try
 
         UpdateCountDownCalendar("", "AUTO", "GiftList.ConDat", "", 0)
         UpdateCountDownCalendar("", "AUTO", "GiftList.OrdDat", "", 0)
@@ -1081,10 +1106,13 @@ Public Class frmGiftList
             extSeatSQL = "Update Guests SET Gift = ? WHERE GuestID = " & loadEventID & ";"
             extSeatCmd = New OleDb.OleDbCommand(extSeatSQL, extSeatConn)
             extSeatConn.Open()
-            extSeatCmd1 = New OleDb.OleDbCommand(extSeatSQL, extSeatConn)
-            extSeatCmd1.Parameters.AddWithValue("@Gift", loadGift)
-            extSeatCmd1.ExecuteNonQuery()
-            extSeatConn.Close()
+            Try
+                extSeatCmd1 = New OleDb.OleDbCommand(extSeatSQL, extSeatConn)
+                extSeatCmd1.Parameters.AddWithValue("@Gift", loadGift)
+                extSeatCmd1.ExecuteNonQuery()
+            Finally
+                extSeatConn.Close()
+            End Try
 
             rowCounter += 1
         Next
