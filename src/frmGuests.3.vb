@@ -328,6 +328,11 @@ Partial Public Class frmGuests
             cboVeget.Text = myRow.Item("DietVeg")
             cboVegan.Text = myRow.Item("DietVegan")
             txtOth.Text = myRow.Item("DietOth")
+            If myRow.Item("Attending") = "Y" Then
+                chkAttending.Checked = True
+            Else
+                chkAttending.Checked = False
+            End If
 
             mMode = "EDIT"
             pnlGuestMnt.Visible = True
