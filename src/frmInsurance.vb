@@ -342,7 +342,11 @@ Public Class frmInsurance
 
         adoCommand = New OleDbCommand(sSQL, adoConnection)
         adoCommand.Parameters.AddWithValue("@InsuranceNotes", txtNotes.Text)
-        adoCommand.ExecuteNonQuery()
+        If adoCommand.ExecuteNonQuery() = 0 Then
+            adoConnection.Close()
+            MessageBox.Show("Please save the insurance details before saving notes.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
 
         adoConnection.Close()
 
@@ -354,6 +358,7 @@ Public Class frmInsurance
 
         pnlNotes.Visible = True
         pnlNotes.BringToFront()
+        pnlAttach.Visible = False
 
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
@@ -445,10 +450,10 @@ Public Class frmInsurance
 
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
 
-        ' When the dialog is cancelled, FileName keeps its previous value, which starts as
-        ' "OpenFileDialog1", and the existence check in btnSaveDoc_Click applies to it.
-        OpenFileDialog1.ShowDialog()
-        txtFilePath.Text = OpenFileDialog1.FileName
+        ' When the dialog is cancelled, the text box is left as it is.
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
 
     End Sub
 
@@ -480,7 +485,7 @@ Public Class frmInsurance
         connString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & _
         ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         adoConnection = New OleDbConnection(connString)
-        On Error Resume Next
+        Try
 
         'Check doesn't already exist by deleting any matching record
         sSQL = "DELETE * FROM ToDoFiles WHERE CatID = " & mlCatID & " AND FilePath = ?"
@@ -504,6 +509,11 @@ Public Class frmInsurance
         adoCommand.ExecuteNonQuery()
 
         adoConnection.Close()
+        Catch ex As Exception
+            adoConnection.Close()
+            MessageBox.Show("The file could not be saved." & vbNewLine & ex.Message, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -569,9 +579,12 @@ Public Class frmInsurance
         adoCommand = New OleDbCommand(sSQL, adoConnection)
         adoConnection.Open()
         adoCommand = New OleDbCommand(sSQL, adoConnection)
-        adoCommand.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-        adoCommand.ExecuteNonQuery()
-        adoConnection.Close()
+        Try
+            adoCommand.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
+            adoCommand.ExecuteNonQuery()
+        Finally
+            adoConnection.Close()
+        End Try
 
         'Display the information on the screen again to exclude the doc deleted       
         Dim sSQL2, sConn2 As String
@@ -738,20 +751,25 @@ Public Class frmInsurance
 
         'Save the date choices for the insurance and remove the time from the date
         If chkOrdDat.Checked = True Then
-            ' The picker's date is turned into text and only its first 10 characters are kept. A
-            ' value shown as dd/MM/yyyy hh:mm:ss keeps just the dd/MM/yyyy part. An unchecked box
+            ' The picker's date is turned into short date text, without the time, and at most its
+            ' first 10 characters are kept, so dd/MM/yyyy is stored. An unchecked box
             ' stores an empty string, which DisplayData reads back as "no date".
-            sOrdDat = datOrdDat.Value
+            sOrdDat = datOrdDat.Value.ToShortDateString()
             sOrdDat = Strings.Left(sOrdDat, 10)
         Else
             sOrdDat = ""
         End If
 
         If chkInsValid.Checked = True Then
-            sValidDat = datInsValid.Value
+            sValidDat = datInsValid.Value.ToShortDateString()
             sValidDat = Strings.Left(sValidDat, 10)
         Else
             sValidDat = ""
+        End If
+
+        If cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
         End If
 
         'Need to delete the record and then re-add it, 
@@ -762,9 +780,11 @@ Public Class frmInsurance
         adoConnection.Open()
 
         adoCommand = New OleDbCommand(sSQL, adoConnection)
-        adoCommand.ExecuteNonQuery()
-
-        adoConnection.Close()
+        Try
+            adoCommand.ExecuteNonQuery()
+        Finally
+            adoConnection.Close()
+        End Try
 
         'Save details
         sSQL = "INSERT INTO Insurance (SupID, InsComp, InsPol, InsCov, OrdDat, InsValid, InsuranceNotes) "
@@ -782,14 +802,16 @@ Public Class frmInsurance
         adoConnection.Open()
 
         adoCommand = New OleDbCommand(sSQL, adoConnection)
-        adoCommand.Parameters.AddWithValue("@InsPol", txtInsPol.Text)
-        adoCommand.Parameters.AddWithValue("@InsCov", txtInsCov.Text)
-        adoCommand.Parameters.AddWithValue("@OrdDat", sOrdDat)
-        adoCommand.Parameters.AddWithValue("@InsValid", sValidDat)
-        adoCommand.Parameters.AddWithValue("@InsuranceNotes", txtNotes.Text)
-        adoCommand.ExecuteNonQuery()
-
-        adoConnection.Close()
+        Try
+            adoCommand.Parameters.AddWithValue("@InsPol", txtInsPol.Text)
+            adoCommand.Parameters.AddWithValue("@InsCov", txtInsCov.Text)
+            adoCommand.Parameters.AddWithValue("@OrdDat", sOrdDat)
+            adoCommand.Parameters.AddWithValue("@InsValid", sValidDat)
+            adoCommand.Parameters.AddWithValue("@InsuranceNotes", txtNotes.Text)
+            adoCommand.ExecuteNonQuery()
+        Finally
+            adoConnection.Close()
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -945,9 +967,11 @@ Public Class frmInsurance
         adoConnection.Open()
 
         adoCommand = New OleDbCommand(sSQL, adoConnection)
-        adoCommand.ExecuteNonQuery()
-
-        adoConnection.Close()
+        Try
+            adoCommand.ExecuteNonQuery()
+        Finally
+            adoConnection.Close()
+        End Try
 
         'Update the countdown calendar
         UpdateCountDownCalendar("", "AUTO", "Insurance.OrdDat", "", 0)
