@@ -253,11 +253,19 @@ Partial Public Class frmMaleWear
         strMySQL = "UPDATE MaleWear " _
         & "SET MaleWearNotes = ?"
         objMyCommand1 = New OleDbCommand(strMySQL, cnn)
+        Dim intRows As Integer
         cnn.Open()
-        objMyCommand = New OleDbCommand(strMySQL, cnn)
-        objMyCommand.Parameters.AddWithValue("@MaleWearNotes", txtNotes.Text)
-        objMyCommand.ExecuteNonQuery()
-        cnn.Close()
+        Try
+            objMyCommand = New OleDbCommand(strMySQL, cnn)
+            objMyCommand.Parameters.AddWithValue("@MaleWearNotes", txtNotes.Text)
+            intRows = objMyCommand.ExecuteNonQuery()
+        Finally
+            cnn.Close()
+        End Try
+        If intRows = 0 Then
+            MessageBox.Show("Please save the male wear details before saving notes.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional")
 
     End Sub
@@ -267,6 +275,7 @@ Partial Public Class frmMaleWear
     Private Sub btnNot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNot.Click
         pnlNotes.Visible = True
         pnlNotes.BringToFront()
+        pnlAttach.Visible = False
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
     End Sub
@@ -345,9 +354,10 @@ Partial Public Class frmMaleWear
 
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
 
-        ' The dialog result is not checked; the box takes whatever FileName holds after it closes.
-        OpenFileDialog1.ShowDialog()
-        txtFilePath.Text = OpenFileDialog1.FileName
+        ' The box takes FileName only when the dialog is closed with OK.
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
 
     End Sub
 
@@ -374,9 +384,9 @@ Partial Public Class frmMaleWear
             MessageBox.Show("Please enter a description of the file you are attaching.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
-        ' From here on a runtime error moves to the next statement instead of raising, so every
-        ' later step runs and the success message shows whatever the database calls did.
-        On Error Resume Next
+        ' From here on a runtime error jumps to the handler at the end, which closes the
+        ' connection and reports that the file was not attached.
+        On Error GoTo SaveDocError
         ' Deleting any row with the same category and path first means attaching a file already
         ' listed replaces its description instead of adding a second row for it.
         strMySQL = "DELETE * " _
@@ -431,6 +441,11 @@ Partial Public Class frmMaleWear
         Else
             grdDocs.Visible = False
         End If
+        Exit Sub
+
+SaveDocError:
+        cnn.Close()
+        MessageBox.Show("The file could not be attached." & vbNewLine & Err.Description, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
     End Sub
 
@@ -454,10 +469,13 @@ Partial Public Class frmMaleWear
                    & " AND FilePath = ?"
         objMyCommand1 = New OleDbCommand(strMySQL, cnn)
         cnn.Open()
-        objMyCommand = New OleDbCommand(strMySQL, cnn)
-        objMyCommand.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-        objMyCommand.ExecuteNonQuery()
-        cnn.Close()
+        Try
+            objMyCommand = New OleDbCommand(strMySQL, cnn)
+            objMyCommand.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
+            objMyCommand.ExecuteNonQuery()
+        Finally
+            cnn.Close()
+        End Try
 
         grdDocs.Columns.Clear()
         Dim objMyConnection As OleDbConnection
