@@ -3,6 +3,10 @@ Partial Public Class frmMaleWear
     Inherits System.Windows.Forms.Form
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        If cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         Dim sSQL As String
         Dim Connection As Object = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
             TalleTroDecs.gsDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
@@ -13,11 +17,11 @@ Partial Public Class frmMaleWear
         Dim sPurDate As String
         Dim sFitDate As String
 
-        ' CStr gives the date and time in the current culture's short date format, and Left keeps
-        ' the first 10 characters. A pattern like dd/MM/yyyy fills exactly 10, so the time is
-        ' dropped; a shorter date format would keep part of the time.
+        ' ToShortDateString gives the date alone in the current culture's short date format, and Left keeps
+        ' the first 10 characters. A pattern like dd/MM/yyyy fills exactly 10; a shorter date
+        ' format is kept whole.
         If chkPurDat.Checked Then
-            sPurDate = CStr(datPurDat.Value)
+            sPurDate = datPurDat.Value.ToShortDateString()
             sPurDate = Microsoft.VisualBasic.Left(sPurDate, 10)
         Else
             ' An unchecked box yields an empty string, which is both stored and passed to the
@@ -25,25 +29,25 @@ Partial Public Class frmMaleWear
             sPurDate = ""
         End If
         If chkFitDat.Checked Then
-            sFitDate = CStr(datFitDat.Value)
+            sFitDate = datFitDat.Value.ToShortDateString()
             sFitDate = Microsoft.VisualBasic.Left(sFitDate, 10)
         Else
             sFitDate = ""
         End If
         If chkHireBkCon.Checked Then
-            sConDate = CStr(datHireBkCon.Value)
+            sConDate = datHireBkCon.Value.ToShortDateString()
             sConDate = Microsoft.VisualBasic.Left(sConDate, 10)
         Else
             sConDate = ""
         End If
         If chkDelDat.Checked Then
-            sDelDate = CStr(datDelDat.Value)
+            sDelDate = datDelDat.Value.ToShortDateString()
             sDelDate = Microsoft.VisualBasic.Left(sDelDate, 10)
         Else
             sDelDate = ""
         End If
         If chkRetDat.Checked Then
-            sRetDate = CStr(datRetDat.Value)
+            sRetDate = datRetDat.Value.ToShortDateString()
             sRetDate = Microsoft.VisualBasic.Left(sRetDate, 10)
         Else
             sRetDate = ""
@@ -63,14 +67,16 @@ Partial Public Class frmMaleWear
         sSQL = "DELETE * FROM MaleWear"
         Command = New OleDbCommand(sSQL, Connection)
 
-        ' The delete and the insert each open and close the connection and share no transaction.
-        ' If the insert throws, the table is left empty.
+        ' The delete and the insert share one connection and one transaction.
+        ' If the insert throws, the delete is rolled back.
         Connection.Open()
+        Dim Transaction As OleDbTransaction = Nothing
+        Try
+        Transaction = Connection.BeginTransaction()
 
         Command = New System.Data.OleDb.OleDbCommand(sSQL, Connection)
+        Command.Transaction = Transaction
         Command.ExecuteNonQuery()
-
-        Connection.Close()
 
         'Save detail data
         sSQL = "INSERT INTO MaleWear (SupID,GroomHB, GroomDes, BMHB, BMNum, BMDes, FotBHB, " & _
@@ -82,9 +88,8 @@ Partial Public Class frmMaleWear
         sSQL = sSQL & "VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
         Command = New OleDbCommand(sSQL, Connection)
 
-        Connection.Open()
-
         Command = New System.Data.OleDb.OleDbCommand(sSQL, Connection)
+        Command.Transaction = Transaction
         ' SupID comes from the bound ValueMember, not the displayed supplier name.
         Command.Parameters.AddWithValue("?", cboSupplier.SelectedValue)
         Command.Parameters.AddWithValue("?", cboGroomHB.Text)
@@ -115,8 +120,13 @@ Partial Public Class frmMaleWear
         Command.Parameters.AddWithValue("?", txtNotes.Text)
         Command.Parameters.AddWithValue("?", sFitDate)
         Command.ExecuteNonQuery()
-
-        Connection.Close()
+        Transaction.Commit()
+        Catch
+            If Transaction IsNot Nothing Then Transaction.Rollback()
+            Throw
+        Finally
+            Connection.Close()
+        End Try
 
         ' The success message is shown before the calendar is updated.
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
@@ -298,10 +308,12 @@ Partial Public Class frmMaleWear
 
         Connection.Open()
 
-        Command = New System.Data.OleDb.OleDbCommand(sSQL, Connection)
-        Command.ExecuteNonQuery()
-
-        Connection.Close()
+        Try
+            Command = New System.Data.OleDb.OleDbCommand(sSQL, Connection)
+            Command.ExecuteNonQuery()
+        Finally
+            Connection.Close()
+        End Try
 
         ' The same five calendar keys as in the save are passed with an empty date, the same value
         ' an unchecked box gives when saving.
