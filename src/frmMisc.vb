@@ -115,6 +115,7 @@ Public Class frmMisc
 
         Dim cmd As OleDbCommand
         Dim cmdString As String
+        Dim tx As OleDbTransaction = Nothing
 
         cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" _
         & "Data Source=" & gsDBFile & ";" _
@@ -123,21 +124,28 @@ Public Class frmMisc
         ' as the only row, and DisplayData reads just the first row.
         cmdString = "DELETE * FROM Misc"
         cmd = New OleDbCommand(cmdString, cn)
-        cn.Open()
-        inscmd = New OleDbCommand(cmdString, cn)
-        inscmd.ExecuteNonQuery()
-        cn.Close()
-        insstr = "INSERT INTO Misc" & _
-        "(MiscNotes) "
-        ' OLE DB binds the ? placeholder by position, so the parameter name given below is not
-        ' used for matching.
-        insstr = insstr & "VALUES (?)"
-        cmd = New OleDbCommand(insstr, cn)
-        cn.Open()
-        inscmd = New OleDbCommand(insstr, cn)
-        inscmd.Parameters.AddWithValue("@MiscNotes", txtNotes.Text)
-        inscmd.ExecuteNonQuery()
-        cn.Close()
+        Try
+            cn.Open()
+            tx = cn.BeginTransaction()
+            inscmd = New OleDbCommand(cmdString, cn, tx)
+            inscmd.ExecuteNonQuery()
+            insstr = "INSERT INTO Misc" & _
+            "(MiscNotes) "
+            ' OLE DB binds the ? placeholder by position, so the parameter name given below is not
+            ' used for matching.
+            insstr = insstr & "VALUES (?)"
+            cmd = New OleDbCommand(insstr, cn)
+            inscmd = New OleDbCommand(insstr, cn, tx)
+            inscmd.Parameters.AddWithValue("@MiscNotes", txtNotes.Text)
+            inscmd.ExecuteNonQuery()
+            tx.Commit()
+        Catch ex As Exception
+            If tx IsNot Nothing Then tx.Rollback()
+            MessageBox.Show(ex.Message, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        Finally
+            cn.Close()
+        End Try
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
         Me.mMode = ""
         ' Reloading makes the box read-only again and re-enables the return button that Update
