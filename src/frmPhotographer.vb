@@ -422,11 +422,20 @@ Public Class frmPhotographer
         'Save Notes
         mstrCommand = "UPDATE Photo SET PhotoNotes = ?"
         mCmd = New OleDb.OleDbCommand(mstrCommand, mstrConnection)
+        Dim mRows As Integer
         mstrConnection.Open()
-        mCmdLocal = New OleDb.OleDbCommand(mstrCommand, mstrConnection)
-        mCmdLocal.Parameters.AddWithValue("@PhotoNotes", txtNotes.Text)
-        mCmdLocal.ExecuteNonQuery()
-        mstrConnection.Close()
+        Try
+            mCmdLocal = New OleDb.OleDbCommand(mstrCommand, mstrConnection)
+            mCmdLocal.Parameters.AddWithValue("@PhotoNotes", txtNotes.Text)
+            mRows = mCmdLocal.ExecuteNonQuery()
+        Finally
+            mstrConnection.Close()
+        End Try
+
+        If mRows = 0 Then
+            MessageBox.Show("Please save the photographer details before saving notes.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -436,6 +445,7 @@ Public Class frmPhotographer
 
         pnlNotes.Visible = True
         pnlNotes.BringToFront()
+        pnlAttach.Visible = False
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
 
@@ -529,8 +539,9 @@ Public Class frmPhotographer
 
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
 
-        OpenFileDialog1.ShowDialog()
-        txtFilePath.Text = OpenFileDialog1.FileName
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
 
     End Sub
 
@@ -571,9 +582,9 @@ Public Class frmPhotographer
         mstrConnectoin = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" & _
                             "Data Source=" & gsDBFile & ";" & _
                             "Jet OLEDB:Database Password=DB_PASSWORD;")
-        ' From here on, runtime errors are skipped. The success message and the grid refresh still
-        ' run even if a command fails.
-        On Error Resume Next
+        ' From here on, a runtime error jumps to SaveDocFailed, which closes the connection and
+        ' reports the error instead of the success message.
+        On Error GoTo SaveDocFailed
 
         ' Deleting any existing row with the same category and path before inserting means that
         ' re-saving an attached path replaces its description instead of adding a duplicate.
@@ -632,6 +643,12 @@ Public Class frmPhotographer
 
         End If
 
+        Exit Sub
+
+SaveDocFailed:
+        mstrConnectoin.Close()
+        MessageBox.Show("An error occurred while saving the attached file." & vbCrLf & Err.Description, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Error)
+
     End Sub
 
     Private Sub btnDeleteDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteDoc.Click
@@ -662,10 +679,13 @@ Public Class frmPhotographer
                        "FilePath = ?"
         mcmd = New OleDb.OleDbCommand(mstrCommand, mstrConnectoin)
         mstrConnectoin.Open()
-        mCmdLocal = New OleDb.OleDbCommand(mstrCommand, mstrConnectoin)
-        mCmdLocal.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-        mCmdLocal.ExecuteNonQuery()
-        mstrConnectoin.Close()
+        Try
+            mCmdLocal = New OleDb.OleDbCommand(mstrCommand, mstrConnectoin)
+            mCmdLocal.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
+            mCmdLocal.ExecuteNonQuery()
+        Finally
+            mstrConnectoin.Close()
+        End Try
 
         grdDocs.Columns.Clear()
 
@@ -826,12 +846,10 @@ Public Class frmPhotographer
 
 
         If chkConDat.Checked Then
-            ' Dates are stored as text. CStr uses the machine's short date format, and Left keeps
-            ' 10 characters. That is the whole date only when the format is 10 characters long,
-            ' such as dd/MM/yyyy. DisplayData converts the text back with the same regional
+            ' Dates are stored as text. ToShortDateString uses the machine's short date format
+            ' and leaves out the time of day. DisplayData converts the text back with the same regional
             ' settings, so saving and loading must happen under the same culture.
-            mdatCon = CStr(datConDat.Value)
-            mdatCon = Microsoft.VisualBasic.Left(mdatCon, 10)
+            mdatCon = datConDat.Value.ToShortDateString()
 
         Else
             mdatCon = ""
@@ -839,8 +857,7 @@ Public Class frmPhotographer
         End If
 
         If chkProvBkDat.Checked Then
-            mdatProvBk = CStr(datProvBkDat.Value)
-            mdatProvBk = Microsoft.VisualBasic.Left(mdatProvBk, 10)
+            mdatProvBk = datProvBkDat.Value.ToShortDateString()
 
         Else
             mdatProvBk = ""
@@ -848,8 +865,7 @@ Public Class frmPhotographer
         End If
 
         If chkBkCon.Checked Then
-            mdatConf = CStr(datBkCon.Value)
-            mdatConf = Microsoft.VisualBasic.Left(mdatConf, 10)
+            mdatConf = datBkCon.Value.ToShortDateString()
 
         Else
             mdatConf = ""
@@ -857,8 +873,7 @@ Public Class frmPhotographer
         End If
 
         If chkProfDat.Checked Then
-            mdatProf = CStr(datProfDat.Value)
-            mdatProf = Microsoft.VisualBasic.Left(mdatProf, 10)
+            mdatProf = datProfDat.Value.ToShortDateString()
 
         Else
             mdatProf = ""
@@ -866,8 +881,7 @@ Public Class frmPhotographer
         End If
 
         If chkOrdDat.Checked Then
-            mdatOrd = CStr(datOrdDat.Value)
-            mdatOrd = Microsoft.VisualBasic.Left(mdatOrd, 10)
+            mdatOrd = datOrdDat.Value.ToShortDateString()
 
         Else
             mdatOrd = ""
@@ -875,8 +889,7 @@ Public Class frmPhotographer
         End If
 
         If chkDelDat.Checked Then
-            mdatDel = CStr(datDelDat.Value)
-            mdatDel = Microsoft.VisualBasic.Left(mdatDel, 10)
+            mdatDel = datDelDat.Value.ToShortDateString()
 
         Else
             mdatDel = ""
@@ -884,14 +897,22 @@ Public Class frmPhotographer
         End If
 
 
+        If cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a photographer.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
+
         'Save Photography.
         'First delete existing records.
         mstrCommand = "DELETE * FROM Photo"
         mCmd = New OleDb.OleDbCommand(mstrCommand, mstrConnection)
         mstrConnection.Open()
-        mCmdLocal = New OleDb.OleDbCommand(mstrCommand, mstrConnection)
-        mCmdLocal.ExecuteNonQuery()
-        mstrConnection.Close()
+        Try
+            mCmdLocal = New OleDb.OleDbCommand(mstrCommand, mstrConnection)
+            mCmdLocal.ExecuteNonQuery()
+        Finally
+            mstrConnection.Close()
+        End Try
 
         'Insert a single record.
 
@@ -914,24 +935,27 @@ Public Class frmPhotographer
         mstrCommand = mstrCommand & "VALUES (" & cboSupplier.SelectedValue & ",?,?,?,?,?,?,?,?,?,?,?,?)"
         mCmd = New OleDb.OleDbCommand(mstrCommand, mstrConnection)
         mstrConnection.Open()
-        mCmdLocal = New OleDb.OleDbCommand(mstrCommand, mstrConnection)
-        ' Jet OLE DB placeholders are positional and the names given to AddWithValue are ignored.
-        ' These twelve parameters must be added in the same order as the twelve ? marks, which
-        ' follow the column list above.
-        mCmdLocal.Parameters.AddWithValue("@Package", txtPackage.Text)
-        mCmdLocal.Parameters.AddWithValue("@PhotoTime", txtPhotoTime.Text)
-        mCmdLocal.Parameters.AddWithValue("@PhotoNotes", txtNotes.Text)
-        mCmdLocal.Parameters.AddWithValue("@ConDat", mdatCon)
-        mCmdLocal.Parameters.AddWithValue("@ProvBkDat", mdatProvBk)
-        mCmdLocal.Parameters.AddWithValue("@BkCon", mdatConf)
-        mCmdLocal.Parameters.AddWithValue("@ProfDat", mdatProf)
-        mCmdLocal.Parameters.AddWithValue("@OrdDat", mdatOrd)
-        mCmdLocal.Parameters.AddWithValue("@DelDat", mdatDel)
-        mCmdLocal.Parameters.AddWithValue("@DelCol", cboDelCol.Text)
-        mCmdLocal.Parameters.AddWithValue("@DelWho", txtDelWho.Text)
-        mCmdLocal.Parameters.AddWithValue("@DelInfo", txtDelInfo.Text)
-        mCmdLocal.ExecuteNonQuery()
-        mstrConnection.Close()
+        Try
+            mCmdLocal = New OleDb.OleDbCommand(mstrCommand, mstrConnection)
+            ' Jet OLE DB placeholders are positional and the names given to AddWithValue are ignored.
+            ' These twelve parameters must be added in the same order as the twelve ? marks, which
+            ' follow the column list above.
+            mCmdLocal.Parameters.AddWithValue("@Package", txtPackage.Text)
+            mCmdLocal.Parameters.AddWithValue("@PhotoTime", txtPhotoTime.Text)
+            mCmdLocal.Parameters.AddWithValue("@PhotoNotes", txtNotes.Text)
+            mCmdLocal.Parameters.AddWithValue("@ConDat", mdatCon)
+            mCmdLocal.Parameters.AddWithValue("@ProvBkDat", mdatProvBk)
+            mCmdLocal.Parameters.AddWithValue("@BkCon", mdatConf)
+            mCmdLocal.Parameters.AddWithValue("@ProfDat", mdatProf)
+            mCmdLocal.Parameters.AddWithValue("@OrdDat", mdatOrd)
+            mCmdLocal.Parameters.AddWithValue("@DelDat", mdatDel)
+            mCmdLocal.Parameters.AddWithValue("@DelCol", cboDelCol.Text)
+            mCmdLocal.Parameters.AddWithValue("@DelWho", txtDelWho.Text)
+            mCmdLocal.Parameters.AddWithValue("@DelInfo", txtDelInfo.Text)
+            mCmdLocal.ExecuteNonQuery()
+        Finally
+            mstrConnection.Close()
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -1134,9 +1158,12 @@ Public Class frmPhotographer
         mstrCommand = "DELETE * FROM Photo"
         mcmd = New OleDb.OleDbCommand(mstrCommand, mstrConnectoin)
         mstrConnectoin.Open()
-        mCmdLocal = New OleDb.OleDbCommand(mstrCommand, mstrConnectoin)
-        mCmdLocal.ExecuteNonQuery()
-        mstrConnectoin.Close()
+        Try
+            mCmdLocal = New OleDb.OleDbCommand(mstrCommand, mstrConnectoin)
+            mCmdLocal.ExecuteNonQuery()
+        Finally
+            mstrConnectoin.Close()
+        End Try
 
         '*********Update the count down calendar**************'
         UpdateCountDownCalendar("", "AUTO", "Photo.ConDat", "", 0)
