@@ -258,7 +258,7 @@ Public Class frmReception
 
     ''' <summary>
     ''' The UPDATE has no WHERE clause, so it writes to every row. If no reception row has been
-    ''' saved yet, nothing is written, but the message still appears.
+    ''' saved yet, nothing is written and the user is told so.
     ''' </summary>
     Private Sub btnSaveNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveNotes.Click
         Dim sSQL As String
@@ -269,11 +269,20 @@ Public Class frmReception
 
         sSQL = "UPDATE Reception SET RecNotes = ?"
         com = New OleDb.OleDbCommand(sSQL, conn)
+        Dim nRows As Integer
         conn.Open()
-        comd = New OleDb.OleDbCommand(sSQL, conn)
-        comd.Parameters.AddWithValue("@RecNotes", txtNotes.Text)
-        comd.ExecuteNonQuery()
-        conn.Close()
+        Try
+            comd = New OleDb.OleDbCommand(sSQL, conn)
+            comd.Parameters.AddWithValue("@RecNotes", txtNotes.Text)
+            nRows = comd.ExecuteNonQuery()
+        Finally
+            conn.Close()
+        End Try
+        If nRows = 0 Then
+            MessageBox.Show("Please save the reception details before saving notes.", "Confetti and Cake Professional", _
+                    MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", _
                     MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -282,6 +291,7 @@ Public Class frmReception
     Private Sub btnNot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNot.Click
         pnlNotes.Visible = True
         pnlNotes.BringToFront()
+        pnlAttach.Visible = False
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
     End Sub
@@ -350,12 +360,12 @@ Public Class frmReception
     End Sub
 
     ''' <summary>
-    ''' A cancelled dialog leaves FileName unchanged. At first that is the designer text
-    ''' "OpenFileDialog1". The File.Exists check in Save Document rejects such a path.
+    ''' A cancelled dialog leaves the file path box unchanged.
     ''' </summary>
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
-        OpenFileDialog1.ShowDialog()
-        txtFilePath.Text = OpenFileDialog1.FileName
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
     End Sub
 
     Private Sub btnSaveDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDoc.Click
@@ -386,27 +396,34 @@ Public Class frmReception
         Dim com As OleDb.OleDbCommand
         Dim lCatID As Long
 
-        On Error Resume Next
+        Dim tran As OleDb.OleDbTransaction = Nothing
+        Try
+            ' First delete any row which currently exists with this filepath
+            sSQL = "DELETE * FROM ToDoFiles WHERE CatID = " & 4 & " AND FilePath = ?"
+            com = New OleDb.OleDbCommand(sSQL, conn)
+            conn.Open()
+            tran = conn.BeginTransaction()
+            comd = New OleDb.OleDbCommand(sSQL, conn, tran)
+            comd.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
+            comd.ExecuteNonQuery()
 
-        ' First delete any row which currently exists with this filepath
-        sSQL = "DELETE * FROM ToDoFiles WHERE CatID = " & 4 & " AND FilePath = ?"
-        com = New OleDb.OleDbCommand(sSQL, conn)
-        conn.Open()
-        comd = New OleDb.OleDbCommand(sSQL, conn)
-        comd.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-        comd.ExecuteNonQuery()
-        conn.Close()
-
-        ' Because the delete above removes the old row, saving a path already attached replaces
-        ' its description instead of adding a second row.
-        sSQL = "INSERT INTO ToDoFiles (CatID, FilePath, DocDes) VALUES (" & 4 & ",?,?)"
-        com = New OleDb.OleDbCommand(sSQL, conn)
-        conn.Open()
-        comd = New OleDb.OleDbCommand(sSQL, conn)
-        comd.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-        comd.Parameters.AddWithValue("@DocDes", txtDocDes.Text)
-        comd.ExecuteNonQuery()
-        conn.Close()
+            ' Because the delete above removes the old row, saving a path already attached replaces
+            ' its description instead of adding a second row.
+            sSQL = "INSERT INTO ToDoFiles (CatID, FilePath, DocDes) VALUES (" & 4 & ",?,?)"
+            com = New OleDb.OleDbCommand(sSQL, conn)
+            comd = New OleDb.OleDbCommand(sSQL, conn, tran)
+            comd.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
+            comd.Parameters.AddWithValue("@DocDes", txtDocDes.Text)
+            comd.ExecuteNonQuery()
+            tran.Commit()
+            conn.Close()
+        Catch ex As Exception
+            If tran IsNot Nothing Then tran.Rollback()
+            conn.Close()
+            MessageBox.Show("The data could not be saved." & vbCrLf & ex.Message, "Confetti and Cake Professional", _
+                    MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", _
                     MessageBoxButtons.OK, MessageBoxIcon.None)
@@ -459,10 +476,13 @@ Public Class frmReception
         sSQL = "DELETE * FROM ToDoFiles WHERE CatID = " & 4 & " AND FilePath = ?"
         com = New OleDb.OleDbCommand(sSQL, conn)
         conn.Open()
-        comd = New OleDb.OleDbCommand(sSQL, conn)
-        comd.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-        comd.ExecuteNonQuery()
-        conn.Close()
+        Try
+            comd = New OleDb.OleDbCommand(sSQL, conn)
+            comd.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
+            comd.ExecuteNonQuery()
+        Finally
+            conn.Close()
+        End Try
 
         grdDocs.Columns.Clear()
 
@@ -588,22 +608,21 @@ Public Class frmReception
         Dim com As OleDb.OleDbCommand
 
         If chkCons.Checked Then
-            ConD = CStr(datCons.Value)
-            ' Keeps the first 10 characters of the culture-formatted date and time. That is the
-            ' whole date part for a short date with two-digit day and month and a four-digit year.
-            ' The time part after it is dropped.
+            ConD = datCons.Value.ToShortDateString()
+            ' Keeps the first 10 characters of the culture's short date. That is the whole date
+            ' for the usual short date patterns. No time part is stored.
             ConD = Strings.Left(ConD, 10)
         Else
             ConD = ""
         End If
         If chkProv.Checked Then
-            PBD = CStr(datProv.Value)
+            PBD = datProv.Value.ToShortDateString()
             PBD = Strings.Left(PBD, 10)
         Else
             PBD = ""
         End If
         If chkConf.Checked Then
-            BC = CStr(datConf.Value)
+            BC = datConf.Value.ToShortDateString()
             BC = Strings.Left(BC, 10)
         Else
             BC = ""
@@ -611,28 +630,37 @@ Public Class frmReception
 
         ' Deleting every row before the insert keeps Reception to at most one row, which
         ' DisplayData relies on.
-        sSQL = "DELETE * FROM Reception"
-        com = New OleDb.OleDbCommand(sSQL, conn)
-        conn.Open()
-        comd = New OleDb.OleDbCommand(sSQL, conn)
-        comd.ExecuteNonQuery()
-        conn.Close()
+        Dim tran As OleDb.OleDbTransaction = Nothing
+        Try
+            sSQL = "DELETE * FROM Reception"
+            com = New OleDb.OleDbCommand(sSQL, conn)
+            conn.Open()
+            tran = conn.BeginTransaction()
+            comd = New OleDb.OleDbCommand(sSQL, conn, tran)
+            comd.ExecuteNonQuery()
 
-        sSQL = "INSERT INTO Reception (SupID, RecLoc, RecTim, Ent, Decor, RecNotes, ConDat, ProvBkDat, BkCon) VALUES (?,?,?,?,?,?,?,?,?)"
-        com = New OleDb.OleDbCommand(sSQL, conn)
-        conn.Open()
-        comd = New OleDb.OleDbCommand(sSQL, conn)
-        comd.Parameters.AddWithValue("@SupID", cboSupplier.SelectedValue)
-        comd.Parameters.AddWithValue("@RecLoc", txtLocation.Text)
-        comd.Parameters.AddWithValue("@RecTim", txtTime.Text)
-        comd.Parameters.AddWithValue("@Ent", txtEnt.Text)
-        comd.Parameters.AddWithValue("@Decor", txtDecor.Text)
-        comd.Parameters.AddWithValue("@RecNotes", txtNotes.Text)
-        comd.Parameters.AddWithValue("@ConDat", ConD)
-        comd.Parameters.AddWithValue("@ProvBkDat", PBD)
-        comd.Parameters.AddWithValue("@BkCon", BC)
-        comd.ExecuteNonQuery()
-        conn.Close()
+            sSQL = "INSERT INTO Reception (SupID, RecLoc, RecTim, Ent, Decor, RecNotes, ConDat, ProvBkDat, BkCon) VALUES (?,?,?,?,?,?,?,?,?)"
+            com = New OleDb.OleDbCommand(sSQL, conn)
+            comd = New OleDb.OleDbCommand(sSQL, conn, tran)
+            comd.Parameters.AddWithValue("@SupID", cboSupplier.SelectedValue)
+            comd.Parameters.AddWithValue("@RecLoc", txtLocation.Text)
+            comd.Parameters.AddWithValue("@RecTim", txtTime.Text)
+            comd.Parameters.AddWithValue("@Ent", txtEnt.Text)
+            comd.Parameters.AddWithValue("@Decor", txtDecor.Text)
+            comd.Parameters.AddWithValue("@RecNotes", txtNotes.Text)
+            comd.Parameters.AddWithValue("@ConDat", ConD)
+            comd.Parameters.AddWithValue("@ProvBkDat", PBD)
+            comd.Parameters.AddWithValue("@BkCon", BC)
+            comd.ExecuteNonQuery()
+            tran.Commit()
+            conn.Close()
+        Catch ex As Exception
+            If tran IsNot Nothing Then tran.Rollback()
+            conn.Close()
+            MessageBox.Show("The data could not be saved." & vbCrLf & ex.Message, "Confetti and Cake Professional", _
+                    MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", _
                     MessageBoxButtons.OK, MessageBoxIcon.None)
@@ -753,9 +781,12 @@ Public Class frmReception
         sSQL = "DELETE * FROM Reception"
         com = New OleDb.OleDbCommand(sSQL, conn)
         conn.Open()
-        comd = New OleDb.OleDbCommand(sSQL, conn)
-        comd.ExecuteNonQuery()
-        conn.Close()
+        Try
+            comd = New OleDb.OleDbCommand(sSQL, conn)
+            comd.ExecuteNonQuery()
+        Finally
+            conn.Close()
+        End Try
         UpdateCountDownCalendar("", "AUTO", "Reception.ConDat", "", 0)
         UpdateCountDownCalendar("", "AUTO", "Reception.ProvBkDat", "", 0)
         UpdateCountDownCalendar("", "AUTO", "Reception.BkCon", "", 0)
