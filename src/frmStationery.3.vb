@@ -77,8 +77,13 @@ Partial Public Class frmStationery
         MyConnection.Open()
         Command = New System.Data.OleDb.OleDbCommand(SQL, MyConnection)
         Command.Parameters.AddWithValue("?", txtNotes.Text)
-        Command.ExecuteNonQuery()
+        Dim RowsUpdated As Integer = Command.ExecuteNonQuery()
         MyConnection.Close()
+
+        If RowsUpdated = 0 Then
+            MessageBox.Show("Please save this item before saving its notes.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK)
     End Sub
@@ -87,6 +92,7 @@ Partial Public Class frmStationery
     Private Sub btnNot_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnNot.Click
         pnlNotes.Visible = True
         pnlNotes.BringToFront()
+        pnlAttach.Visible = False
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
     End Sub
@@ -158,10 +164,10 @@ Partial Public Class frmStationery
     End Sub
 
     Private Sub btnSelectFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnSelectFile.Click
-        ' Cancelling leaves FileName as it was, so the box keeps the last chosen path, or stays
-        ' empty the first time.
-        OpenFileDialog1.ShowDialog()
-        txtFilePath.Text = OpenFileDialog1.FileName
+        ' Cancelling leaves the box as it was.
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
     End Sub
 
     Private Sub btnSaveDoc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnSaveDoc.Click
@@ -186,8 +192,8 @@ Partial Public Class frmStationery
         Dim MyConnection = New System.Data.OleDb.OleDbConnection _
             ("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=cakeisnice;")
 
-        ' From here to the end of the method, a failing step is skipped and the next step still
-        ' runs.
+        ' From here on, a failing step is skipped and the next step still runs, but a failed save
+        ' is reported before the success message.
         On Error Resume Next
 
         'Try deleting the record in case it is already there
@@ -215,6 +221,11 @@ Partial Public Class frmStationery
         Command.Parameters.AddWithValue("?", Me.txtDocDes.Text)
         Command.ExecuteNonQuery()
         MyConnection.Close()
+
+        If Err.Number <> 0 Then
+            MessageBox.Show("The file could not be attached.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK)
 
@@ -270,8 +281,11 @@ Partial Public Class frmStationery
         Command = New System.Data.OleDb.OleDbCommand(SQL, MyConnection)
         Command.Parameters.AddWithValue("?", Me.txtFilePath.Text)
         ' Only the database row is removed; the file on disk is left alone.
-        Command.ExecuteNonQuery()
-        MyConnection.Close()
+        Try
+            Command.ExecuteNonQuery()
+        Finally
+            MyConnection.Close()
+        End Try
 
         Dim oleAdpt As OleDb.OleDbDataAdapter
         Dim SELSQL As String
@@ -394,30 +408,29 @@ Partial Public Class frmStationery
 
         ' An unchecked date is stored as an empty string, not a null.
         If chkConDat.Checked = True Then
-            ' CStr follows the current culture. Only the first 10 characters are kept, so the
-            ' stored text is the whole date only when the short date format is 10 characters long.
-            ConDat = CStr(datConDat.Value)
+            ' The short date follows the current culture. Only the first 10 characters are kept.
+            ConDat = datConDat.Value.ToShortDateString()
             ConDat = Strings.Left(ConDat, 10)
         Else
             ConDat = ""
         End If
 
         If chkProvBkDat.Checked = True Then
-            ProvBkDat = CStr(datProvBkDat.Value)
+            ProvBkDat = datProvBkDat.Value.ToShortDateString()
             ProvBkDat = Strings.Left(ProvBkDat, 10)
         Else
             ProvBkDat = ""
         End If
 
         If chkBkCon.Checked = True Then
-            BkCon = CStr(datBkCon.Value)
+            BkCon = datBkCon.Value.ToShortDateString()
             BkCon = Strings.Left(BkCon, 10)
         Else
             BkCon = ""
         End If
 
         If chkDelDat.Checked = True Then
-            DelDat = CStr(datDelDat.Value)
+            DelDat = datDelDat.Value.ToShortDateString()
             DelDat = Strings.Left(DelDat, 10)
         Else
             DelDat = ""
@@ -435,14 +448,22 @@ Partial Public Class frmStationery
         If txtOOSNum.Text = "" Then txtOOSNum.Text = "0"
         If txtOtherNum.Text = "" Then txtOtherNum.Text = "0"
 
+        If cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+
         ' Stationery holds at most one row: everything is deleted, then a single row is inserted.
         ' The notes UPDATE relies on this.
         SQL = "DELETE * FROM Stationery"
         Command = New System.Data.OleDb.OleDbCommand(SQL, MyConnection)
         MyConnection.Open()
         Command = New System.Data.OleDb.OleDbCommand(SQL, MyConnection)
-        Command.ExecuteNonQuery()
-        MyConnection.Close()
+        Try
+            Command.ExecuteNonQuery()
+        Finally
+            MyConnection.Close()
+        End Try
 
         SQL = "INSERT INTO Stationery (SupID, KeepDatNum, KeepDatDes, InvNum, InvDes, EInvNum, EInvDes, ThankNum, ThankDes, PlaceNum, PlaceDes, TableNum, TableDes, MenuNum, MenuDes, OOSNum, OOSDes, OtherNum, OtherDes, ConDat, ProvBkDat, BkCon, DelDat, DelCol, DelWho, DelInfo, StationeryNotes) "
 
@@ -483,8 +504,11 @@ Partial Public Class frmStationery
         Command.Parameters.AddWithValue("?", txtDelInfo.Text)
         ' The notes are saved here as well, so this save also writes the notes text box.
         Command.Parameters.AddWithValue("?", txtNotes.Text)
-        Command.ExecuteNonQuery()
-        MyConnection.Close()
+        Try
+            Command.ExecuteNonQuery()
+        Finally
+            MyConnection.Close()
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK)
 

@@ -82,9 +82,11 @@ Partial Public Class frmStationery
         OleDbDeleteConnect.Open()
         oDeleteCMD = New System.Data.OleDb.OleDbCommand(sDeleteSQL, OleDbDeleteConnect)
         'delete the stationery entry
-        oDeleteCMD.ExecuteNonQuery()
-
-        OleDbDeleteConnect.Close()
+        Try
+            oDeleteCMD.ExecuteNonQuery()
+        Finally
+            OleDbDeleteConnect.Close()
+        End Try
 
         'update any additional data
         UpdateCountDownCalendar("", "AUTO", "Stationery.ConDat", "", 0)
