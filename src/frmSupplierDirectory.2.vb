@@ -22,7 +22,7 @@ Partial Public Class frmSupplierDirectory
 
             ' Column 11 of the grid holds SupID. Every lookup, update, delete and report on this
             ' screen keys on it.
-            iID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+            iID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value)
 
             strCnt = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsCtrlDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
             strCmd = "Select * from Suppliers WHERE SupID = " & iID
@@ -58,7 +58,7 @@ Partial Public Class frmSupplierDirectory
         ' Column 6 is passed to the shell as a mailto link, which opens the default mail program.
         If e.ColumnIndex = 6 Then
             ' Blank cells are skipped, so double-clicking an empty address does nothing.
-            If DataGridView1.Rows(e.RowIndex).Cells(6).Value <> "" Then
+            If e.RowIndex >= 0 AndAlso Convert.ToString(DataGridView1.Rows(e.RowIndex).Cells(6).Value) <> "" Then
                 txtBrowser = CStr(DataGridView1.Rows(e.RowIndex).Cells(6).Value)
                 Process.Start("mailto:" & txtBrowser)
             End If
@@ -67,7 +67,7 @@ Partial Public Class frmSupplierDirectory
         ' The text in column 7 is passed to the shell, which opens it with whatever handler is
         ' registered for it, such as the default browser for a web address.
         If e.ColumnIndex = 7 Then
-            If DataGridView1.Rows(e.RowIndex).Cells(7).Value <> "" Then
+            If e.RowIndex >= 0 AndAlso Convert.ToString(DataGridView1.Rows(e.RowIndex).Cells(7).Value) <> "" Then
                 txtBrowser = CStr(DataGridView1.Rows(e.RowIndex).Cells(7).Value)
                 Call Process.Start(txtBrowser)
             End If
@@ -77,7 +77,7 @@ Partial Public Class frmSupplierDirectory
         If e.ColumnIndex = 10 Then
             If DataGridView1.Rows(e.RowIndex).Cells(3).Value <> "" Then
                 txtBrowser = CStr(DataGridView1.Rows(e.RowIndex).Cells(3).Value)
-                Call Process.Start("http://www.google.com/search?num=100&hl=en&safe=off&q=" & txtBrowser & "&btnG=Search&meta=")
+                Call Process.Start("http://www.google.com/search?num=100&hl=en&safe=off&q=" & Uri.EscapeDataString(txtBrowser) & "&btnG=Search&meta=")
             End If
         End If
 
@@ -137,13 +137,13 @@ Partial Public Class frmSupplierDirectory
 
         ' An ID of 0 in column 11 is treated as no supplier selected.
         If DataGridView1.CurrentRow.Cells(11).Value <> 0 Then
-            iID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+            iID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value)
         Else
             MessageBox.Show("Please select the Supplier you wish to edit.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
 
-        iID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+        iID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value)
 
         strCnt = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsCtrlDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         strCmd = "Select * from Suppliers WHERE SupID = " & iID
@@ -256,6 +256,7 @@ Partial Public Class frmSupplierDirectory
         'Add Supplier
         cmdAccess = New OleDbCommand(strCmt, objConnection)
         objConnection.Open()
+        Try
 
         cmdOleDBCommand1 = New OleDbCommand(strCmt, objConnection)
         ' Values are bound by position to the ? marks, so this array must list fields in the same
@@ -264,8 +265,9 @@ Partial Public Class frmSupplierDirectory
             cmdOleDBCommand1.Parameters.AddWithValue("?", objValue)
         Next
         cmdOleDBCommand1.ExecuteNonQuery()
-
+        Finally
         objConnection.Close()
+        End Try
 
         strCnt = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsCtrlDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         ' The highest SupID is taken as the row just inserted, so this relies on a new supplier
@@ -296,11 +298,12 @@ Partial Public Class frmSupplierDirectory
                    & ", CatID = ?" _
                    & ", SupAvgCos = ?" _
                    & ", SupRat = ?" _
-                   & " WHERE SupID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value) & ";"
+                   & " WHERE SupID = " & Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value) & ";"
 
         cmdAccess = New OleDbCommand(strCommand, objConnection)
 
         objConnection.Open()
+        Try
         cmdOleDBCommand1 = New OleDbCommand(strCommand, objConnection)
         ' Values are bound by position to the ? marks, so this array must keep the same order as
         ' the SET list above.
@@ -308,7 +311,9 @@ Partial Public Class frmSupplierDirectory
             cmdOleDBCommand1.Parameters.AddWithValue("?", objValue)
         Next
         cmdOleDBCommand1.ExecuteNonQuery()
+        Finally
         objConnection.Close()
+        End Try
 
 
     End Sub
@@ -360,15 +365,18 @@ Partial Public Class frmSupplierDirectory
 
         strCommand = "Update Suppliers SET SupNotes = ?" _
                    & " WHERE SupID = " & _
-                    Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value) & ""
+                    Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value) & ""
 
         cmdAccess = New OleDbCommand(strCommand, objConnection)
 
         objConnection.Open()
+        Try
         cmdOleDBCommand1 = New OleDbCommand(strCommand, objConnection)
         cmdOleDBCommand1.Parameters.AddWithValue("?", txtNotes.Text)
         cmdOleDBCommand1.ExecuteNonQuery()
+        Finally
         objConnection.Close()
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -385,19 +393,19 @@ Partial Public Class frmSupplierDirectory
 
         ' An ID of 0 in column 11 is treated as no supplier selected.
         If DataGridView1.CurrentRow.Cells(11).Value <> 0 Then
-            iID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+            iID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value)
         Else
             MessageBox.Show("Please select the Supplier you wish to edit.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
 
-        iID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+        iID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value)
 
         lblSupNam.Text = DataGridView1.CurrentRow.Cells(0).Value
         ' Notes come from column 13 of the grid rather than from the database, so they reflect the
         ' last DisplayData. After saving, leaving through Back reloads the grid, so reopening the
         ' panel shows the saved text.
-        txtNotes.Text = DataGridView1.CurrentRow.Cells(13).Value
+        txtNotes.Text = Convert.ToString(DataGridView1.CurrentRow.Cells(13).Value)
 
         pnlSupplierNotes.Visible = True
         pnlSupplierNotes.BringToFront()
@@ -424,13 +432,13 @@ Partial Public Class frmSupplierDirectory
 
         ' An ID of 0 in column 11 is treated as no supplier selected.
         If DataGridView1.CurrentRow.Cells(11).Value <> 0 Then
-            iID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+            iID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value)
         Else
             MessageBox.Show("Please select the Supplier you wish to delete.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
 
-        iID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+        iID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value)
 
 
         strCnt = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsCtrlDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
@@ -475,21 +483,24 @@ Partial Public Class frmSupplierDirectory
         ' stored.
         strCommand = "Update Suppliers SET SupNotes = ?" _
                    & " WHERE SupID = " & _
-                    Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value) & ""
+                    Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value) & ""
 
         cmdAccess = New OleDbCommand(strCommand, objConnection)
 
         objConnection.Open()
+        Try
         cmdOleDBCommand1 = New OleDbCommand(strCommand, objConnection)
         cmdOleDBCommand1.Parameters.AddWithValue("?", txtNotes.Text)
         cmdOleDBCommand1.ExecuteNonQuery()
+        Finally
         objConnection.Close()
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
 
         Dim iID As Long
-        iID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+        iID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value)
 
         Dim frmPreview As frmPreview
 
@@ -534,13 +545,13 @@ Partial Public Class frmSupplierDirectory
 
         ' An ID of 0 in column 11 is treated as no supplier selected.
         If DataGridView1.CurrentRow.Cells(11).Value <> 0 Then
-            iID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+            iID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value)
         Else
             MessageBox.Show("Please select the Supplier first", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
 
-        iID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+        iID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value)
 
         lblSupNam2.Text = DataGridView1.CurrentRow.Cells(0).Value
 
