@@ -62,13 +62,15 @@ Partial Public Class frmSupplierDirectory
             End If
         End If
 
-        My.Computer.Clipboard.SetText(ClipText)
+        If ClipText <> "" Then
+            My.Computer.Clipboard.SetText(ClipText)
+        End If
     End Sub
 
     Private Sub btnGoogleMap_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnGoogleMap.Click
 
         If DataGridView1.CurrentRow.Cells(3).Value <> "" Then
-            Process.Start("http://www.google.com/search?num=100&hl=en&safe=off&q=" & DataGridView1.CurrentRow.Cells(3).Value & "&btnG=Search&meta=")
+            Process.Start("http://www.google.com/search?num=100&hl=en&safe=off&q=" & Uri.EscapeDataString(DataGridView1.CurrentRow.Cells(3).Value.ToString) & "&btnG=Search&meta=")
         End If
 
     End Sub
@@ -102,9 +104,11 @@ Partial Public Class frmSupplierDirectory
 
     Private Sub btnSelectFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
 
-        ' The dialog result is not checked, so the box takes whatever FileName holds afterwards.
-        OpenFileDialog1.ShowDialog()
-        txtFilePath.Text = OpenFileDialog1.FileName
+        ' The path is taken only when a file is chosen. If the dialog is cancelled, the box is
+        ' left as it is.
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
 
 
     End Sub
@@ -131,29 +135,34 @@ Partial Public Class frmSupplierDirectory
         Dim oleDbCommand1 As New OleDb.OleDbCommand()
         Dim dbConn As Object = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsCtrlDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
 
-        ' SupID comes from cell 11 of the current supplier row. Convert.ToInt16 caps it at 32767,
-        ' and a larger ID throws OverflowException.
-        Dim sql As String = "DELETE * FROM SupFiles WHERE SupID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value) & " AND FilePath = ?"
+        ' SupID comes from cell 11 of the current supplier row.
+        Dim sql As String = "DELETE * FROM SupFiles WHERE SupID = " & Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value) & " AND FilePath = ?"
         Dim oleCmd As New OleDb.OleDbCommand(sql, dbConn)
 
         dbConn.Open()
-        oleDbCommand1 = New OleDb.OleDbCommand(sql, dbConn)
-        ' OLE DB parameters bind by position, not by name. The order of AddWithValue calls must
-        ' match the order of the ? marks.
-        oleDbCommand1.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-        oleDbCommand1.ExecuteNonQuery()
-        dbConn.Close()
+        Try
+            oleDbCommand1 = New OleDb.OleDbCommand(sql, dbConn)
+            ' OLE DB parameters bind by position, not by name. The order of AddWithValue calls must
+            ' match the order of the ? marks.
+            oleDbCommand1.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
+            oleDbCommand1.ExecuteNonQuery()
+        Finally
+            dbConn.Close()
+        End Try
 
-        sql = "INSERT INTO SupFiles (SupID, FilePath, DocDes) VALUES (" & Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value) & ",?,?)"
+        sql = "INSERT INTO SupFiles (SupID, FilePath, DocDes) VALUES (" & Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value) & ",?,?)"
         oleCmd = New OleDb.OleDbCommand(sql, dbConn)
 
         dbConn.Open()
-        oleDbCommand1 = New OleDb.OleDbCommand(sql, dbConn)
-        ' FilePath must be added before DocDes to match the VALUES list.
-        oleDbCommand1.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-        oleDbCommand1.Parameters.AddWithValue("@DocDes", txtDocDes.Text)
-        oleDbCommand1.ExecuteNonQuery()
-        dbConn.Close()
+        Try
+            oleDbCommand1 = New OleDb.OleDbCommand(sql, dbConn)
+            ' FilePath must be added before DocDes to match the VALUES list.
+            oleDbCommand1.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
+            oleDbCommand1.Parameters.AddWithValue("@DocDes", txtDocDes.Text)
+            oleDbCommand1.ExecuteNonQuery()
+        Finally
+            dbConn.Close()
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -161,7 +170,7 @@ Partial Public Class frmSupplierDirectory
         ' before the grid is rebound.
         grdDocs.Columns.Clear()
         Dim ConnectionString As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsCtrlDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
-        Dim strSelectFrom As String = "Select * from SupFiles WHERE SupID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+        Dim strSelectFrom As String = "Select * from SupFiles WHERE SupID = " & Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value)
         Dim dadCc As New OleDbDataAdapter(strSelectFrom, ConnectionString)
         Dim tblCc As New DataTable
         dadCc.Fill(tblCc)
@@ -196,18 +205,21 @@ Partial Public Class frmSupplierDirectory
         Dim dbConn As Object = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsCtrlDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
 
         ' Only the database row is removed. The file itself stays on disk.
-        Dim sql As String = "DELETE * FROM SupFiles WHERE SupID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value) & " AND FilePath = ?"
+        Dim sql As String = "DELETE * FROM SupFiles WHERE SupID = " & Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value) & " AND FilePath = ?"
         Dim oleCmd As New OleDb.OleDbCommand(sql, dbConn)
 
         dbConn.Open()
-        oleDbCommand1 = New OleDb.OleDbCommand(sql, dbConn)
-        oleDbCommand1.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-        oleDbCommand1.ExecuteNonQuery()
-        dbConn.Close()
+        Try
+            oleDbCommand1 = New OleDb.OleDbCommand(sql, dbConn)
+            oleDbCommand1.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
+            oleDbCommand1.ExecuteNonQuery()
+        Finally
+            dbConn.Close()
+        End Try
 
         grdDocs.Columns.Clear()
         Dim ConnectionString As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsCtrlDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
-        Dim strSelectFrom As String = "Select * from SupFiles WHERE SupID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+        Dim strSelectFrom As String = "Select * from SupFiles WHERE SupID = " & Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value)
         Dim dadCc As New OleDbDataAdapter(strSelectFrom, ConnectionString)
         Dim tblCc As New DataTable
         dadCc.Fill(tblCc)
@@ -303,7 +315,7 @@ Partial Public Class frmSupplierDirectory
         End If
 
         SaveFileDialog1.Filter = "CSV Files|*.csv|Text Files|*.txt"
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         If SaveFileDialog1.FileName = "" Then
             MessageBox.Show("Please select a file.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -326,14 +338,14 @@ Partial Public Class frmSupplierDirectory
             For Each drSup As DataRow In tblSup.Rows
                 ' The address is wrapped in double quotes so commas inside it stay in one CSV
                 ' field. For example, a row could read: Blooms,"1 High St, Town",AB1 2CD
-                writer1 = drSup.Item("SupNam").ToString & ",""" & drSup.Item("SupAdd").ToString & _
+                writer1 = CsvField(drSup.Item("SupNam").ToString) & ",""" & drSup.Item("SupAdd").ToString.Replace("""", """""") & _
                         """," & drSup.Item("SupPcd").ToString & _
                         "," & drSup.Item("SupTel").ToString & _
                         "," & drSup.Item("SupFax").ToString & _
                         "," & drSup.Item("SupMail").ToString & _
                         "," & drSup.Item("SupWeb").ToString & _
-                        "," & drSup.Item("SupCon").ToString & _
-                        "," & drSup.Item("SupAddCon").ToString & vbNewLine
+                        "," & CsvField(drSup.Item("SupCon").ToString) & _
+                        "," & CsvField(drSup.Item("SupAddCon").ToString) & vbNewLine
 
                 My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, writer1, True)
             Next
@@ -346,8 +358,8 @@ Partial Public Class frmSupplierDirectory
             My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, writer1, True)
 
             For Each drSup As DataRow In tblSup.Rows
-                writer1 = drSup.Item("SupNam").ToString & ",""" & _
-                        drSup.Item("SupAdd").ToString & """," & _
+                writer1 = CsvField(drSup.Item("SupNam").ToString) & ",""" & _
+                        drSup.Item("SupAdd").ToString.Replace("""", """""") & """," & _
                         drSup.Item("SupPcd").ToString & vbNewLine
                 My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, writer1, True)
             Next
@@ -449,7 +461,7 @@ Partial Public Class frmSupplierDirectory
         ElseIf mMode = "EDIT" Then
             UpdateSupplier()
             ' In EDIT mode, the ID comes from cell 11 of the current row.
-            lSupID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+            lSupID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(11).Value)
         End If
 
         gsReportFile = "comsup.rpt"

@@ -212,7 +212,7 @@ Public Class SupplierDirectoryTests
         d.DataGridView1.CurrentCell = d.DataGridView1.Rows(1).Cells(0)
         Assert.Equal("mailto:rose@example.com", ToDo.Opened(Sub() Ui.Click(d.btnEmail)))
         Assert.Equal("www.rose.example.com", ToDo.Opened(Sub() Ui.Click(d.btnWebsite)))
-        Assert.Equal("http://www.google.com/search?num=100&hl=en&safe=off&q=LS1 1AA&btnG=Search&meta=", ToDo.Opened(Sub() Ui.Click(d.btnGoogleMap)))
+        Assert.Equal("http://www.google.com/search?num=100&hl=en&safe=off&q=LS1%201AA&btnG=Search&meta=", ToDo.Opened(Sub() Ui.Click(d.btnGoogleMap)))
         Assert.Equal("mailto:rose@example.com", ToDo.Opened(Sub() Raise(d.DataGridView1, "OnCellDoubleClick", New DataGridViewCellEventArgs(6, 1))))
         Ui.Click(d.btnCopy)
         Assert.Equal("Jo" & vbCrLf & "Rose Florist" & vbCrLf & "1 High St, Leeds" & vbCrLf & "LS1 1AA", Clipboard.GetText())
