@@ -558,7 +558,7 @@ Partial Public Class frmSupplierDirectory
         chkColumn = New DataGridViewCheckBoxColumn
         chkColumn.HeaderText = "Copy to"
         chkColumn.Width = 80
-        grdClients.Columns.Add(chkColumn)
+        grdClients.Columns.Insert(0, chkColumn)
         ' The grid must be editable for the Copy to check boxes to be ticked.
         grdClients.ReadOnly = False
     End Sub

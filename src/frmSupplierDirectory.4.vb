@@ -126,8 +126,8 @@ Partial Public Class frmSupplierDirectory
         adapter = New OleDb.OleDbDataAdapter(sql, cn)
         Dim table1 As DataTable = New DataTable()
         adapter.Fill(table1)
-        ' All three combos are bound to the same table1, so they share one currency manager on
-        ' this form. Moving the position in one moves the others.
+        ' cboCategory is bound to table1 and the other two to their own copies, so each combo has
+        ' its own currency manager on this form. Moving the position in one leaves the others.
         cboCategory.DataSource = table1
         cboCategory.DisplayMember = "CatNam"
         cboCategory.ValueMember = "CatID"
@@ -135,12 +135,12 @@ Partial Public Class frmSupplierDirectory
         ' one.
         cboCategory.SelectedValue = -1
 
-        cboCategory2.DataSource = table1
+        cboCategory2.DataSource = table1.Copy()
         cboCategory2.DisplayMember = "CatNam"
         cboCategory2.ValueMember = "CatID"
         cboCategory2.SelectedValue = -1
 
-        cboCategory3.DataSource = table1
+        cboCategory3.DataSource = table1.Copy()
         cboCategory3.DisplayMember = "CatNam"
         cboCategory3.ValueMember = "CatID"
         cboCategory3.SelectedValue = -1
@@ -247,11 +247,11 @@ Partial Public Class frmSupplierDirectory
         grdSuppliers.Enabled = True
         grdSuppliers.Columns(3).DefaultCellStyle.WrapMode = DataGridViewTriState.True
 
-        ' Added after binding, the Copy column always comes last at index 7.
+        ' Inserted first, the Copy column is at index 0 and the bound columns move up by one.
         Dim cCopy As New DataGridViewCheckBoxColumn()
         cCopy.HeaderText = "Copy"
         cCopy.Width = 80
-        grdSuppliers.Columns.Add(cCopy)
+        grdSuppliers.Columns.Insert(0, cCopy)
 
         ' The bound columns keep their own ReadOnly setting, so only the Copy checkbox can be
         ' edited.
@@ -359,7 +359,7 @@ Partial Public Class frmSupplierDirectory
         cboSupNam.DataSource = table
         cboSupNam.DisplayMember = "SupNam"
         cboSupNam.ValueMember = "SupID"
-        cboCategory.SelectedValue = -1
+        cboSupNam.SelectedValue = -1
 
         FillEstimateGrid()
         pnlSupEst.Visible = True
@@ -400,7 +400,7 @@ Partial Public Class frmSupplierDirectory
             End If
             SQLstring2 = "SELECT Estimates.EstID, Suppliers.SupNam, Estimates.CatNam, Estimates.EstVal, Estimates.EstDat, Estimates.EstNotes " & _
                 "FROM Estimates INNER JOIN Suppliers ON Estimates.SupID = Suppliers.SupID  WHERE " & _
-            "(((Estimates.EstDat) Between #" & Format(datInvFromDat.Value, "MM/dd/yyyy") & "# AND #" & Format(datInvToDat.Value, "MM/dd/yyyy") & "#)) ORDER BY SupNam, EstDat;"
+            "(((Estimates.EstDat) Between #" & Format(datInvFromDat.Value, "MM\/dd\/yyyy") & "# AND #" & Format(datInvToDat.Value, "MM\/dd\/yyyy") & "#)) ORDER BY SupNam, EstDat;"
         End If
 
         adapter = New OleDb.OleDbDataAdapter(SQLstring2, cn1)
