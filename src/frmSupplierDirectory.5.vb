@@ -61,6 +61,7 @@ Partial Public Class frmSupplierDirectory
         cboSupNam.SelectedValue & ",?,?,?,?)"
         Dim dbCmd = New OleDbCommand(sqlstr, conn)
         conn.Open()
+        Try
         cmd = New OleDbCommand(sqlstr, conn)
         ' OLE DB matches parameters by position, not by name, so these must be added in the same
         ' order as the ? marks: CatNam, EstVal, EstDat, EstNotes.
@@ -71,7 +72,9 @@ Partial Public Class frmSupplierDirectory
         cmd.Parameters.AddWithValue("@EstDat", Strings.Left(datEstDat.Value, 10))
         cmd.Parameters.AddWithValue("@EstNotes", txtEstNotes.Text)
         Call cmd.ExecuteNonQuery()
+        Finally
         conn.Close()
+        End Try
 
         Dim clmdb As String
         Dim clmda As OleDbDataAdapter
@@ -104,6 +107,7 @@ Partial Public Class frmSupplierDirectory
         ", CatNam = ? WHERE EstID = " & Convert.ToInt16(grdSupEst.CurrentRow.Cells(0).Value) & ";"
         Dim dbCmd = New OleDbCommand(sqlstr, conn)
         conn.Open()
+        Try
         cmd = New OleDbCommand(sqlstr, conn)
         ' The order differs from the insert because it must follow the ? marks in this UPDATE:
         ' EstVal, EstDat, EstNotes, CatNam.
@@ -112,7 +116,9 @@ Partial Public Class frmSupplierDirectory
         cmd.Parameters.AddWithValue("@EstNotes", txtEstNotes.Text)
         cmd.Parameters.AddWithValue("@CatNam", cboCategory2.Text)
         Call cmd.ExecuteNonQuery()
+        Finally
         conn.Close()
+        End Try
 
     End Sub
 
@@ -479,7 +485,7 @@ Partial Public Class frmSupplierDirectory
 
         ' Any cell whose first 10 characters equal this exact string is shown blank; every other
         ' value passes through unchanged.
-        If Strings.Left(e.Value, 10) = "01/01/1980" Then
+        If Not IsDBNull(e.Value) AndAlso Strings.Left(e.Value, 10) = "01/01/1980" Then
             e.Value = ""
         Else
             e.Value = e.Value
