@@ -45,13 +45,13 @@ Partial Public Class frmSupplierDirectory
         cboCategory.SelectedValue = -1
 
         'Second Tab
-        cboCategory2.DataSource = pDat
+        cboCategory2.DataSource = pDat.Copy()
         cboCategory2.DisplayMember = "CatNam"
         cboCategory2.ValueMember = "CatID"
         cboCategory2.SelectedValue = -1
 
         'Third Tab
-        cboCategory3.DataSource = pDat
+        cboCategory3.DataSource = pDat.Copy()
         cboCategory3.DisplayMember = "CatNam"
         cboCategory3.ValueMember = "CatID"
         cboCategory3.SelectedValue = -1
@@ -207,7 +207,7 @@ Partial Public Class frmSupplierDirectory
             DataGridView1.Columns(12).Visible = False
             DataGridView1.Columns(13).Visible = False
             DataGridView1.Columns(14).ReadOnly = True
-            DataGridView1.Columns(14).ReadOnly = True
+            DataGridView1.Columns(15).ReadOnly = True
 
             DataGridView1.Columns(2).DefaultCellStyle.WrapMode = DataGridViewTriState.True
         Else
