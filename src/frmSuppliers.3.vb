@@ -25,9 +25,8 @@ Partial Public Class frmSuppliers
                 MessageBox.Show("There are no Suppliers.  Please add a Supplier first.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End If
-            ' Column 11 holds SupID. It is converted through Int16, so only IDs from -32768 to
-            ' 32767 convert without an OverflowException.
-            Dim miSupID As Long = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+            ' Column 11 holds SupID.
+            Dim miSupID As Long = Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value)
 
             'Populate the controls with the data from the selected record
             Dim strConnection As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
@@ -67,14 +66,14 @@ Partial Public Class frmSuppliers
         If e.RowIndex < 0 Then Exit Sub 'Header row has no data
 
         If e.ColumnIndex = 6 Then 'The supplier email 
-            If DataGridView1.Rows(e.RowIndex).Cells(6).Value <> "" Then 'Row is not empty 
+            If Convert.ToString(DataGridView1.Rows(e.RowIndex).Cells(6).Value) <> "" Then 'Row is not empty 
                 sSrchTerm = DataGridView1.Rows(e.RowIndex).Cells(6).Value
                 System.Diagnostics.Process.Start("mailto:" & sSrchTerm)
             End If
         End If
 
         If e.ColumnIndex = 7 Then 'The suppliers webpage
-            If DataGridView1.Rows(e.RowIndex).Cells(7).Value <> "" Then 'Row is not empty 
+            If Convert.ToString(DataGridView1.Rows(e.RowIndex).Cells(7).Value) <> "" Then 'Row is not empty 
                 sSrchTerm = DataGridView1.Rows(e.RowIndex).Cells(7).Value
                 Process.Start(sSrchTerm)
             End If
@@ -83,8 +82,8 @@ Partial Public Class frmSuppliers
         If e.ColumnIndex = 10 Then 'Google Button
             If DataGridView1.Rows(e.RowIndex).Cells(3).Value <> "" Then
                 sSrchTerm = DataGridView1.Rows(e.RowIndex).Cells(3).Value
-                ' The text in column 3 goes straight into the q parameter of the search URL.
-                System.Diagnostics.Process.Start("http://www.google.com/search?num=100&hl=en&safe=off&q=" & sSrchTerm & "&btnG=Search&meta=")
+                ' The text in column 3 goes, URL-encoded, into the q parameter of the search URL.
+                System.Diagnostics.Process.Start("http://www.google.com/search?num=100&hl=en&safe=off&q=" & Uri.EscapeDataString(sSrchTerm) & "&btnG=Search&meta=")
             End If
         End If
     End Sub
@@ -141,13 +140,13 @@ Partial Public Class frmSuppliers
         Dim miSupID As Long = Nothing
         ' A SupID of 0 in the current row is treated as no supplier selected.
         If DataGridView1.CurrentRow.Cells(11).Value() <> 0 Then
-            miSupID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+            miSupID = Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value)
         Else
             MessageBox.Show("Please select the Supplier you wish to edit.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
 
-        miSupID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+        miSupID = Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value)
 
         'Populate the controls with the data from the selected record
         Dim strConnection As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
@@ -244,6 +243,7 @@ Partial Public Class frmSuppliers
         Dim myCommand As New OleDbCommand(strInsertSQL, conMyConnection)
 
         conMyConnection.Open()
+        Try
 
         cmdInsertRecord = New OleDbCommand(strInsertSQL, conMyConnection)
         cmdInsertRecord.Parameters.AddWithValue("?", txtSupNam.Text)
@@ -257,7 +257,9 @@ Partial Public Class frmSuppliers
         cmdInsertRecord.Parameters.AddWithValue("?", txtSupAddCon.Text)
         cmdInsertRecord.Parameters.AddWithValue("?", cboCategory.SelectedValue)
         cmdInsertRecord.ExecuteNonQuery()
+        Finally
         conMyConnection.Close()
+        End Try
 
         Dim strConnection As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         ' Takes the row with the highest SupID as the one just inserted. This holds only while new
@@ -290,9 +292,10 @@ Partial Public Class frmSuppliers
         ' The WHERE clause takes SupID from the grid's current row, not from miSupID. The grid
         ' panel is hidden while editing, so the selection cannot change between opening the record
         ' and saving it.
-        strUpdateSQL = "Update Suppliers SET SupNam = ?, SupAdd = ?, SupPcd = ?, SupTel = ?, SupFax = ?, SupMail = ?, SupWeb = ?, SupCon = ?, SupAddCon = ?, CatID = ? WHERE SupID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value) & ";"
+        strUpdateSQL = "Update Suppliers SET SupNam = ?, SupAdd = ?, SupPcd = ?, SupTel = ?, SupFax = ?, SupMail = ?, SupWeb = ?, SupCon = ?, SupAddCon = ?, CatID = ? WHERE SupID = " & Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value) & ";"
         myCommand = New OleDbCommand(strUpdateSQL, myConnection)
         myConnection.Open()
+        Try
         cmdUpdateRecord = New OleDbCommand(strUpdateSQL, myConnection)
         cmdUpdateRecord.Parameters.AddWithValue("?", txtSupNam.Text)
         cmdUpdateRecord.Parameters.AddWithValue("?", txtSupAdd.Text)
@@ -305,7 +308,9 @@ Partial Public Class frmSuppliers
         cmdUpdateRecord.Parameters.AddWithValue("?", txtSupAddCon.Text)
         cmdUpdateRecord.Parameters.AddWithValue("?", cboCategory.SelectedValue)
         cmdUpdateRecord.ExecuteNonQuery()
+        Finally
         myConnection.Close()
+        End Try
     End Sub
 
     Private Sub btnMainMenu3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu3.Click
@@ -356,13 +361,16 @@ Partial Public Class frmSuppliers
         myConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
         ' Notes are saved against the grid's current row. The grid stays hidden while the notes
         ' panel is open, so this is the row the notes were loaded from.
-        strUpdateSQL = "Update Suppliers SET SupNotes = ? WHERE SupID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+        strUpdateSQL = "Update Suppliers SET SupNotes = ? WHERE SupID = " & Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value)
         myCommand = New OleDbCommand(strUpdateSQL, myConnection)
         myConnection.Open()
+        Try
         cmdUpdateRecord = New OleDbCommand(strUpdateSQL, myConnection)
         cmdUpdateRecord.Parameters.AddWithValue("?", txtNotes.Text)
         cmdUpdateRecord.ExecuteNonQuery()
+        Finally
         myConnection.Close()
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -381,18 +389,18 @@ Partial Public Class frmSuppliers
 
         Dim miSupID As Long = Nothing
         If DataGridView1.CurrentRow.Cells(11).Value() <> 0 Then
-            miSupID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+            miSupID = Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value)
         Else
             MessageBox.Show("Please select the Supplier you wish to edit.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
 
-        miSupID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+        miSupID = Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value)
 
 
         lblSupNam.Text = DataGridView1.CurrentRow.Cells(0).Value
         ' Column 0 holds the supplier name and column 13 holds the notes.
-        txtNotes.Text = DataGridView1.CurrentRow.Cells(13).Value
+        txtNotes.Text = Convert.ToString(DataGridView1.CurrentRow.Cells(13).Value)
 
         pnlSupplierNotes.Visible = True
         pnlSupplierNotes.BringToFront()
