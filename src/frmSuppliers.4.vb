@@ -19,15 +19,15 @@ Partial Public Class frmSuppliers
         End If
 
         Dim nSupID As Long
-        ' A SupID of 0 is treated as no supplier being selected. Convert.ToInt16 limits the ID to
-        ' 32767, and a larger value throws an OverflowException.
+        ' A SupID of 0 is treated as no supplier being selected. Convert.ToInt64 accepts the full
+        ' range of autonumber IDs.
         If DataGridView1.CurrentRow.Cells(11).Value <> 0 Then
-            nSupID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+            nSupID = Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value)
         Else
             MessageBox.Show("Please select the Supplier you wish to delete.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
-        nSupID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+        nSupID = Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value)
 
         Dim da As OleDbDataAdapter
         Dim ccp As String
@@ -263,9 +263,12 @@ Partial Public Class frmSuppliers
         Dim strSQL As String = "DELETE * FROM Suppliers WHERE SupID = " & nSupID
         oledbComm = New OleDbCommand(strSQL, oledbConn)
         oledbConn.Open()
-        cmd = New OleDbCommand(strSQL, oledbConn)
-        cmd.ExecuteNonQuery()
-        oledbConn.Close()
+        Try
+            cmd = New OleDbCommand(strSQL, oledbConn)
+            cmd.ExecuteNonQuery()
+        Finally
+            oledbConn.Close()
+        End Try
 
         ' The grid is reloaded so the deleted supplier disappears from the list.
         DisplayData()
@@ -285,16 +288,19 @@ Partial Public Class frmSuppliers
         Dim RepDisplay As frmPreview
         ' OleDb binds parameters by the position of each ? mark, not by name. The "@SupNotes" name
         ' is only a label, and parameters must be added in the same order as the marks.
-        Dim strSQL As String = "Update Suppliers SET SupNotes = ? WHERE SupID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+        Dim strSQL As String = "Update Suppliers SET SupNotes = ? WHERE SupID = " & Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value)
         oledbComm = New OleDbCommand(strSQL, oledbConn)
         oledbConn.Open()
-        cmd = New OleDbCommand(strSQL, oledbConn)
-        cmd.Parameters.AddWithValue("@SupNotes", txtNotes.Text)
-        cmd.ExecuteNonQuery()
-        oledbConn.Close()
+        Try
+            cmd = New OleDbCommand(strSQL, oledbConn)
+            cmd.Parameters.AddWithValue("@SupNotes", txtNotes.Text)
+            cmd.ExecuteNonQuery()
+        Finally
+            oledbConn.Close()
+        End Try
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
-        Dim nSupID As Long = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+        Dim nSupID As Long = Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value)
 
         ' Both values are set before frmPreview is created and shown.
         gsReportFile = "supnotes.rpt"
@@ -338,12 +344,12 @@ Partial Public Class frmSuppliers
 
         Dim nSupID As Long
         If DataGridView1.CurrentRow.Cells(11).Value <> 0 Then
-            nSupID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+            nSupID = Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value)
         Else
             MessageBox.Show("Please select the Supplier first", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
-        nSupID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+        nSupID = Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value)
 
         lblSupNam2.Text = DataGridView1.CurrentRow.Cells(0).Value
 
@@ -444,9 +450,10 @@ Partial Public Class frmSuppliers
             End If
         End If
 
-        ' If all four cells are empty, sData stays "" and Clipboard.SetText throws an
-        ' ArgumentNullException.
-        My.Computer.Clipboard.SetText(sData)
+        ' If all four cells are empty, sData stays "" and nothing is copied.
+        If sData <> "" Then
+            My.Computer.Clipboard.SetText(sData)
+        End If
 
     End Sub
 
@@ -454,7 +461,7 @@ Partial Public Class frmSuppliers
 
         If DataGridView1.CurrentRow.Cells(3).Value <> "" Then
             ' The text in cell 3 becomes the q parameter of the search address.
-            Process.Start("http://www.google.com/search?num=100&hl=en&safe=off&q=" & DataGridView1.CurrentRow.Cells(3).Value & "&btnG=Search&meta=")
+            Process.Start("http://www.google.com/search?num=100&hl=en&safe=off&q=" & Uri.EscapeDataString(DataGridView1.CurrentRow.Cells(3).Value.ToString) & "&btnG=Search&meta=")
         End If
 
     End Sub
@@ -491,10 +498,11 @@ Partial Public Class frmSuppliers
     End Sub
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
 
-        ' The dialog result is not checked. If the dialog is cancelled, FileName keeps its
-        ' previous value, which is empty the first time.
-        OpenFileDialog1.ShowDialog()
-        txtFilePath.Text = OpenFileDialog1.FileName
+        ' The path is taken only when a file is chosen. If the dialog is cancelled, the box is
+        ' left as it is.
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
 
     End Sub
 

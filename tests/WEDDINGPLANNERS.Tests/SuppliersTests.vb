@@ -115,7 +115,7 @@ Public Class SuppliersTests
     <Theory>
     <InlineData("btnEmail", "mailto:sales@sugar.example")>
     <InlineData("btnWebsite", "www.sugar.example")>
-    <InlineData("btnGoogleMap", "http://www.google.com/search?num=100&hl=en&safe=off&q=LS1 1AA&btnG=Search&meta=")>
+    <InlineData("btnGoogleMap", "http://www.google.com/search?num=100&hl=en&safe=off&q=LS1%201AA&btnG=Search&meta=")>
     Public Sub TheSupplierIsMailedVisitedOrSearchedFor(button As String, opened As String)
         Dim suppliers = ClientScreens.Open(Of frmSuppliers)(AddressOf TwoSuppliers)
         ChooseBakery(suppliers)
