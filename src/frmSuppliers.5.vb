@@ -50,7 +50,7 @@ Partial Public Class frmSuppliers
         ' same file again replaces its description instead of adding a second row. Cell 11 of the
         ' current supplier row is used as SupID throughout this form, so a supplier row must be
         ' selected.
-        scmdSup = "DELETE * FROM SupFiles WHERE SupID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value) & _
+        scmdSup = "DELETE * FROM SupFiles WHERE SupID = " & Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value) & _
                     " AND FilePath = ?"
         ocmdSup2 = New OleDb.OleDbCommand(scmdSup, oconnSup)
 
@@ -62,7 +62,7 @@ Partial Public Class frmSuppliers
         oconnSup.Close()
 
         'write the record back
-        scmdSup = "INSERT INTO SupFiles (SupID, FilePath, DocDes) VALUES (" & Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value) & _
+        scmdSup = "INSERT INTO SupFiles (SupID, FilePath, DocDes) VALUES (" & Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value) & _
                     ",?" & _
                           ",?)"
 
@@ -84,7 +84,7 @@ Partial Public Class frmSuppliers
 
         sconstring = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & _
              ";Jet OLEDB:Database Password=<password>;"
-        ssqlstring = "Select * from SupFiles WHERE SupID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+        ssqlstring = "Select * from SupFiles WHERE SupID = " & Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value)
         odtaSup = New OleDb.OleDbDataAdapter(ssqlstring, sconstring)
         Dim dtDocs As New DataTable
         'populate the grid with all relevant files
@@ -137,7 +137,7 @@ Partial Public Class frmSuppliers
              ";Jet OLEDB:Database Password=<password>;")
 
 
-        scmdSup = "DELETE * FROM SupFiles WHERE SupID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value) & _
+        scmdSup = "DELETE * FROM SupFiles WHERE SupID = " & Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value) & _
                     " AND FilePath = ?"
         ocmdSup2 = New OleDb.OleDbCommand(scmdSup, oconnSup)
 
@@ -152,7 +152,7 @@ Partial Public Class frmSuppliers
 
         sconstring = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & _
              ";Jet OLEDB:Database Password=<password>;"
-        ssqlstring = "Select * from SupFiles WHERE SupID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+        ssqlstring = "Select * from SupFiles WHERE SupID = " & Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value)
         odtaSup = New OleDb.OleDbDataAdapter(ssqlstring, sconstring)
         Dim dtDocs As New DataTable
         'populate the grid with all relevant files
@@ -258,7 +258,9 @@ Partial Public Class frmSuppliers
 
         'save file
         SaveFileDialog1.Filter = "CSV Files|*.csv|Text Files|*.txt"
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+            Exit Sub
+        End If
 
         'check a file has been chosen
         If SaveFileDialog1.FileName = "" Then
@@ -289,11 +291,11 @@ Partial Public Class frmSuppliers
 
             For Each drRow As DataRow In dtDB.Rows
 
-                ' Only the address is wrapped in quotes, so commas inside an address stay in one
-                ' field. The other fields are written as they are.
-                sLine = drRow("SupNam").ToString & _
+                ' The address is always wrapped in quotes, so commas inside it stay in one field.
+                ' The name and contacts are quoted when they hold a comma or a quote.
+                sLine = CsvField(drRow("SupNam").ToString) & _
                         ",""" & _
-                        drRow("SupAdd").ToString & _
+                        drRow("SupAdd").ToString.Replace("""", """""") & _
                         """," & _
                         drRow("SupPcd").ToString & _
                         "," & _
@@ -305,9 +307,9 @@ Partial Public Class frmSuppliers
                         "," & _
                         drRow("SupWeb").ToString & _
                         "," & _
-                        drRow("SupCon").ToString & _
+                        CsvField(drRow("SupCon").ToString) & _
                         "," & _
-                        drRow("SupAddCon").ToString & vbCrLf
+                        CsvField(drRow("SupAddCon").ToString) & vbCrLf
 
                 'write details for the Supplier
                 My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, sLine, True)
@@ -322,9 +324,9 @@ Partial Public Class frmSuppliers
 
             For Each drRow As DataRow In dtDB.Rows
 
-                sLine = drRow("SupNam").ToString & _
+                sLine = CsvField(drRow("SupNam").ToString) & _
                         ",""" & _
-                        drRow("SupAdd").ToString & _
+                        drRow("SupAdd").ToString.Replace("""", """""") & _
                         """," & _
                         drRow("SupPcd").ToString & _
                         vbCrLf
@@ -458,7 +460,7 @@ Partial Public Class frmSuppliers
             UpdateSupplier()
 
             'get the ID of the current row
-            lsupid = Convert.ToInt16(DataGridView1.CurrentRow.Cells(11).Value)
+            lsupid = Convert.ToInt64(DataGridView1.CurrentRow.Cells(11).Value)
 
         End If
 
@@ -583,11 +585,17 @@ Partial Public Class frmSuppliers
         scmdString = "Insert INTO Category (CatNam) VALUES(?);"
         Dim ocmdMain2 = New OleDb.OleDbCommand(scmdString, oconnMain)
 
-        oconnMain.Open()
-        ocmd = New OleDb.OleDbCommand(scmdString, oconnMain)
-        ocmd.Parameters.AddWithValue("@CatNam", txtCatMnt.Text)
-        ocmd.ExecuteNonQuery()
-        oconnMain.Close()
+        Try
+            oconnMain.Open()
+            ocmd = New OleDb.OleDbCommand(scmdString, oconnMain)
+            ocmd.Parameters.AddWithValue("@CatNam", txtCatMnt.Text)
+            ocmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        Finally
+            oconnMain.Close()
+        End Try
         ' DoEvents lets the window process pending messages between the separate database writes.
         System.Windows.Forms.Application.DoEvents()
 
@@ -599,11 +607,17 @@ Partial Public Class frmSuppliers
         scmdString = "Insert INTO Category (CatNam) VALUES(?);"
         Dim ocmdControl2 = New OleDb.OleDbCommand(scmdString, oconnControl)
 
-        oconnControl.Open()
-        ocmdMain = New OleDb.OleDbCommand(scmdString, oconnControl)
-        ocmdMain.Parameters.AddWithValue("@CatNam", txtCatMnt.Text)
-        ocmdMain.ExecuteNonQuery()
-        oconnControl.Close()
+        Try
+            oconnControl.Open()
+            ocmdMain = New OleDb.OleDbCommand(scmdString, oconnControl)
+            ocmdMain.Parameters.AddWithValue("@CatNam", txtCatMnt.Text)
+            ocmdMain.ExecuteNonQuery()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        Finally
+            oconnControl.Close()
+        End Try
         System.Windows.Forms.Application.DoEvents()
 
         'do the same for all client databases
@@ -632,11 +646,17 @@ Partial Public Class frmSuppliers
             scmdString = "Insert INTO Category (CatNam) VALUES(?);"
             Dim ocmd2b = New OleDb.OleDbCommand(scmdString, oconn2)
 
-            oconn2.Open()
-            ocmd2 = New OleDb.OleDbCommand(scmdString, oconn2)
-            ocmd2.Parameters.AddWithValue("@CatNam", txtCatMnt.Text)
-            ocmd2.ExecuteNonQuery()
-            oconn2.Close()
+            Try
+                oconn2.Open()
+                ocmd2 = New OleDb.OleDbCommand(scmdString, oconn2)
+                ocmd2.Parameters.AddWithValue("@CatNam", txtCatMnt.Text)
+                ocmd2.ExecuteNonQuery()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            Finally
+                oconn2.Close()
+            End Try
             System.Windows.Forms.Application.DoEvents()
 
         Next
