@@ -649,7 +649,7 @@ Public Class frmToDoList
         mMode = ""
         pnlToDo.Visible = True
         pnlToDo.BringToFront()
-        pnlCatMnt.Visible = False
+        pnlSupplierNotes.Visible = False
 
     End Sub
 
