@@ -275,13 +275,17 @@ Public Class frmWeddingMusic
         cn = New OleDb.OleDbConnection(mConnectString)
         ' This UPDATE has no WHERE clause, so it writes the notes into every Music row. The table
         ' holds at most one row after a save. While the table is empty, nothing is stored and the
-        ' success message still shows.
+        ' user is told so.
         mSQLCommand = "UPDATE Music SET MusicNotes = ?"
         mCommand = New OleDb.OleDbCommand(mSQLCommand, cn)
         cn.Open()
         mDBCommand = New OleDb.OleDbCommand(mSQLCommand, cn)
         mDBCommand.Parameters.AddWithValue("@MusicNotes", txtNotes.Text)
-        mDBCommand.ExecuteNonQuery()
+        If mDBCommand.ExecuteNonQuery() = 0 Then
+            cn.Close()
+            MessageBox.Show("Notes can only be saved after the music details have been saved.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         cn.Close()
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
     End Sub
@@ -289,6 +293,7 @@ Public Class frmWeddingMusic
     Private Sub btnNot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNot.Click
         pnlNotes.Visible = True
         pnlNotes.BringToFront()
+        pnlAttach.Visible = False
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
     End Sub
@@ -358,10 +363,11 @@ Public Class frmWeddingMusic
     End Sub
 
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
-        OpenFileDialog1.ShowDialog()
-        ' The dialog result is not checked, so the text box takes whatever FileName holds. Save
-        ' and View reject a path that does not exist.
-        txtFilePath.Text = OpenFileDialog1.FileName
+        ' The text box takes FileName only when a file is chosen. Save and View reject a path
+        ' that does not exist.
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
     End Sub
 
     Private Sub btnSaveDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDoc.Click
@@ -431,6 +437,10 @@ Public Class frmWeddingMusic
             grdDocs.Visible = False
         End If
 
+        If Err.Number <> 0 Then
+            MessageBox.Show("The file could not be saved." & vbCrLf & Err.Description, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
     End Sub
 
@@ -455,10 +465,13 @@ Public Class frmWeddingMusic
         mSQLCommand = "DELETE * FROM ToDoFiles WHERE CatID = " & mlCatID & " AND FilePath = ?"
         mCommand = New OleDb.OleDbCommand(mSQLCommand, cn)
         cn.Open()
-        mDBCommand1 = New OleDb.OleDbCommand(mSQLCommand, cn)
-        mDBCommand1.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-        mDBCommand1.ExecuteNonQuery()
-        cn.Close()
+        Try
+            mDBCommand1 = New OleDb.OleDbCommand(mSQLCommand, cn)
+            mDBCommand1.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
+            mDBCommand1.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
 
         'Fill in Files grid
         grdDocs.Columns.Clear()
@@ -559,6 +572,10 @@ Public Class frmWeddingMusic
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         'SAVE
+        If cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         Dim mDBCommand As New OleDb.OleDbCommand
         Dim cn As Object
         Dim mConnectString As String
@@ -572,9 +589,12 @@ Public Class frmWeddingMusic
         mSQLCommand = "DELETE * FROM Music"
         mCommand = New OleDb.OleDbCommand(mSQLCommand, cn)
         cn.Open()
-        mDBCommand = New OleDb.OleDbCommand(mSQLCommand, cn)
-        mDBCommand.ExecuteNonQuery()
-        cn.Close()
+        Try
+            mDBCommand = New OleDb.OleDbCommand(mSQLCommand, cn)
+            mDBCommand.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
 
         'Check dates
         Dim mConDat As String
@@ -582,10 +602,9 @@ Public Class frmWeddingMusic
         Dim mBkCon As String
 
         If chkConDat.Checked = True Then
-            ' CStr gives the date in the current culture's short format followed by the time. Left
-            ' keeps the first ten characters, which is the date part when the short date is ten
-            ' characters long. The value is stored as text.
-            mConDat = CStr(datConDat.Value)
+            ' ToShortDateString gives the date in the current culture's short format without the
+            ' time. Left keeps at most the first ten characters. The value is stored as text.
+            mConDat = datConDat.Value.ToShortDateString()
             mConDat = Microsoft.VisualBasic.Left(mConDat, 10)
         Else
             ' An empty string is how an unset date is stored. DisplayData tests for "" to decide
@@ -595,14 +614,14 @@ Public Class frmWeddingMusic
 
 
         If chkProvBkDat.Checked = True Then
-            mProvBkDat = CStr(datProvBkDat.Value)
+            mProvBkDat = datProvBkDat.Value.ToShortDateString()
             mProvBkDat = Microsoft.VisualBasic.Left(mProvBkDat, 10)
         Else
             mProvBkDat = ""
         End If
 
         If chkBkCon.Checked = True Then
-            mBkCon = CStr(datBkCon.Value)
+            mBkCon = datBkCon.Value.ToShortDateString()
             mBkCon = Microsoft.VisualBasic.Left(mBkCon, 10)
         Else
             mBkCon = ""
@@ -617,19 +636,22 @@ Public Class frmWeddingMusic
                                     ",?,?,?,?,?,?,?,?,?,?)"
         mCommand = New OleDb.OleDbCommand(mSQLCommand, cn)
         cn.Open()
-        mDBCommand = New OleDb.OleDbCommand(mSQLCommand, cn)
-        mDBCommand.Parameters.AddWithValue("@CerMusic", txtCerMusic.Text)
-        mDBCommand.Parameters.AddWithValue("@CerMusicNam", txtCerMusNam.Text)
-        mDBCommand.Parameters.AddWithValue("@WBMusic", txtWBMusic.Text)
-        mDBCommand.Parameters.AddWithValue("@WBMusicNam", txtWBMusNam.Text)
-        mDBCommand.Parameters.AddWithValue("@RecMusic", txtRecMusic.Text)
-        mDBCommand.Parameters.AddWithValue("@RecMusicNam", txtRecMusNam.Text)
-        mDBCommand.Parameters.AddWithValue("@MusicNotes", txtNotes.Text)
-        mDBCommand.Parameters.AddWithValue("@ConDat", mConDat)
-        mDBCommand.Parameters.AddWithValue("@ProvBkDat", mProvBkDat)
-        mDBCommand.Parameters.AddWithValue("@BkCon", mBkCon)
-        mDBCommand.ExecuteNonQuery()
-        cn.Close()
+        Try
+            mDBCommand = New OleDb.OleDbCommand(mSQLCommand, cn)
+            mDBCommand.Parameters.AddWithValue("@CerMusic", txtCerMusic.Text)
+            mDBCommand.Parameters.AddWithValue("@CerMusicNam", txtCerMusNam.Text)
+            mDBCommand.Parameters.AddWithValue("@WBMusic", txtWBMusic.Text)
+            mDBCommand.Parameters.AddWithValue("@WBMusicNam", txtWBMusNam.Text)
+            mDBCommand.Parameters.AddWithValue("@RecMusic", txtRecMusic.Text)
+            mDBCommand.Parameters.AddWithValue("@RecMusicNam", txtRecMusNam.Text)
+            mDBCommand.Parameters.AddWithValue("@MusicNotes", txtNotes.Text)
+            mDBCommand.Parameters.AddWithValue("@ConDat", mConDat)
+            mDBCommand.Parameters.AddWithValue("@ProvBkDat", mProvBkDat)
+            mDBCommand.Parameters.AddWithValue("@BkCon", mBkCon)
+            mDBCommand.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -762,9 +784,12 @@ Public Class frmWeddingMusic
         mSQLCommand = "DELETE * FROM Music"
         mCommand = New OleDb.OleDbCommand(mSQLCommand, cn)
         cn.Open()
-        mDBCommand = New OleDb.OleDbCommand(mSQLCommand, cn)
-        mDBCommand.ExecuteNonQuery()
-        cn.Close()
+        Try
+            mDBCommand = New OleDb.OleDbCommand(mSQLCommand, cn)
+            mDBCommand.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
 
         ' Empty dates are passed for all three entries because the Music set is gone.
         UpdateCountDownCalendar("", "AUTO", "Music.ConDat", "", 0)
