@@ -331,7 +331,7 @@ Partial Public Class frmMainMenu
 
             'Open database
             Dim lDBID As Long
-            lDBID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(0).Value)
+            lDBID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(0).Value)
             glDBID = lDBID
             Dim sDBFile As String
             sDBFile = DataGridView1.CurrentRow.Cells(1).Value
