@@ -281,8 +281,16 @@ Public Partial Class frmVenue
         myConnection.Open()
         myCommand = New OleDbCommand(StrSql, myConnection)
         myCommand.Parameters.AddWithValue("@VenueNotes", txtNotes.Text)
-        myCommand.ExecuteNonQuery()
-        myConnection.Close()
+        Dim iRows As Integer
+        Try
+            iRows = myCommand.ExecuteNonQuery()
+        Finally
+            myConnection.Close()
+        End Try
+        If iRows = 0 Then
+            MessageBox.Show("Please save the venue details before saving notes.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
     End Sub
 
@@ -291,6 +299,7 @@ Public Partial Class frmVenue
         pnlNotes.BringToFront()
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
+        pnlAttach.Visible = False
     End Sub
 
     Private Sub btnPrintNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintNotes.Click
@@ -364,11 +373,11 @@ Public Partial Class frmVenue
     End Sub
 
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
-        OpenFileDialog1.ShowDialog()
-        ' If the dialog is cancelled, FileName keeps its last value, which starts out as the
-        ' designer text "OpenFileDialog1". That value then fails the File.Exists check in
-        ' btnSaveDoc_Click.
-        txtFilePath.Text = OpenFileDialog1.FileName
+        ' The path is taken only when a file is chosen. If the dialog is cancelled, the box is
+        ' left as it is.
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
 
     End Sub
 
@@ -399,8 +408,8 @@ Public Partial Class frmVenue
         End If
 
         myConnection = New OleDbConnection(ConnectionString)
-        ' From here on, a runtime error in any statement moves on to the next statement. The
-        ' success message and the grid refresh therefore run even if a database step fails.
+        ' From here on, a runtime error in any statement moves on to the next statement. A
+        ' failed database step is reported instead of the success message.
         On Error Resume Next
         lCatID = 1
         ' Any existing record with the same path is removed first, so saving a file again replaces
@@ -423,6 +432,11 @@ Public Partial Class frmVenue
         myCommand.Parameters.AddWithValue("@DocDes", txtDocDes.Text)
         myCommand.ExecuteNonQuery()
         myConnection.Close()
+
+        If Err.Number <> 0 Then
+            MessageBox.Show("The file could not be saved." & vbCrLf & Err.Description, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -485,8 +499,11 @@ Public Partial Class frmVenue
         myConnection.Open()
         myCommand = New OleDbCommand(StrSql, myConnection)
         myCommand.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-        myCommand.ExecuteNonQuery()
-        myConnection.Close()
+        Try
+            myCommand.ExecuteNonQuery()
+        Finally
+            myConnection.Close()
+        End Try
 
         Dim MyCommand2 As OleDbDataAdapter
         Dim strSQL2 As String
@@ -608,6 +625,10 @@ Public Partial Class frmVenue
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        If cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         Dim myCommand As New OleDbCommand
         Dim myConnection As Object
         Dim myAdapter As OleDbCommand
@@ -643,25 +664,24 @@ Public Partial Class frmVenue
         End If
 
         If chkCons.Checked Then
-            ' CStr gives the date in the current culture, usually followed by a time. Keeping the
-            ' first 10 characters keeps just the date, so a 19-character "dd/MM/yyyy hh:mm:ss"
-            ' string is cut to its 10-character date part. An empty string means the date is not
+            ' ToShortDateString gives the date in the current culture without the time, and at
+            ' most its first 10 characters are kept. An empty string means the date is not
             ' set, which DisplayData reads back as an unchecked box.
-            strCD = CStr(datCons.Value)
+            strCD = datCons.Value.ToShortDateString()
             strCD = Microsoft.VisualBasic.Left(strCD, 10)
         Else
             strCD = ""
         End If
 
         If chkProv.Checked Then
-            strPBD = CStr(datProv.Value)
+            strPBD = datProv.Value.ToShortDateString()
             strPBD = Microsoft.VisualBasic.Left(strPBD, 10)
         Else
             strPBD = ""
         End If
 
         If chkConf.Checked Then
-            strBC = CStr(datConf.Value)
+            strBC = datConf.Value.ToShortDateString()
             strBC = Microsoft.VisualBasic.Left(strBC, 10)
         Else
             strBC = ""
@@ -676,8 +696,11 @@ Public Partial Class frmVenue
 
         myConnection.Open()
         myCommand = New OleDbCommand(StrSql, myConnection)
-        myCommand.ExecuteNonQuery()
-        myConnection.Close()
+        Try
+            myCommand.ExecuteNonQuery()
+        Finally
+            myConnection.Close()
+        End Try
 
         ' The placeholders in this statement are positional. The AddWithValue calls below must add
         ' their values in this same column order, because the parameter names are ignored.
@@ -698,8 +721,11 @@ Public Partial Class frmVenue
         myCommand.Parameters.AddWithValue("@ConDat", strCD)
         myCommand.Parameters.AddWithValue("@ProvBkDat", strPBD)
         myCommand.Parameters.AddWithValue("@BkCon", strBC)
-        myCommand.ExecuteNonQuery()
-        myConnection.Close()
+        Try
+            myCommand.ExecuteNonQuery()
+        Finally
+            myConnection.Close()
+        End Try
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
         ' All three calendar entries are sent the values just stored, including an empty string
@@ -821,8 +847,11 @@ Public Partial Class frmVenue
 
         myConnection.Open()
         myCommand = New OleDbCommand(StrSql, myConnection)
-        myCommand.ExecuteNonQuery()
-        myConnection.Close()
+        Try
+            myCommand.ExecuteNonQuery()
+        Finally
+            myConnection.Close()
+        End Try
 
         ' These are the same calendar keys used by btnSave_Click, each sent an empty string now
         ' that the Venue row is gone.
