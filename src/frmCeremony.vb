@@ -329,7 +329,7 @@ Public Class frmCeremony
 
 
         ' There is no WHERE clause, so every Ceremony row is updated. With no Ceremony row saved
-        ' yet, nothing changes and the success message still appears.
+        ' yet, nothing changes and the user is told so.
         sqlCom = "UPDATE Ceremony SET CeremNotes = ?"
 
         cmd = New OleDbCommand(sqlCom, objConnection)
@@ -339,8 +339,16 @@ Public Class frmCeremony
         ' OLE DB parameters are positional. The "?" name is ignored and the order of the Add calls
         ' is what counts.
         cmdUpdate.Parameters.AddWithValue("?", txtNotes.Text)
-        cmdUpdate.ExecuteNonQuery()
-        objConnection.Close()
+        Dim iRows As Integer
+        Try
+            iRows = cmdUpdate.ExecuteNonQuery()
+        Finally
+            objConnection.Close()
+        End Try
+        If iRows = 0 Then
+            MessageBox.Show("Please save the ceremony details before saving notes.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional")
 
     End Sub
@@ -351,6 +359,7 @@ Public Class frmCeremony
         pnlNotes.BringToFront()
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
+        pnlAttach.Visible = False
 
     End Sub
 
@@ -425,10 +434,10 @@ Public Class frmCeremony
     End Sub
 
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
-        ' The dialog result is not checked. On Cancel, FileName keeps its previous value, which
-        ' starts as "OpenFileDialog1", and the existence check in btnSaveDoc rejects that.
-        OpenFileDialog1.ShowDialog()
-        txtFilePath.Text = OpenFileDialog1.FileName
+        ' The path is taken only when a file is chosen. On Cancel, the box is left as it is.
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
     End Sub
 
     Private Sub btnSaveDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDoc.Click
@@ -457,8 +466,8 @@ Public Class frmCeremony
             "Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
 
 
-        ' From here on a failing step does not stop the routine, and the success message is shown
-        ' either way.
+        ' From here on a failing step does not stop the routine, but a failure is reported
+        ' instead of the success message.
         On Error Resume Next
         ' Deleting any row with the same path before inserting keeps one row per path in this
         ' category. Saving a file again replaces its description.
@@ -481,6 +490,10 @@ Public Class frmCeremony
         cmdUpdate.Parameters.AddWithValue("?", txtDocDes.Text)
         cmdUpdate.ExecuteNonQuery()
         objConnection.Close()
+        If Err.Number <> 0 Then
+            MessageBox.Show("The file could not be saved." & Chr(13) & Chr(10) & Err.Description, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional")
 
         Dim OleDbDataAdapter1 As OleDbDataAdapter
@@ -538,8 +551,11 @@ Public Class frmCeremony
 
         cmdUpdate = New OleDbCommand(sqlCom, objConnection)
         cmdUpdate.Parameters.AddWithValue("?", txtFilePath.Text)
-        cmdUpdate.ExecuteNonQuery()
-        objConnection.Close()
+        Try
+            cmdUpdate.ExecuteNonQuery()
+        Finally
+            objConnection.Close()
+        End Try
 
 
         Dim OleDbDataAdapter1 As OleDbDataAdapter
@@ -671,6 +687,10 @@ Public Class frmCeremony
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        If cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         Dim objConnection As Object
         Dim sqlCom As String
         Dim cmdUpdate As New OleDbCommand
@@ -681,13 +701,12 @@ Public Class frmCeremony
         Dim sProv As String
         Dim sConf As String
 
-        ' The date is turned into text under the current culture and cut to its first 10
-        ' characters, e.g. "dd/MM/yyyy hh:mm:ss" becomes "dd/MM/yyyy". Where the short date is
-        ' shorter than 10 characters, part of the time is kept as well.
+        ' The date is turned into short date text under the current culture, without the time,
+        ' and cut to at most its first 10 characters, e.g. "dd/MM/yyyy".
         If chkCons.Checked = True Then
 
 
-            sCon = datCons.Value
+            sCon = datCons.Value.ToShortDateString()
             sCon = Strings.Left(sCon, 10)
 
         Else
@@ -696,7 +715,7 @@ Public Class frmCeremony
         If chkProv.Checked = True Then
 
 
-            sProv = datProv.Value
+            sProv = datProv.Value.ToShortDateString()
             sProv = Strings.Left(sProv, 10)
         Else
             sProv = ""
@@ -704,7 +723,7 @@ Public Class frmCeremony
         If chkConf.Checked = True Then
 
 
-            sConf = datConf.Value
+            sConf = datConf.Value.ToShortDateString()
             sConf = Strings.Left(sConf, 10)
 
 
@@ -720,8 +739,11 @@ Public Class frmCeremony
         objConnection.Open()
 
         cmdUpdate = New OleDbCommand(sqlCom, objConnection)
-        cmdUpdate.ExecuteNonQuery()
-        objConnection.Close()
+        Try
+            cmdUpdate.ExecuteNonQuery()
+        Finally
+            objConnection.Close()
+        End Try
 
         ' SupID is written into the SQL text, so a supplier must be chosen. With no selection the
         ' value list starts with an empty slot and the statement cannot run.
@@ -744,8 +766,11 @@ Public Class frmCeremony
         cmdUpdate.Parameters.AddWithValue("?", sCon)
         cmdUpdate.Parameters.AddWithValue("?", sProv)
         cmdUpdate.Parameters.AddWithValue("?", sConf)
-        cmdUpdate.ExecuteNonQuery()
-        objConnection.Close()
+        Try
+            cmdUpdate.ExecuteNonQuery()
+        Finally
+            objConnection.Close()
+        End Try
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional")
         ' Each date is passed as saved text, empty when its box is unchecked, with the source
         ' field named as the third argument.
@@ -892,8 +917,11 @@ Public Class frmCeremony
         objConnection.Open()
 
         cmdUpdate = New OleDbCommand(sqlCom, objConnection)
-        cmdUpdate.ExecuteNonQuery()
-        objConnection.Close()
+        Try
+            cmdUpdate.ExecuteNonQuery()
+        Finally
+            objConnection.Close()
+        End Try
         ' The calendar is updated with empty dates so it no longer holds the deleted record's
         ' dates.
         UpdateCountDownCalendar("", "AUTO", "Ceremony.ConDat", "", 0)
