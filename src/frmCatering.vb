@@ -298,7 +298,7 @@ Public Class frmCatering
     End Sub
     ''' <summary>
     ''' The UPDATE has no WHERE clause, so it writes to every Cater row. btnSave keeps the table at
-    ''' one row at most. With no row, nothing is stored, but the success message still appears.
+    ''' one row at most. With no row, nothing is stored and the user is told so.
     ''' </summary>
     Private Sub btnSaveNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveNotes.Click
         'Purpose: Save notes
@@ -319,8 +319,17 @@ Public Class frmCatering
         cnn.Open()
         cmd = New OleDbCommand(sSQLNOTES, cnn)
         cmd.Parameters.AddWithValue("?", txtNotes.Text)
-        cmd.ExecuteNonQuery()
-        cnn.Close()
+        Dim iRows As Integer
+        Try
+            iRows = cmd.ExecuteNonQuery()
+        Finally
+            cnn.Close()
+        End Try
+
+        If iRows = 0 Then
+            MessageBox.Show("Please save the catering details before saving notes.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", _
              MessageBoxButtons.OK, MessageBoxIcon.None)
@@ -336,6 +345,7 @@ Public Class frmCatering
         'Hide previous sub screen
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
+        pnlAttach.Visible = False
 
     End Sub
 
@@ -438,12 +448,12 @@ Public Class frmCatering
     End Sub
 
     ''' <summary>
-    ''' The dialog result is not checked. On cancel, FileName keeps its previous value, which the
-    ''' designer initially sets to "OpenFileDialog1". btnSaveDoc rejects that through File.Exists.
+    ''' The path is taken only when a file is chosen. On cancel, the box is left as it is.
     ''' </summary>
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
-        OpenFileDialog1.ShowDialog()
-        txtFilePath.Text = OpenFileDialog1.FileName
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
     End Sub
 
     Private Sub btnSaveDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDoc.Click
@@ -476,8 +486,7 @@ Public Class frmCatering
         'Create SQL String
         On Error Resume Next
         ' From the On Error Resume Next above onward, a failing statement is skipped and the
-        ' method carries on. The success message and grid refresh therefore run even if the delete
-        ' or the insert failed.
+        ' method carries on. A failed delete or insert is reported instead of the success message.
         sSQL = "DELETE * FROM ToDoFiles WHERE CatID = " & 5 & _
          " AND FilePath = ?"
         cmd = New OleDbCommand(sSQL, cnn)
@@ -499,6 +508,10 @@ Public Class frmCatering
         X.ExecuteNonQuery()
         cnn.Close()
 
+        If Err.Number <> 0 Then
+            MessageBox.Show("The file could not be saved." & vbCrLf & Err.Description, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", _
        MessageBoxButtons.OK, MessageBoxIcon.None)
@@ -567,8 +580,11 @@ Public Class frmCatering
         cnn.Open()
         cmd = New OleDbCommand(sSQL, cnn)
         cmd.Parameters.AddWithValue("?", txtFilePath.Text)
-        cmd.ExecuteNonQuery()
-        cnn.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            cnn.Close()
+        End Try
 
         grdDocs.Columns.Clear()
         'Refresh grid view
@@ -744,6 +760,10 @@ Public Class frmCatering
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         'Purpose: Save catering details
+        If cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
 
         'Declare Local Variables
         Dim X As OleDbCommand                       'OleDbCommand, used to execute SQL
@@ -769,10 +789,9 @@ Public Class frmCatering
         End If
         'Check if Consulatition Date is shown, if so get data from text entry field
         If chkCons.Checked = True Then
-            ' CStr uses the current culture. Taking the first 10 characters keeps the date and
-            ' drops the time only when the short date is 10 characters long, as with dd/MM/yyyy.
-            ' DisplayData reads the text back with CDate in the same culture.
-            sDate = CStr(datCons.Value)
+            ' ToShortDateString uses the current culture and drops the time. At most the first 10
+            ' characters are kept. DisplayData reads the text back with CDate in the same culture.
+            sDate = datCons.Value.ToShortDateString()
             sConsultationDate = Strings.Left(sDate, 10)
         Else
             ' An unchecked date is stored as an empty string, not null. DisplayData treats "" as
@@ -781,14 +800,14 @@ Public Class frmCatering
         End If
         'Check if Provisional Book Date is shown, if so get data from text entry field
         If chkProv.Checked = True Then
-            sDate = CStr(datProv.Value)
+            sDate = datProv.Value.ToShortDateString()
             sBookProvDate = Strings.Left(sDate, 10)
         Else
             sBookProvDate = ""
         End If
         'Check if Book Confirmed Date is shown, if so get data from text entry field
         If chkConf.Checked = True Then
-            sDate = CStr(datConf.Value)
+            sDate = datConf.Value.ToShortDateString()
             sBookConfDate = Strings.Left(sDate, 10)
         Else
             sBookConfDate = ""
@@ -796,8 +815,8 @@ Public Class frmCatering
         'Check if Delivery Date is shown, if so get data from text entry field
         If chkDelDat.Checked = True Then
             dDDate = datDelDat.Value
-            ' Assigning a Date to Left converts it to a string in the same way CStr does above.
-            sDDate = Strings.Left(dDDate, 10)
+            ' The Date is turned into short date text in the same way as above.
+            sDDate = Strings.Left(dDDate.ToShortDateString(), 10)
         Else
             sDDate = ""
         End If
@@ -807,8 +826,11 @@ Public Class frmCatering
         X = New OleDbCommand(sSQL, cnn)
         cnn.Open()
         cmd = New OleDbCommand(sSQL, cnn)
-        cmd.ExecuteNonQuery()
-        cnn.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            cnn.Close()
+        End Try
 
         'Add data, including memo fields for notes
         sSQL = "INSERT INTO Cater (SupID, Venue, WRMenu, WRDrink, WBMenu, WBDrink, RecMenu, RecDrink, CatNotes, ConDat, ProvBkDat, BkCon, DelDat, DelCol, DelWho, DelInfo) "
@@ -833,8 +855,11 @@ Public Class frmCatering
         cmd.Parameters.AddWithValue("?", cboDelCol.Text)
         cmd.Parameters.AddWithValue("?", txtDelWho.Text)
         cmd.Parameters.AddWithValue("?", txtDelInfo.Text)
-        cmd.ExecuteNonQuery()
-        cnn.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            cnn.Close()
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -984,8 +1009,11 @@ Public Class frmCatering
         X = New OleDbCommand(sSQL, cnn)
         cnn.Open()
         cmd = New OleDbCommand(sSQL, cnn)
-        cmd.ExecuteNonQuery()
-        cnn.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            cnn.Close()
+        End Try
 
         'Update countdown calendar
         UpdateCountDownCalendar("", "AUTO", "Cater.ConDat", "", 0)
