@@ -225,8 +225,8 @@ Public Class frmWeddingNightAccommodation
     End Sub
     ''' <summary>
     ''' Notes are written into the existing Accom row; the UPDATE has no WHERE because the table
-    ''' holds at most one row. When Accom is empty, the UPDATE touches no row and the notes are not
-    ''' stored.
+    ''' holds at most one row. When Accom is empty, the UPDATE touches no row, the notes are not
+    ''' stored and the user is told so.
     ''' </summary>
     Private Sub btnSaveNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveNotes.Click
         Dim cmd As New OleDbCommand
@@ -239,8 +239,16 @@ Public Class frmWeddingNightAccommodation
         ' The notes box allows up to 65000 characters, so the parameter is typed as long text
         ' rather than left to AddWithValue.
         cmd.Parameters.Add("?", OleDbType.LongVarWChar).Value = txtNotes.Text
-        cmd.ExecuteNonQuery()
-        dbConnection.Close()
+        Dim iRows As Integer
+        Try
+            iRows = cmd.ExecuteNonQuery()
+        Finally
+            dbConnection.Close()
+        End Try
+        If iRows = 0 Then
+            MessageBox.Show("Please save the accommodation details before saving notes.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
     End Sub
     Private Sub btnNot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNot.Click
@@ -248,6 +256,7 @@ Public Class frmWeddingNightAccommodation
         pnlNotes.BringToFront()
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
+        pnlAttach.Visible = False
     End Sub
     Private Sub btnPrintNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintNotes.Click
         Dim sForm As frmPreview
@@ -314,10 +323,10 @@ Public Class frmWeddingNightAccommodation
         pnlAttach.Visible = False
     End Sub
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
-        ' The dialog result is not checked. On cancel, FileName keeps its previous value, which
-        ' starts as "OpenFileDialog1" from the designer.
-        OpenFileDialog1.ShowDialog()
-        txtFilePath.Text = OpenFileDialog1.FileName
+        ' The path is taken only when a file is chosen. On cancel, the box is left as it is.
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
     End Sub
     Private Sub btnSaveDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDoc.Click
         Dim sConnectionString As String
@@ -387,6 +396,10 @@ Public Class frmWeddingNightAccommodation
         Else
             grdDocs.Visible = False
         End If
+        If Err.Number <> 0 Then
+            MessageBox.Show("The file could not be saved." & vbCrLf & Err.Description, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
     End Sub
     Private Sub btnDeleteDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteDoc.Click
@@ -412,8 +425,11 @@ Public Class frmWeddingNightAccommodation
         dbConnection.Open()
         cmd = New OleDbCommand(sSQL, dbConnection)
         cmd.Parameters.AddWithValue("?", txtFilePath.Text)
-        cmd.ExecuteNonQuery()
-        dbConnection.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            dbConnection.Close()
+        End Try
 
         grdDocs.Columns.Clear()
         sConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;" & "Data Source=" & gsDBFile & ";" & "Jet OLEDB:Database Password=DB_PASSWORD;"
@@ -511,6 +527,10 @@ Public Class frmWeddingNightAccommodation
         End If
     End Sub
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        If cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         Dim cmd As New OleDbCommand
         Dim dbConnection As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" & "Data Source=" & gsDBFile & ";" & "Jet OLEDB:Database Password=DB_PASSWORD;")
         Dim sSQL As String
@@ -523,16 +543,16 @@ Public Class frmWeddingNightAccommodation
             sBrek = "N"
         End If
         If chkProvBkDat.Checked Then
-            ' Converting the picker's Date to a string uses the current culture, and only the
-            ' first 10 characters are kept. With a dd/MM/yyyy short date that is the date alone,
-            ' without the time. DisplayData converts the text back to a Date the same way.
-            sProvBkDat = datProvBkDat.Value
+            ' The picker's Date is turned into short date text in the current culture, without
+            ' the time, and at most the first 10 characters are kept. DisplayData converts the
+            ' text back to a Date the same way.
+            sProvBkDat = datProvBkDat.Value.ToShortDateString()
             sProvBkDat = Strings.Left(sProvBkDat, 10)
         Else
             sProvBkDat = ""
         End If
         If chkBkCon.Checked Then
-            sBkCon = datBkCon.Value
+            sBkCon = datBkCon.Value.ToShortDateString()
             sBkCon = Strings.Left(sBkCon, 10)
         Else
             sBkCon = ""
@@ -545,8 +565,11 @@ Public Class frmWeddingNightAccommodation
         Dim dbcommand As New OleDbCommand(sSQL, dbConnection)
         dbConnection.Open()
         cmd = New OleDbCommand(sSQL, dbConnection)
-        cmd.ExecuteNonQuery()
-        dbConnection.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            dbConnection.Close()
+        End Try
 
         ' OleDb matches ? placeholders by position, not name, so the parameters below must be
         ' added in exactly this column order.
@@ -566,8 +589,11 @@ Public Class frmWeddingNightAccommodation
         cmd.Parameters.Add("?", OleDbType.LongVarWChar).Value = txtNotes.Text
         cmd.Parameters.AddWithValue("?", sProvBkDat)
         cmd.Parameters.AddWithValue("?", sBkCon)
-        cmd.ExecuteNonQuery()
-        dbConnection.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            dbConnection.Close()
+        End Try
 
         ' Both calendar keys are always passed, with an empty string when a date is unchecked.
         ' btnDelete passes the same keys with empty strings.
@@ -672,8 +698,11 @@ Public Class frmWeddingNightAccommodation
         Dim dbcommand As New OleDbCommand(sSQL, dbConnection)
         dbConnection.Open()
         cmd = New OleDbCommand(sSQL, dbConnection)
-        cmd.ExecuteNonQuery()
-        dbConnection.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            dbConnection.Close()
+        End Try
 
         UpdateCountDownCalendar("", "AUTO", "Accom.ProvBkDat", "", 0)
         UpdateCountDownCalendar("", "AUTO", "Accom.BkCon", "", 0)
