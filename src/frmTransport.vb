@@ -265,11 +265,20 @@ Public Class frmTransport
         ' row it inserts.
         strUpdate = "UPDATE Transport SET TransportNotes = ?"
         cmd = New OleDb.OleDbCommand(strUpdate, myConnection)
+        Dim nRows As Integer
         myConnection.Open()
-        myCommand = New OleDb.OleDbCommand(strUpdate, myConnection)
-        myCommand.Parameters.AddWithValue("?", txtNotes.Text)
-        myCommand.ExecuteNonQuery()
-        myConnection.Close()
+        Try
+            myCommand = New OleDb.OleDbCommand(strUpdate, myConnection)
+            myCommand.Parameters.AddWithValue("?", txtNotes.Text)
+            nRows = myCommand.ExecuteNonQuery()
+        Finally
+            myConnection.Close()
+        End Try
+
+        If nRows = 0 Then
+            MessageBox.Show("Please save the transport details before saving notes.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK)
 
@@ -278,6 +287,7 @@ Public Class frmTransport
     Private Sub btnNot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNot.Click
         pnlNotes.Visible = True
         pnlNotes.BringToFront()
+        pnlAttach.Visible = False
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
     End Sub
@@ -408,6 +418,10 @@ Public Class frmTransport
         myCommand.Parameters.AddWithValue("?", txtDocDes.Text)
         myCommand.ExecuteNonQuery()
         myConnection.Close()
+        If Err.Number <> 0 Then
+            MessageBox.Show("The file could not be saved." & vbCrLf & Err.Description, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK)
 
         ' Clearing the columns first lets the rebind build fresh columns, so the hidden flags and
@@ -457,11 +471,14 @@ Public Class frmTransport
         strUpdate = "DELETE * FROM ToDoFiles WHERE CatID = ? AND FilePath = ?"
         cmd = New OleDb.OleDbCommand(strUpdate, myConnection)
         myConnection.Open()
-        myCommand = New OleDb.OleDbCommand(strUpdate, myConnection)
-        myCommand.Parameters.AddWithValue("?", mlCatID)
-        myCommand.Parameters.AddWithValue("?", txtFilePath.Text)
-        myCommand.ExecuteNonQuery()
-        myConnection.Close()
+        Try
+            myCommand = New OleDb.OleDbCommand(strUpdate, myConnection)
+            myCommand.Parameters.AddWithValue("?", mlCatID)
+            myCommand.Parameters.AddWithValue("?", txtFilePath.Text)
+            myCommand.ExecuteNonQuery()
+        Finally
+            myConnection.Close()
+        End Try
 
         grdDocs.Columns.Clear()
 
@@ -560,6 +577,10 @@ Public Class frmTransport
 
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        If cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         Dim strUpdate As String
         Dim myConnection As Object
         Dim cmd As OleDb.OleDbCommand
@@ -569,10 +590,9 @@ Public Class frmTransport
         Dim dProv, dConf As String
 
         If chkProv.Checked Then
-            ' The date is stored as text. Converting Value to a string uses the current culture,
-            ' and Left 10 keeps only the date part, so "dd/MM/yyyy hh:mm:ss" becomes "dd/MM/yyyy".
-            ' This relies on the short date being exactly ten characters long.
-            dProv = datProv.Value
+            ' The date is stored as text. ToShortDateString uses the current culture and leaves
+            ' out the time, and Left 10 keeps at most ten characters, so "dd/MM/yyyy" is stored.
+            dProv = datProv.Value.ToShortDateString()
             dProv = Strings.Left(dProv, 10)
         Else
             ' An empty string, not Null, marks "no date". DisplayData tests for "" to decide
@@ -581,7 +601,7 @@ Public Class frmTransport
         End If
 
         If chkConf.Checked Then
-            dConf = datConf.Value
+            dConf = datConf.Value.ToShortDateString()
             dConf = Strings.Left(dConf, 10)
         Else
             dConf = ""
@@ -594,9 +614,12 @@ Public Class frmTransport
         strUpdate = "DELETE * FROM Transport"
         cmd = New OleDb.OleDbCommand(strUpdate, myConnection)
         myConnection.Open()
-        myCommand = New OleDb.OleDbCommand(strUpdate, myConnection)
-        myCommand.ExecuteNonQuery()
-        myConnection.Close()
+        Try
+            myCommand = New OleDb.OleDbCommand(strUpdate, myConnection)
+            myCommand.ExecuteNonQuery()
+        Finally
+            myConnection.Close()
+        End Try
 
         ' Jet column names are case-insensitive, so AccBGTrans here and ACCBGTrans in DisplayData
         ' name the same column.
@@ -604,24 +627,27 @@ Public Class frmTransport
         strUpdate = strUpdate & " VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
         cmd = New OleDb.OleDbCommand(strUpdate, myConnection)
         myConnection.Open()
-        myCommand = New OleDb.OleDbCommand(strUpdate, myConnection)
-        ' OleDb binds "?" markers by position, not by name, so these thirteen AddWithValue calls
-        ' must stay in the same order as the column list above.
-        myCommand.Parameters.AddWithValue("?", cboSupplier.SelectedValue)
-        myCommand.Parameters.AddWithValue("?", txtCerBridTrans.Text)
-        myCommand.Parameters.AddWithValue("?", txtCerGroTrans.Text)
-        myCommand.Parameters.AddWithValue("?", txtCerOthTrans.Text)
-        myCommand.Parameters.AddWithValue("?", txtRecBGTrans.Text)
-        myCommand.Parameters.AddWithValue("?", txtRecOthTrans.Text)
-        myCommand.Parameters.AddWithValue("?", txtACCBGTrans.Text)
-        myCommand.Parameters.AddWithValue("?", txtACCOthTrans.Text)
-        myCommand.Parameters.AddWithValue("?", txtNotes.Text)
-        myCommand.Parameters.AddWithValue("?", txtTransTime.Text)
-        myCommand.Parameters.AddWithValue("?", txtTransLoc.Text)
-        myCommand.Parameters.AddWithValue("?", dProv)
-        myCommand.Parameters.AddWithValue("?", dConf)
-        myCommand.ExecuteNonQuery()
-        myConnection.Close()
+        Try
+            myCommand = New OleDb.OleDbCommand(strUpdate, myConnection)
+            ' OleDb binds "?" markers by position, not by name, so these thirteen AddWithValue calls
+            ' must stay in the same order as the column list above.
+            myCommand.Parameters.AddWithValue("?", cboSupplier.SelectedValue)
+            myCommand.Parameters.AddWithValue("?", txtCerBridTrans.Text)
+            myCommand.Parameters.AddWithValue("?", txtCerGroTrans.Text)
+            myCommand.Parameters.AddWithValue("?", txtCerOthTrans.Text)
+            myCommand.Parameters.AddWithValue("?", txtRecBGTrans.Text)
+            myCommand.Parameters.AddWithValue("?", txtRecOthTrans.Text)
+            myCommand.Parameters.AddWithValue("?", txtACCBGTrans.Text)
+            myCommand.Parameters.AddWithValue("?", txtACCOthTrans.Text)
+            myCommand.Parameters.AddWithValue("?", txtNotes.Text)
+            myCommand.Parameters.AddWithValue("?", txtTransTime.Text)
+            myCommand.Parameters.AddWithValue("?", txtTransLoc.Text)
+            myCommand.Parameters.AddWithValue("?", dProv)
+            myCommand.Parameters.AddWithValue("?", dConf)
+            myCommand.ExecuteNonQuery()
+        Finally
+            myConnection.Close()
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK)
 
@@ -742,9 +768,12 @@ Public Class frmTransport
             strUpdate = "DELETE * FROM Transport"
             cmd = New OleDb.OleDbCommand(strUpdate, myConnection)
             myConnection.Open()
-            myCommand = New OleDb.OleDbCommand(strUpdate, myConnection)
-            myCommand.ExecuteNonQuery()
-            myConnection.Close()
+            Try
+                myCommand = New OleDb.OleDbCommand(strUpdate, myConnection)
+                myCommand.ExecuteNonQuery()
+            Finally
+                myConnection.Close()
+            End Try
 
             ' Every key is passed an empty date so nothing for Transport remains after the row is
             ' deleted.
