@@ -336,8 +336,8 @@ Public Class frmVideographer
     End Sub
     ''' <summary>
     ''' The UPDATE has no WHERE clause, so it writes the notes into every Video row, and btnSave
-    ''' keeps that to one row. If no Video row exists yet, nothing is stored, but the success
-    ''' message still appears.
+    ''' keeps that to one row. If no Video row exists yet, nothing is stored, and the user is
+    ''' told so.
     ''' </summary>
     Private Sub btnSaveNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveNotes.Click
         Dim s As String
@@ -351,12 +351,21 @@ Public Class frmVideographer
 
         cmd2 = New OleDb.OleDbCommand(s, m)
 
+        Dim nRows As Integer
         m.Open()
-        cmd = New OleDb.OleDbCommand(s, m)
-        ' Jet binds ? parameters by position. The name is only a label.
-        cmd.Parameters.AddWithValue("PhotoNotes", Me.txtNotes.Text)
-        cmd.ExecuteNonQuery()
-        m.Close()
+        Try
+            cmd = New OleDb.OleDbCommand(s, m)
+            ' Jet binds ? parameters by position. The name is only a label.
+            cmd.Parameters.AddWithValue("PhotoNotes", Me.txtNotes.Text)
+            nRows = cmd.ExecuteNonQuery()
+        Finally
+            m.Close()
+        End Try
+
+        If nRows = 0 Then
+            MessageBox.Show("Please save the videographer details before saving notes.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -367,6 +376,7 @@ Public Class frmVideographer
 
         Me.pnlNotes.Visible = True
         Me.pnlNotes.BringToFront()
+        Me.pnlAttach.Visible = False
         Me.pnlToDoItem.Visible = False
         Me.pnlReports.Visible = False
 
@@ -451,11 +461,11 @@ Public Class frmVideographer
 
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
 
-        ' The dialog result is ignored. On Cancel, FileName keeps its previous value, which starts
-        ' as "OpenFileDialog1" from the designer. btnSaveDoc's File.Exists check then rejects a
-        ' name like that.
-        OpenFileDialog1.ShowDialog()
-        Me.txtFilePath.Text = OpenFileDialog1.FileName
+        ' The path is taken only when a file is chosen. If the dialog is cancelled, the box is
+        ' left as it is.
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            Me.txtFilePath.Text = OpenFileDialog1.FileName
+        End If
 
     End Sub
 
@@ -488,8 +498,8 @@ Public Class frmVideographer
             "Data Source=" & gsDBFile & ";" & _
             "Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
 
-        ' From here to the end of the method, any runtime error is skipped. A failed delete,
-        ' insert or reload still reaches the success message.
+        ' From here to the end of the method, any runtime error is skipped, but a failed delete
+        ' or insert is reported instead of the success message.
         On Error Resume Next
         ' Deleting any row with the same CatID and path before inserting keeps one row per file.
         ' Saving the same path again replaces its description.
@@ -519,6 +529,10 @@ Public Class frmVideographer
         cmd.ExecuteNonQuery()
         m.Close()
 
+        If Err.Number <> 0 Then
+            MessageBox.Show("The file could not be saved." & vbCrLf & Err.Description, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
         'Refresh file attached Rows
@@ -572,12 +586,15 @@ Public Class frmVideographer
         cmd2 = New OleDb.OleDbCommand(s, m)
 
         m.Open()
-        cmd = New OleDb.OleDbCommand(s, m)
-        ' This removes only the database rows for this CatID and path. The file itself is not
-        ' touched here.
-        cmd.Parameters.AddWithValue("FilePath", Me.txtFilePath.Text)
-        cmd.ExecuteNonQuery()
-        m.Close()
+        Try
+            cmd = New OleDb.OleDbCommand(s, m)
+            ' This removes only the database rows for this CatID and path. The file itself is not
+            ' touched here.
+            cmd.Parameters.AddWithValue("FilePath", Me.txtFilePath.Text)
+            cmd.ExecuteNonQuery()
+        Finally
+            m.Close()
+        End Try
 
         'Refresh file attached Rows
         Me.grdDocs.Columns.Clear()
@@ -710,6 +727,10 @@ Public Class frmVideographer
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
+        If Me.cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         Dim cmd As New OleDb.OleDbCommand
         Dim m As Object
 
@@ -722,52 +743,51 @@ Public Class frmVideographer
         Dim cmd2 As OleDb.OleDbCommand
         Dim conDat, provBkDat, bkCon, ordDat, delDat As String
         If chkConDat.Checked = True Then
-            ' Assigning a Date to a String uses the current culture's short date and time. Left 10
-            ' keeps the date part, so "dd/MM/yyyy hh:mm:ss" becomes "dd/MM/yyyy". This relies on
-            ' the short date being exactly 10 characters long.
-            conDat = datConDat.Value
+            ' ToShortDateString uses the current culture's short date, without the time. Left 10
+            ' keeps at most 10 characters, so "dd/MM/yyyy" is stored.
+            conDat = datConDat.Value.ToShortDateString()
             conDat = Strings.Left(conDat, 10)
         Else
             conDat = ""
         End If
         If chkProvBkDat.Checked = True Then
-            provBkDat = datProvBkDat.Value
+            provBkDat = datProvBkDat.Value.ToShortDateString()
             provBkDat = Strings.Left(provBkDat, 10)
         Else
             provBkDat = ""
         End If
         If chkBkCon.Checked = True Then
-            bkCon = datBkCon.Value
+            bkCon = datBkCon.Value.ToShortDateString()
             bkCon = Strings.Left(bkCon, 10)
         Else
             bkCon = ""
         End If
         If chkOrdDat.Checked = True Then
-            ordDat = datOrdDat.Value
+            ordDat = datOrdDat.Value.ToShortDateString()
             ordDat = Strings.Left(ordDat, 10)
         Else
             ordDat = ""
         End If
         If chkDelDat.Checked = True Then
-            delDat = datDelDat.Value
+            delDat = datDelDat.Value.ToShortDateString()
             delDat = Strings.Left(delDat, 10)
         Else
             delDat = ""
         End If
         If chkConDat.Checked = True Then
-            conDat = datConDat.Value
+            conDat = datConDat.Value.ToShortDateString()
             conDat = Strings.Left(conDat, 10)
         Else
             conDat = ""
         End If
         If chkProvBkDat.Checked = True Then
-            provBkDat = datProvBkDat.Value
+            provBkDat = datProvBkDat.Value.ToShortDateString()
             provBkDat = Strings.Left(provBkDat, 10)
         Else
             provBkDat = ""
         End If
         If chkBkCon.Checked = True Then
-            bkCon = datBkCon.Value
+            bkCon = datBkCon.Value.ToShortDateString()
             bkCon = Strings.Left(bkCon, 10)
         Else
             bkCon = ""
@@ -782,9 +802,12 @@ Public Class frmVideographer
         cmd2 = New OleDb.OleDbCommand(s, m)
 
         m.Open()
-        cmd = New OleDb.OleDbCommand(s, m)
-        cmd.ExecuteNonQuery()
-        m.Close()
+        Try
+            cmd = New OleDb.OleDbCommand(s, m)
+            cmd.ExecuteNonQuery()
+        Finally
+            m.Close()
+        End Try
 
         ' There are twelve ? markers for twelve columns. OLE DB binds them by position, not by
         ' name, so the AddWithValue calls below must stay in exactly this column order.
@@ -809,23 +832,26 @@ Public Class frmVideographer
         cmd2 = New OleDb.OleDbCommand(s, m)
 
         m.Open()
-        cmd = New OleDb.OleDbCommand(s, m)
-        cmd.Parameters.AddWithValue("SupID", Me.cboSupplier.SelectedValue)
-        cmd.Parameters.AddWithValue("Package", Me.txtPackage.Text)
-        cmd.Parameters.AddWithValue("PhotoTime", Me.txtPhotoTime.Text)
-        ' The notes are written here too, so saving the details does not lose notes typed on the
-        ' notes panel.
-        cmd.Parameters.AddWithValue("PhotoNotes", Me.txtNotes.Text)
-        cmd.Parameters.AddWithValue("ConDat", conDat)
-        cmd.Parameters.AddWithValue("ProvBkDat", provBkDat)
-        cmd.Parameters.AddWithValue("BkCon", bkCon)
-        cmd.Parameters.AddWithValue("OrdDat", ordDat)
-        cmd.Parameters.AddWithValue("DelDat", delDat)
-        cmd.Parameters.AddWithValue("DelCol", Me.cboDelCol.Text)
-        cmd.Parameters.AddWithValue("DelWho", Me.txtDelWho.Text)
-        cmd.Parameters.AddWithValue("DelInfo", Me.txtDelInfo.Text)
-        cmd.ExecuteNonQuery()
-        m.Close()
+        Try
+            cmd = New OleDb.OleDbCommand(s, m)
+            cmd.Parameters.AddWithValue("SupID", Me.cboSupplier.SelectedValue)
+            cmd.Parameters.AddWithValue("Package", Me.txtPackage.Text)
+            cmd.Parameters.AddWithValue("PhotoTime", Me.txtPhotoTime.Text)
+            ' The notes are written here too, so saving the details does not lose notes typed on the
+            ' notes panel.
+            cmd.Parameters.AddWithValue("PhotoNotes", Me.txtNotes.Text)
+            cmd.Parameters.AddWithValue("ConDat", conDat)
+            cmd.Parameters.AddWithValue("ProvBkDat", provBkDat)
+            cmd.Parameters.AddWithValue("BkCon", bkCon)
+            cmd.Parameters.AddWithValue("OrdDat", ordDat)
+            cmd.Parameters.AddWithValue("DelDat", delDat)
+            cmd.Parameters.AddWithValue("DelCol", Me.cboDelCol.Text)
+            cmd.Parameters.AddWithValue("DelWho", Me.txtDelWho.Text)
+            cmd.Parameters.AddWithValue("DelInfo", Me.txtDelInfo.Text)
+            cmd.ExecuteNonQuery()
+        Finally
+            m.Close()
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -1010,9 +1036,12 @@ Public Class frmVideographer
             "FROM Video"
         cmd2 = New OleDb.OleDbCommand(s, m)
         m.Open()
-        cmd = New OleDb.OleDbCommand(s, m)
-        cmd.ExecuteNonQuery()
-        m.Close()
+        Try
+            cmd = New OleDb.OleDbCommand(s, m)
+            cmd.ExecuteNonQuery()
+        Finally
+            m.Close()
+        End Try
 
         ' Delete countdown entry if any exists
         UpdateCountDownCalendar("", "AUTO", "Video.ConDat", "", 0)
