@@ -258,21 +258,31 @@ Public Class frmRings
 
         sndConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=YOUR_DATABASE_PASSWORD;")
 
-        ' This sets RingNotes on every Rings row. When Rings is empty no row changes, but the
-        ' message below still shows.
+        ' This sets RingNotes on every Rings row. When Rings is empty no row changes, and the
+        ' user is told so.
         stSQL = "UPDATE Rings SET RingNotes = ?"
         cmdU1 = New OleDbCommand(stSQL, sndConnection)
+        Dim nRows As Integer
         sndConnection.Open()
-        cmdCommand = New OleDbCommand(stSQL, sndConnection)
-        cmdCommand.Parameters.AddWithValue("@RingNotes", txtNotes.Text)
-        cmdCommand.ExecuteNonQuery()
-        sndConnection.Close()
+        Try
+            cmdCommand = New OleDbCommand(stSQL, sndConnection)
+            cmdCommand.Parameters.AddWithValue("@RingNotes", txtNotes.Text)
+            nRows = cmdCommand.ExecuteNonQuery()
+        Finally
+            sndConnection.Close()
+        End Try
+
+        If nRows = 0 Then
+            MessageBox.Show("Please save the ring details before saving notes.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional")
     End Sub
     Private Sub btnNot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNot.Click
         pnlNotes.Visible = True
         pnlNotes.BringToFront()
+        pnlAttach.Visible = False
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
     End Sub
@@ -339,8 +349,9 @@ Public Class frmRings
         pnlAttach.Visible = False
     End Sub
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
-        OpenFileDialog1.ShowDialog()
-        txtFilePath.Text = OpenFileDialog1.FileName
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
     End Sub
     Private Sub btnSaveDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDoc.Click
         Dim stSql As String
@@ -385,6 +396,10 @@ Public Class frmRings
             sndConnection.Close()
         End If
 
+        If Err.Number <> 0 Then
+            MessageBox.Show("The file could not be saved." & vbNewLine & Err.Description, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional")
 
         Dim adpTable As OleDbDataAdapter
@@ -432,10 +447,13 @@ Public Class frmRings
                 stSql = "DELETE * FROM ToDoFiles WHERE CatID = " & mlCatID & " AND FilePath = ?"
                 cmdU1 = New OleDbCommand(stSql, sndConnection)
                 sndConnection.Open()
-                cmdCommand = New OleDbCommand(stSql, sndConnection)
-                cmdCommand.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-                cmdCommand.ExecuteNonQuery()
-                sndConnection.Close()
+                Try
+                    cmdCommand = New OleDbCommand(stSql, sndConnection)
+                    cmdCommand.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
+                    cmdCommand.ExecuteNonQuery()
+                Finally
+                    sndConnection.Close()
+                End Try
             End If
         End If
 
@@ -543,6 +561,10 @@ Public Class frmRings
         ' from the form, so afterwards the table holds one row. DisplayData reads only Rows(0),
         ' and btnSaveNotes updates RingNotes without a WHERE clause, on the basis that there is
         ' only one row.
+        If cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         Dim strSQL As String
         Dim sndConnection As OleDbConnection
         Dim cmdCommand As New OleDbCommand
@@ -553,19 +575,18 @@ Public Class frmRings
         'Save Changes - Delete then Add
         sndConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=YOUR_DATABASE_PASSWORD;")
 
-        ' The date is stored as text. The picker value turns into a string in the current
-        ' culture's date and time format, and the first 10 characters keep the date part when the
-        ' short date is ten characters long, as in dd/MM/yyyy. An unchecked box stores an empty
-        ' string, which DisplayData reads as "no date".
+        ' The date is stored as text. The picker value turns into the current culture's short
+        ' date, without the time, and at most its first 10 characters are kept, as in dd/MM/yyyy.
+        ' An unchecked box stores an empty string, which DisplayData reads as "no date".
         If chkBkCon.Checked = True Then
-            datBookCon = datBkCon.Value
+            datBookCon = datBkCon.Value.ToShortDateString()
             datBookCon = Strings.Left(datBookCon, 10)
         Else
             datBookCon = ""
         End If
         
         If chkDelDat.Checked = True Then
-            datDeliveryDat = datDelDat.Value
+            datDeliveryDat = datDelDat.Value.ToShortDateString()
             datDeliveryDat = Strings.Left(datDeliveryDat, 10)
         Else
             datDeliveryDat = ""
@@ -575,9 +596,12 @@ Public Class frmRings
         strSQL = "DELETE * FROM Rings"
         cmdU1 = New OleDbCommand(strSQL, sndConnection)
         sndConnection.Open()
-        cmdCommand = New OleDbCommand(strSQL, sndConnection)
-        cmdCommand.ExecuteNonQuery()
-        sndConnection.Close()
+        Try
+            cmdCommand = New OleDbCommand(strSQL, sndConnection)
+            cmdCommand.ExecuteNonQuery()
+        Finally
+            sndConnection.Close()
+        End Try
 
         'Insert
 
@@ -589,20 +613,23 @@ Public Class frmRings
 
         cmdU1 = New OleDbCommand(strSQL, sndConnection)
         sndConnection.Open()
-        cmdCommand = New OleDbCommand(strSQL, sndConnection)
-        cmdCommand.Parameters.AddWithValue("@SupID", cboSupplier.SelectedValue)
-        cmdCommand.Parameters.AddWithValue("@BRingSiz", txtBRingSize.Text)
-        cmdCommand.Parameters.AddWithValue("@BRingTyp", txtBRingTyp.Text)
-        cmdCommand.Parameters.AddWithValue("@GRingSiz", txtGRingSiz.Text)
-        cmdCommand.Parameters.AddWithValue("@GRingTyp", txtGRingTyp.Text)
-        cmdCommand.Parameters.AddWithValue("@BkCon", datBookCon)
-        cmdCommand.Parameters.AddWithValue("@DelDat", datDeliveryDat)
-        cmdCommand.Parameters.AddWithValue("@DelCol", cboDelCol.Text)
-        cmdCommand.Parameters.AddWithValue("@DelWho", txtDelWho.Text)
-        cmdCommand.Parameters.AddWithValue("@DelInfo", txtDelInfo.Text)
-        cmdCommand.Parameters.AddWithValue("@RingNotes", txtNotes.Text)
-        cmdCommand.ExecuteNonQuery()
-        sndConnection.Close()
+        Try
+            cmdCommand = New OleDbCommand(strSQL, sndConnection)
+            cmdCommand.Parameters.AddWithValue("@SupID", cboSupplier.SelectedValue)
+            cmdCommand.Parameters.AddWithValue("@BRingSiz", txtBRingSize.Text)
+            cmdCommand.Parameters.AddWithValue("@BRingTyp", txtBRingTyp.Text)
+            cmdCommand.Parameters.AddWithValue("@GRingSiz", txtGRingSiz.Text)
+            cmdCommand.Parameters.AddWithValue("@GRingTyp", txtGRingTyp.Text)
+            cmdCommand.Parameters.AddWithValue("@BkCon", datBookCon)
+            cmdCommand.Parameters.AddWithValue("@DelDat", datDeliveryDat)
+            cmdCommand.Parameters.AddWithValue("@DelCol", cboDelCol.Text)
+            cmdCommand.Parameters.AddWithValue("@DelWho", txtDelWho.Text)
+            cmdCommand.Parameters.AddWithValue("@DelInfo", txtDelInfo.Text)
+            cmdCommand.Parameters.AddWithValue("@RingNotes", txtNotes.Text)
+            cmdCommand.ExecuteNonQuery()
+        Finally
+            sndConnection.Close()
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional")
 
@@ -726,9 +753,12 @@ Public Class frmRings
         strSQL = "DELETE * FROM Rings"
         cmdU1 = New OleDbCommand(strSQL, sndConnection)
         sndConnection.Open()
-        cmdCommand = New OleDbCommand(strSQL, sndConnection)
-        cmdCommand.ExecuteNonQuery()
-        sndConnection.Close()
+        Try
+            cmdCommand = New OleDbCommand(strSQL, sndConnection)
+            cmdCommand.ExecuteNonQuery()
+        Finally
+            sndConnection.Close()
+        End Try
 
         'Delete from COUNT-DOWN calendar
         Call UpdateCountDownCalendar("", "AUTO", "Rings.BkCon", "", 0)
