@@ -324,6 +324,7 @@ Public Class frmCake
 
         Dim conn As Object
         Dim sSQL As String
+        Dim nRows As Integer
 
         'Create command.
         Dim oOSInsertCommand As New OleDb.OleDbCommand
@@ -338,12 +339,20 @@ Public Class frmCake
         'Open connection
         conn.Open()
 
-        'Run command
-        oOSInsertCommand = New OleDb.OleDbCommand(sSQL, conn)
-        oOSInsertCommand.Parameters.AddWithValue("@CakeNotes", txtNotes.Text)
-        oOSInsertCommand.ExecuteNonQuery()
+        Try
+            'Run command
+            oOSInsertCommand = New OleDb.OleDbCommand(sSQL, conn)
+            oOSInsertCommand.Parameters.AddWithValue("@CakeNotes", txtNotes.Text)
+            nRows = oOSInsertCommand.ExecuteNonQuery()
+        Finally
+            conn.Close()
+        End Try
 
-        conn.Close()
+        If nRows = 0 Then
+            MessageBox.Show("Please save the cake details before saving notes.", "Confetti and Cake Professional", _
+                            MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional")
     End Sub
@@ -351,6 +360,7 @@ Public Class frmCake
     Private Sub btnNot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNot.Click
         Me.pnlNotes.Visible = True
         Me.pnlNotes.BringToFront()
+        Me.pnlAttach.Visible = False
         Me.pnlToDoItem.Visible = False
         Me.pnlReports.Visible = False
     End Sub
@@ -429,8 +439,9 @@ Public Class frmCake
     ''' </summary>
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
 
-        OpenFileDialog1.ShowDialog()
-        txtFilePath.Text = OpenFileDialog1.FileName
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
 
     End Sub
 
@@ -505,6 +516,11 @@ Public Class frmCake
 
         conn.Close()
 
+        If Err.Number <> 0 Then
+            MessageBox.Show("The file could not be saved." & vbCrLf & Err.Description, "Confetti and Cake Professional", _
+                            MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional")
 
         'Repopulate grid
@@ -568,12 +584,14 @@ Public Class frmCake
         oOSInsertCommand = New OleDb.OleDbCommand(sSQL, conn)
         conn.Open()
 
-        'Run command
-        oOSInsertCommand = New OleDb.OleDbCommand(sSQL, conn)
-        oOSInsertCommand.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-        oOSInsertCommand.ExecuteNonQuery()
-
-        conn.Close()
+        Try
+            'Run command
+            oOSInsertCommand = New OleDb.OleDbCommand(sSQL, conn)
+            oOSInsertCommand.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
+            oOSInsertCommand.ExecuteNonQuery()
+        Finally
+            conn.Close()
+        End Try
 
         'Repopulate grid
         grdDocs.Columns.Clear()
@@ -736,10 +754,9 @@ Public Class frmCake
             txtCakeBoxNum.Text = "0"
         End If
         If chkConDat.Checked = True Then
-            conDat = datConDat.Value
-            ' The date is held as text, so only its first 10 characters are kept, dropping the
-            ' time part. In a day/month/year culture, a value printed as 10 date characters plus "
-            ' 00:00:00" keeps just the 10 date characters.
+            conDat = datConDat.Value.ToShortDateString()
+            ' The date is held as text, without the time part, and at most its first 10
+            ' characters are kept.
             conDat = Microsoft.VisualBasic.Left(conDat, 10)
         Else
             ' An empty string means "no date". DisplayData reads this back as an unchecked box
@@ -747,19 +764,19 @@ Public Class frmCake
             conDat = ""
         End If
         If chkProvBkDat.Checked = True Then
-            provBkDat = datProvBkDat.Value
+            provBkDat = datProvBkDat.Value.ToShortDateString()
             provBkDat = Microsoft.VisualBasic.Left(provBkDat, 10)
         Else
             provBkDat = ""
         End If
         If chkBkCon.Checked = True Then
-            bkCon = datBkCon.Value
+            bkCon = datBkCon.Value.ToShortDateString()
             bkCon = Microsoft.VisualBasic.Left(bkCon, 10)
         Else
             bkCon = ""
         End If
         If chkDelDat.Checked = True Then
-            delDat = datDelDat.Value
+            delDat = datDelDat.Value.ToShortDateString()
             delDat = Microsoft.VisualBasic.Left(delDat, 10)
         Else
             delDat = ""
@@ -772,11 +789,13 @@ Public Class frmCake
         'Open connection
         conn.Open()
 
-        'Run command
-        oOSInsertCommand = New OleDb.OleDbCommand(sSQL, conn)
-        oOSInsertCommand.ExecuteNonQuery()
-
-        conn.Close()
+        Try
+            'Run command
+            oOSInsertCommand = New OleDb.OleDbCommand(sSQL, conn)
+            oOSInsertCommand.ExecuteNonQuery()
+        Finally
+            conn.Close()
+        End Try
 
         'Form SQL string
         sSQL = "INSERT INTO Cake (SupID, TierNum, Tier1, Tier2, Tier3, Tier4, Tier5, CakeSt, CakeBox, CakeBoxNum, ConDat, ProvBkDat, BkCon, DelDat, DelCol, DelWho, DelInfo, CakeNotes) "
@@ -786,31 +805,33 @@ Public Class frmCake
         'Open connection
         conn.Open()
 
-        'Run command
-        oOSInsertCommand = New OleDb.OleDbCommand(sSQL, conn)
-        ' OleDb binds parameters by position, not by name. These calls must stay in the same order
-        ' as the columns in the INSERT list above.
-        oOSInsertCommand.Parameters.AddWithValue("@SupID", cboSupplier.SelectedValue)
-        oOSInsertCommand.Parameters.AddWithValue("@TierNum", txtTierNum.Text)
-        oOSInsertCommand.Parameters.AddWithValue("@Tier1", txtTier1.Text)
-        oOSInsertCommand.Parameters.AddWithValue("@Tier2", txtTier2.Text)
-        oOSInsertCommand.Parameters.AddWithValue("@Tier3", txtTier3.Text)
-        oOSInsertCommand.Parameters.AddWithValue("@Tier4", txtTier4.Text)
-        oOSInsertCommand.Parameters.AddWithValue("@Tier5", txtTier5.Text)
-        oOSInsertCommand.Parameters.AddWithValue("@CakeSt", cakeSt)
-        oOSInsertCommand.Parameters.AddWithValue("@CakeBox", cakeBox)
-        oOSInsertCommand.Parameters.AddWithValue("@CakeBoxNum", txtCakeBoxNum.Text)
-        oOSInsertCommand.Parameters.AddWithValue("@ConDat", conDat)
-        oOSInsertCommand.Parameters.AddWithValue("@ProvBkDat", provBkDat)
-        oOSInsertCommand.Parameters.AddWithValue("@BkCon", bkCon)
-        oOSInsertCommand.Parameters.AddWithValue("@DelDat", delDat)
-        oOSInsertCommand.Parameters.AddWithValue("@DelCol", cboDelCol.Text)
-        oOSInsertCommand.Parameters.AddWithValue("@DelWho", txtDelWho.Text)
-        oOSInsertCommand.Parameters.AddWithValue("@DelInfo", txtDelInfo.Text)
-        oOSInsertCommand.Parameters.AddWithValue("@CakeNotes", txtNotes.Text)
-        oOSInsertCommand.ExecuteNonQuery()
-
-        conn.Close()
+        Try
+            'Run command
+            oOSInsertCommand = New OleDb.OleDbCommand(sSQL, conn)
+            ' OleDb binds parameters by position, not by name. These calls must stay in the same order
+            ' as the columns in the INSERT list above.
+            oOSInsertCommand.Parameters.AddWithValue("@SupID", cboSupplier.SelectedValue)
+            oOSInsertCommand.Parameters.AddWithValue("@TierNum", txtTierNum.Text)
+            oOSInsertCommand.Parameters.AddWithValue("@Tier1", txtTier1.Text)
+            oOSInsertCommand.Parameters.AddWithValue("@Tier2", txtTier2.Text)
+            oOSInsertCommand.Parameters.AddWithValue("@Tier3", txtTier3.Text)
+            oOSInsertCommand.Parameters.AddWithValue("@Tier4", txtTier4.Text)
+            oOSInsertCommand.Parameters.AddWithValue("@Tier5", txtTier5.Text)
+            oOSInsertCommand.Parameters.AddWithValue("@CakeSt", cakeSt)
+            oOSInsertCommand.Parameters.AddWithValue("@CakeBox", cakeBox)
+            oOSInsertCommand.Parameters.AddWithValue("@CakeBoxNum", txtCakeBoxNum.Text)
+            oOSInsertCommand.Parameters.AddWithValue("@ConDat", conDat)
+            oOSInsertCommand.Parameters.AddWithValue("@ProvBkDat", provBkDat)
+            oOSInsertCommand.Parameters.AddWithValue("@BkCon", bkCon)
+            oOSInsertCommand.Parameters.AddWithValue("@DelDat", delDat)
+            oOSInsertCommand.Parameters.AddWithValue("@DelCol", cboDelCol.Text)
+            oOSInsertCommand.Parameters.AddWithValue("@DelWho", txtDelWho.Text)
+            oOSInsertCommand.Parameters.AddWithValue("@DelInfo", txtDelInfo.Text)
+            oOSInsertCommand.Parameters.AddWithValue("@CakeNotes", txtNotes.Text)
+            oOSInsertCommand.ExecuteNonQuery()
+        Finally
+            conn.Close()
+        End Try
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional")
 
         'Update CountDownCalendar
@@ -985,11 +1006,13 @@ Public Class frmCake
         'Open connection
         conn.Open()
 
-        'Run command
-        oOSInsertCommand = New OleDb.OleDbCommand(sSQL, conn)
-        oOSInsertCommand.ExecuteNonQuery()
-
-        conn.Close()
+        Try
+            'Run command
+            oOSInsertCommand = New OleDb.OleDbCommand(sSQL, conn)
+            oOSInsertCommand.ExecuteNonQuery()
+        Finally
+            conn.Close()
+        End Try
 
         'Clear Countdown Calendar
         Call UpdateCountDownCalendar("", "AUTO", "Cake.ConDat", "", 0)
