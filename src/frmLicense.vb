@@ -247,6 +247,7 @@ Public Class frmLicense
         Dim SQLcmd As OleDbCommand
         Dim SQLconnObj, SQLdataObj As Object
         Dim sql As String
+        Dim RowsUpdated As Integer
 
         SQLcmd = New OleDbCommand
         SQLconnObj = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
@@ -258,15 +259,23 @@ Public Class frmLicense
 
         SQLcmd = New OleDbCommand(sql, SQLconnObj)
         SQLcmd.Parameters.AddWithValue("@LicenseNotes", txtNotes.Text)
-        SQLcmd.ExecuteNonQuery()
+        Try
+            RowsUpdated = SQLcmd.ExecuteNonQuery()
+        Finally
+            SQLconnObj.Close()
+        End Try
 
-        SQLconnObj.Close()
+        If RowsUpdated = 0 Then
+            MessageBox.Show("Please save the marriage license details before saving notes.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
     End Sub
 
     Private Sub btnNot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNot.Click
         pnlNotes.Visible = True
         pnlNotes.BringToFront()
+        pnlAttach.Visible = False
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
     End Sub
@@ -336,10 +345,10 @@ Public Class frmLicense
 
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
         'Open file dialog
-        OpenFileDialog1.ShowDialog()
-        ' The dialog's result is ignored. On Cancel, FileName keeps its last value, which is
-        ' initially "OpenFileDialog1" from the designer, and that text is placed in the box.
-        txtFilePath.Text = OpenFileDialog1.FileName
+        ' The path is taken only when a file is chosen. On Cancel, the box is left as it is.
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
     End Sub
 
     Private Sub btnSaveDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDoc.Click
@@ -396,6 +405,10 @@ Public Class frmLicense
         SQLcmd.ExecuteNonQuery()
 
         SQLconnObj.Close()
+        If Err.Number <> 0 Then
+            MessageBox.Show("The file could not be attached." & vbCrLf & Err.Description, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
         grdDocs.Columns.Clear()
@@ -448,9 +461,11 @@ Public Class frmLicense
 
         SQLcmd = New OleDbCommand(sql, SQLconnObj)
         SQLcmd.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-        SQLcmd.ExecuteNonQuery()
-
-        SQLconnObj.Close()
+        Try
+            SQLcmd.ExecuteNonQuery()
+        Finally
+            SQLconnObj.Close()
+        End Try
 
         grdDocs.Columns.Clear()
 
@@ -559,6 +574,11 @@ Public Class frmLicense
         Dim SQLconnObj, SQLdataObj As Object
         Dim sql As String
 
+        If cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+
         SQLcmd = New OleDbCommand
         SQLconnObj = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
 
@@ -580,9 +600,11 @@ Public Class frmLicense
         SQLconnObj.Open()
 
         SQLcmd = New OleDbCommand(sql, SQLconnObj)
-        SQLcmd.ExecuteNonQuery()
-
-        SQLconnObj.Close()
+        Try
+            SQLcmd.ExecuteNonQuery()
+        Finally
+            SQLconnObj.Close()
+        End Try
 
         sql = "INSERT INTO License (SupID, LicDoc, PurDat,LicenseNotes) "
         ' OLE DB ignores parameter names and fills each ? by position. The AddWithValue calls
@@ -598,9 +620,11 @@ Public Class frmLicense
         ' The notes go into the same row. Without this, the delete-all above would wipe notes
         ' saved from the notes panel.
         SQLcmd.Parameters.AddWithValue("@LicenseNotes", txtNotes.Text)
-        SQLcmd.ExecuteNonQuery()
-
-        SQLconnObj.Close()
+        Try
+            SQLcmd.ExecuteNonQuery()
+        Finally
+            SQLconnObj.Close()
+        End Try
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
         'UPDATE COUNT DOWN CALENDAR
@@ -729,8 +753,11 @@ Public Class frmLicense
         SQLconnObj.Open()
 
         SQLcmd = New OleDbCommand(sql, SQLconnObj)
-        SQLcmd.ExecuteNonQuery()
-        SQLconnObj.Close()
+        Try
+            SQLcmd.ExecuteNonQuery()
+        Finally
+            SQLconnObj.Close()
+        End Try
 
         'UPDATE COUNT DOWN CALENDAR
         UpdateCountDownCalendar("", "AUTO", "License.PurDat", "", 0)
