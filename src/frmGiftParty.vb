@@ -369,7 +369,7 @@ Public Class frmGiftParty
                "Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
 
         ' There is no WHERE clause, so every row in GiftParty gets the notes. When the table has
-        ' no row, nothing is written and the success message still appears.
+        ' no row, nothing is written and the user is told so.
         Dim sqlCommand As String = "UPDATE GiftParty SET GiftPartyNotes = ?"
 
         Dim objSQLCommand As New OleDbCommand(sqlCommand, conn)
@@ -379,9 +379,17 @@ Public Class frmGiftParty
         cmdInsert = New OleDbCommand(sqlCommand, conn)
         cmdInsert.Parameters.AddWithValue("@GiftPartyNotes", txtNotes.Text)
 
-        cmdInsert.ExecuteNonQuery()
+        Dim RowsUpdated As Integer
+        Try
+            RowsUpdated = cmdInsert.ExecuteNonQuery()
+        Finally
+            conn.Close()
+        End Try
 
-        conn.Close()
+        If RowsUpdated = 0 Then
+            MessageBox.Show("Please save the wedding party gift details before saving notes.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -391,6 +399,7 @@ Public Class frmGiftParty
 
         pnlNotes.Visible = True
         pnlNotes.BringToFront()
+        pnlAttach.Visible = False
 
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
@@ -481,10 +490,11 @@ Public Class frmGiftParty
 
     Private Sub btnSelectFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
 
-        OpenFileDialog1.ShowDialog()
-        ' FileName is copied whichever button closes the dialog. Cancel leaves the previous name
-        ' in place, and the File.Exists checks in Save and View stop a name that does not exist.
-        txtFilePath.Text = OpenFileDialog1.FileName
+        ' FileName is copied only when a file is chosen. Cancel leaves the box as it is, and the
+        ' File.Exists checks in Save and View stop a name that does not exist.
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
 
     End Sub
 
@@ -521,8 +531,7 @@ Public Class frmGiftParty
            "Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
 
         ' From here to the end of the method, any failing statement is skipped and execution
-        ' carries on. The success message and the grid refresh run whether or not the insert
-        ' worked.
+        ' carries on, but a failed save is reported instead of the success message.
         On Error Resume Next
 
         ' Removing any row with the same category and path first keeps one row per file. Saving a
@@ -554,6 +563,11 @@ Public Class frmGiftParty
         cmdInsert.ExecuteNonQuery()
 
         conn.Close()
+
+        If Err.Number <> 0 Then
+            MessageBox.Show("The file could not be attached." & vbNewLine & Err.Description, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -622,9 +636,11 @@ Public Class frmGiftParty
         cmdInsert = New OleDbCommand(SQLCommand, conn)
         cmdInsert.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
 
-        cmdInsert.ExecuteNonQuery()
-
-        conn.Close()
+        Try
+            cmdInsert.ExecuteNonQuery()
+        Finally
+            conn.Close()
+        End Try
 
         grdDocs.Columns.Clear()
 
@@ -762,11 +778,15 @@ Public Class frmGiftParty
         Dim DelDat As String
         Dim PurDat As String
 
+        If cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
+
         If chkPurDat.Checked = True Then
-            ' The picker value is turned into text using the current culture, and the first ten
-            ' characters are kept. With a ten-character short date such as dd/MM/yyyy, this drops
-            ' the time part.
-            PurDat = datPurDat.Value
+            ' The picker value is turned into short date text, without the time, using the current
+            ' culture, and at most the first ten characters are kept.
+            PurDat = datPurDat.Value.ToShortDateString()
             PurDat = Microsoft.VisualBasic.Left(PurDat, 10)
         Else
             ' An unchecked date is stored as an empty string. DisplayData reads an empty string as
@@ -775,7 +795,7 @@ Public Class frmGiftParty
         End If
 
         If chkDelDat.Checked = True Then
-            DelDat = datDelDat.Value
+            DelDat = datDelDat.Value.ToShortDateString()
             DelDat = Microsoft.VisualBasic.Left(DelDat, 10)
         Else
             DelDat = ""
@@ -791,9 +811,11 @@ Public Class frmGiftParty
 
         cmdInsert = New OleDbCommand(sqlCommand, conn)
 
-        cmdInsert.ExecuteNonQuery()
-
-        conn.Close()
+        Try
+            cmdInsert.ExecuteNonQuery()
+        Finally
+            conn.Close()
+        End Try
 
         ' OLE DB binds the ? placeholders by position, not by name. The AddWithValue calls below
         ' must stay in exactly this column order, and the "@..." names are only labels.
@@ -845,9 +867,11 @@ Public Class frmGiftParty
         cmdInsert.Parameters.AddWithValue("@DelInfo", txtDelInfo.Text)
         cmdInsert.Parameters.AddWithValue("@GiftPartyNotes", txtNotes.Text)
 
-        cmdInsert.ExecuteNonQuery()
-
-        conn.Close()
+        Try
+            cmdInsert.ExecuteNonQuery()
+        Finally
+            conn.Close()
+        End Try
 
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
@@ -1011,9 +1035,11 @@ Public Class frmGiftParty
 
         cmdInsert = New OleDbCommand(sqlCommand, conn)
 
-        cmdInsert.ExecuteNonQuery()
-
-        conn.Close()
+        Try
+            cmdInsert.ExecuteNonQuery()
+        Finally
+            conn.Close()
+        End Try
 
 
         ' Deleting passes an empty string for both keys, the same value Save sends for an
