@@ -234,19 +234,28 @@ Public Class frmStag
         Dim connection As Object
         Dim sqlCmd As String
         Dim command2 As System.Data.OleDb.OleDbCommand
+        Dim rowsUpdated As Integer
 
         connection = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
 
         ' There is no WHERE clause, so PartyNotes is set on every Stag row. When no Stag row
-        ' exists yet, nothing is changed and the message below still shows.
+        ' exists yet, nothing is changed and the user is told so.
         sqlCmd = "UPDATE Stag SET PartyNotes = ?"
 
         command2 = New System.Data.OleDb.OleDbCommand(sqlCmd, connection)
         connection.Open()
         cmd = New System.Data.OleDb.OleDbCommand(sqlCmd, connection)
         cmd.Parameters.AddWithValue("@PartyNotes", Me.txtNotes.Text)
-        cmd.ExecuteNonQuery()
-        connection.Close()
+        Try
+            rowsUpdated = cmd.ExecuteNonQuery()
+        Finally
+            connection.Close()
+        End Try
+
+        If rowsUpdated = 0 Then
+            MessageBox.Show("Please save the stag night details before saving notes.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -254,6 +263,7 @@ Public Class frmStag
     Private Sub btnNot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNot.Click
         pnlNotes.Visible = True
         pnlNotes.BringToFront()
+        pnlAttach.Visible = False
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
     End Sub
@@ -324,11 +334,11 @@ Public Class frmStag
         pnlAttach.Visible = False
     End Sub
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
-        ' If the dialog is cancelled, FileName keeps its previous value, which starts as
-        ' "OpenFileDialog1" from the designer. btnSaveDoc_Click then rejects it through the
-        ' File.Exists check.
-        OpenFileDialog1.ShowDialog()
-        txtFilePath.Text = OpenFileDialog1.FileName
+        ' The path is taken only when a file is chosen. If the dialog is cancelled, the box is
+        ' left as it is.
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
     End Sub
     Private Sub btnSaveDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDoc.Click
         Dim cmd As New System.Data.OleDb.OleDbCommand
@@ -378,6 +388,11 @@ Public Class frmStag
         cmd.Parameters.AddWithValue("@DocDes", txtDocDes.Text)
         cmd.ExecuteNonQuery()
         connection.Close()
+
+        If Err.Number <> 0 Then
+            MessageBox.Show("The file could not be attached." & vbCrLf & Err.Description, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -430,8 +445,11 @@ Public Class frmStag
         connection.Open()
         cmd = New System.Data.OleDb.OleDbCommand(SQL, connection)
         cmd.Parameters.AddWithValue("@FilePath", txtFilePath.Text)
-        cmd.ExecuteNonQuery()
-        connection.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            connection.Close()
+        End Try
 
         Dim dFoDa As System.Data.OleDb.OleDbDataAdapter
         Dim sFoSt As String
@@ -557,28 +575,31 @@ Public Class frmStag
         Dim sDepDat As String
         Dim sRetDat As String
 
+        If Me.cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+
         connection = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
 
         If Me.chkBkDat.Checked = True Then
-            ' Assigning the Date to a String uses the current culture's short date and time.
-            ' Left(…, 10) keeps the first ten characters, e.g. "dd/MM/yyyy hh:mm:ss" gives
-            ' "dd/MM/yyyy". A short date under ten characters keeps the start of the time. At
-            ' exactly midnight only the date part is produced.
-            sBkDat = Me.datBkDat.Value
+            ' ToShortDateString gives the current culture's short date without the time.
+            ' Left(…, 10) keeps at most the first ten characters, e.g. "dd/MM/yyyy".
+            sBkDat = Me.datBkDat.Value.ToShortDateString()
             sBkDat = Microsoft.VisualBasic.Left(sBkDat, 10)
         Else
             sBkDat = ""
         End If
 
         If Me.chkDepDat.Checked = True Then
-            sDepDat = Me.datDepDat.Value
+            sDepDat = Me.datDepDat.Value.ToShortDateString()
             sDepDat = Microsoft.VisualBasic.Left(sDepDat, 10)
         Else
             sDepDat = ""
         End If
 
         If Me.chkRetDat.Checked = True Then
-            sRetDat = Me.datRetDat.Value
+            sRetDat = Me.datRetDat.Value.ToShortDateString()
             sRetDat = Microsoft.VisualBasic.Left(sRetDat, 10)
         Else
             sRetDat = ""
@@ -592,8 +613,11 @@ Public Class frmStag
         command2 = New System.Data.OleDb.OleDbCommand(SQL, connection)
         connection.Open()
         cmd = New System.Data.OleDb.OleDbCommand(SQL, connection)
-        cmd.ExecuteNonQuery()
-        connection.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            connection.Close()
+        End Try
 
         SQL = "INSERT INTO Stag(SupID, Chosen, Dest, Guests, Organiser, PartyNotes, BkDat, DepDat, RetDat) "
         SQL = SQL & "VALUES (" & Me.cboSupplier.SelectedValue & ",?,?,?,?,?,?,?,?)"
@@ -612,8 +636,11 @@ Public Class frmStag
         cmd.Parameters.AddWithValue("@BkDat", sBkDat)
         cmd.Parameters.AddWithValue("@DepDat", sDepDat)
         cmd.Parameters.AddWithValue("@RetDat", sRetDat)
-        cmd.ExecuteNonQuery()
-        connection.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            connection.Close()
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
@@ -721,8 +748,11 @@ Public Class frmStag
         command2 = New System.Data.OleDb.OleDbCommand(SQL, connection)
         connection.Open()
         cmd = New System.Data.OleDb.OleDbCommand(SQL, connection)
-        cmd.ExecuteNonQuery()
-        connection.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            connection.Close()
+        End Try
 
         TalleTroDecs.UpdateCountDownCalendar("", "AUTO", "Stag.BkDat", "", 0)
         TalleTroDecs.UpdateCountDownCalendar("", "AUTO", "Stag.DepDat", "", 0)
