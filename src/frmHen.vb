@@ -279,19 +279,27 @@ Public Class frmHen
         Dim MyCommand As OleDbCommand = New OleDbCommand
         Dim MyConn
         Dim MyConnection As String
+        Dim iRows As Integer
 
         MyConnection = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & _
          ";Jet OLEDB:Database Password=DB_PASSWORD;"
         MyConn = New OleDbConnection(MyConnection)
         ' There is no WHERE clause, so the notes go onto every Hen row. With no Hen row saved yet
-        ' nothing changes, though the message below still shows.
+        ' nothing changes, and the user is told so.
         sSQL = "UPDATE Hen SET PartyNotes = ?"
         Dim MyCommand2 As OleDbCommand = New OleDbCommand(sSQL, MyConn)
         MyConn.Open()
         MyCommand = New OleDbCommand(sSQL, MyConn)
         MyCommand.Parameters.AddWithValue("?", txtNotes.Text)
-        MyCommand.ExecuteNonQuery()
-        MyConn.Close()
+        Try
+            iRows = MyCommand.ExecuteNonQuery()
+        Finally
+            MyConn.Close()
+        End Try
+        If iRows = 0 Then
+            MessageBox.Show("Please save the hen night details before saving notes.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
     End Sub
@@ -299,6 +307,7 @@ Public Class frmHen
     Private Sub btnNot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNot.Click
         pnlNotes.Visible = True
         pnlNotes.BringToFront()
+        pnlAttach.Visible = False
         pnlToDoItem.Visible = False
         pnlReports.Visible = False
 
@@ -378,11 +387,11 @@ Public Class frmHen
     End Sub
 
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
-        ' The dialog result is not checked, so Cancel still copies FileName, which starts as
-        ' "OpenFileDialog1". The File.Exists check in btnSaveDoc rejects any name that is not an
-        ' existing file.
-        OpenFileDialog1.ShowDialog()
-        txtFilePath.Text = OpenFileDialog1.FileName
+        ' FileName is copied only when a file is chosen, so Cancel leaves the box as it is. The
+        ' File.Exists check in btnSaveDoc rejects any name that is not an existing file.
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
     End Sub
 
     Private Sub btnSaveDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDoc.Click
@@ -412,7 +421,7 @@ Public Class frmHen
          ";Jet OLEDB:Database Password=DB_PASSWORD;"
         MyConn = New OleDbConnection(MyConnection)
         ' From here to the end of the procedure a failing statement is skipped and the next one
-        ' runs, so the success message and grid refresh still follow a failed statement.
+        ' runs, but a failed save is reported instead of the success message.
         On Error Resume Next
 
         ' First delete the file if it exists
@@ -434,6 +443,10 @@ Public Class frmHen
         MyCommand.Parameters.AddWithValue("?", txtDocDes.Text)
         MyCommand.ExecuteNonQuery()
         MyConn.Close()
+        If Err.Number <> 0 Then
+            MessageBox.Show("The file could not be attached." & vbCrLf & Err.Description, "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
         ' Update the grid
@@ -487,8 +500,11 @@ Public Class frmHen
         MyConn.Open()
         MyCommand = New OleDbCommand(sSQL, MyConn)
         MyCommand.Parameters.AddWithValue("?", txtFilePath.Text)
-        MyCommand.ExecuteNonQuery()
-        MyConn.Close()
+        Try
+            MyCommand.ExecuteNonQuery()
+        Finally
+            MyConn.Close()
+        End Try
 
         ' Update the grid
         grdDocs.Columns.Clear()
@@ -621,28 +637,32 @@ Public Class frmHen
         Dim MyConnection As String
         Dim sBkdat As String, sDepdat As String, sRetdat As String
 
+        If cboSupplier.SelectedValue Is Nothing Then
+            MessageBox.Show("Please select a supplier.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+
         MyConnection = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & _
          ";Jet OLEDB:Database Password=DB_PASSWORD;"
         MyConn = New OleDbConnection(MyConnection)
 
         If chkBkDat.Checked Then
-            ' A ticked date is stored as text: the first 10 characters of the current culture's
-            ' date-and-time string. With a dd/MM/yyyy culture, "dd/MM/yyyy hh:mm:ss" becomes
-            ' "dd/MM/yyyy". An unticked date is stored as "", which DisplayData reads back as no
-            ' date.
-            sBkdat = CStr(datBkDat.Value)
+            ' A ticked date is stored as text: at most the first 10 characters of the current
+            ' culture's short date, without the time, e.g. "dd/MM/yyyy". An unticked date is stored
+            ' as "", which DisplayData reads back as no date.
+            sBkdat = datBkDat.Value.ToShortDateString()
             sBkdat = Strings.Left(sBkdat, 10)
         Else
             sBkdat = ""
         End If
         If chkDepDat.Checked Then
-            sDepdat = CStr(datDepDat.Value)
+            sDepdat = datDepDat.Value.ToShortDateString()
             sDepdat = Strings.Left(sDepdat, 10)
         Else
             sDepdat = ""
         End If
         If chkRetDat.Checked Then
-            sRetdat = CStr(datRetDat.Value)
+            sRetdat = datRetDat.Value.ToShortDateString()
             sRetdat = Strings.Left(sRetdat, 10)
         Else
             sRetdat = ""
@@ -653,8 +673,11 @@ Public Class frmHen
         Dim MyCommand2 As OleDbCommand = New OleDbCommand(sSQL, MyConn)
         MyConn.Open()
         MyCommand = New OleDbCommand(sSQL, MyConn)
-        MyCommand.ExecuteNonQuery()
-        MyConn.Close()
+        Try
+            MyCommand.ExecuteNonQuery()
+        Finally
+            MyConn.Close()
+        End Try
 
         ' And the insert
         sSQL = "INSERT INTO Hen(SupID, Chosen, Dest, Guests, Organiser, PartyNotes, BkDat, DepDat, RetDat) "
@@ -673,8 +696,11 @@ Public Class frmHen
         MyCommand.Parameters.AddWithValue("?", sBkdat)
         MyCommand.Parameters.AddWithValue("?", sDepdat)
         MyCommand.Parameters.AddWithValue("?", sRetdat)
-        MyCommand.ExecuteNonQuery()
-        MyConn.Close()
+        Try
+            MyCommand.ExecuteNonQuery()
+        Finally
+            MyConn.Close()
+        End Try
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
 
         ' Call routine to update the calendar
@@ -806,8 +832,11 @@ Public Class frmHen
         Dim MyCommand2 As OleDbCommand = New OleDbCommand(sSQL, MyConn)
         MyConn.Open()
         MyCommand = New OleDbCommand(sSQL, MyConn)
-        MyCommand.ExecuteNonQuery()
-        MyConn.Close()
+        Try
+            MyCommand.ExecuteNonQuery()
+        Finally
+            MyConn.Close()
+        End Try
 
         'Remove from countdown calendar
         UpdateCountDownCalendar("", "AUTO", "Hen.BkDat", "", 0)
