@@ -174,6 +174,35 @@ Public Class ToDoScreenTests
 
     <Theory>
     <MemberData(NameOf(Screens))>
+    Public Sub SavingWithNoSupplierKeepsTheSavedRecord(name As String)
+        Dim item = Open(name)
+        Enter(item)
+        Click(item, "btnSave")
+
+        Click(item, "btnUpdate")
+        Dim supplier = ToDo.Ctl(Of ComboBox)(item, "cboSupplier")
+        supplier.SelectedIndex = -1
+        supplier.SelectedIndex = -1
+        Ui.Messages.Clear()
+        Click(item, "btnSave")
+        Assert.False(Ui.Said("Data saved successfully"))
+        Assert.Equal(1, TestDb.Query(gsDBFile, "SELECT * FROM " & Items(name).Table).Rows.Count)
+    End Sub
+
+    <Theory>
+    <MemberData(NameOf(Screens))>
+    Public Sub NotesWrittenBeforeTheRecordIsSavedAreNotSaidToBeSaved(name As String)
+        Dim item = Open(name)
+        Click(item, "btnNot")
+        ToDo.Ctl(Of TextBox)(item, "txtNotes").Text = "Ask about parking"
+        Ui.Messages.Clear()
+        Click(item, "btnSaveNotes")
+        Assert.Single(Ui.Messages)
+        Assert.False(Ui.Said("Data saved successfully"))
+    End Sub
+
+    <Theory>
+    <MemberData(NameOf(Screens))>
     Public Sub NotesSaveWithTheRecordShowAgainAndPrint(name As String)
         Dim item = Open(name)
         Enter(item)
