@@ -17,11 +17,11 @@ Partial Public Class frmFinances
 
     End Sub
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
-        ' The dialog result is not checked, so after Cancel the box gets whatever FileName already
-        ' held.
-        OpenFileDialog1.ShowDialog()
-
-        txtFilePath.Text = OpenFileDialog1.FileName
+        ' The path is taken only when a file is chosen. If the dialog is cancelled, the box is
+        ' left as it is.
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFilePath.Text = OpenFileDialog1.FileName
+        End If
     End Sub
 
     Private Sub btnSaveDoc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveDoc.Click
@@ -462,7 +462,7 @@ Partial Public Class frmFinances
             If Mid(myDat2, 9, 1) = " " Then myDat2 = Strings.Left(myDat2, 8)
 
             SQLstr = "SELECT ClientDBs.DBDesc, Timesheet.TimDat, Timesheet.NosHours, Timesheet.TimNot, Timesheet.TimNam FROM ClientDBs INNER JOIN Timesheet ON ClientDBs.DBID = Timesheet.DBID" _
-            & " " & "WHERE (((Timesheet.[TimDat]) Between #" & Format(Me.datTimFrom.Value, "MM/dd/yyyy") & "# AND #" & Format(Me.datTimTo.Value, "MM/dd/yyyy") & "#));"
+            & " " & "WHERE (((Timesheet.[TimDat]) Between #" & Format(Me.datTimFrom.Value, "MM\/dd\/yyyy") & "# AND #" & Format(Me.datTimTo.Value, "MM\/dd\/yyyy") & "#));"
         Else
             SQLstr = "SELECT ClientDBs.DBDesc, Timesheet.TimDat, Timesheet.NosHours, Timesheet.TimNot, Timesheet.TimNam FROM ClientDBs INNER JOIN Timesheet ON ClientDBs.DBID = Timesheet.DBID;"
             Me.optTimAllTim.Checked = True

@@ -332,7 +332,7 @@ Public Class ClientsTests
         Assert.EndsWith("www.example.org", Opened(before))
         before = OpenerLog()
         Ui.Click(f.btnGoogleMap)
-        Assert.Contains("q=AB1 2CD&", Opened(before))
+        Assert.Contains("q=AB1%202CD&", Opened(before))
         Ui.Click(f.btnCopy)
         Assert.Equal("Anna & Ben" & vbCrLf & "1 High St" & vbCrLf & "AB1 2CD", Clipboard.GetText())
     End Sub
@@ -352,6 +352,29 @@ Public Class ClientsTests
         Ui.Click(f.btnMainMenu3)
         Assert.True(f.IsDisposed)
         Assert.True(Session.Menu.pnlCpyMenu.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub AClientWhoseIdIsPast32767OpensForEditing()
+        Session.OpenCompany()
+        AddRow("Anna", "Ben", "Live", "Y")
+        TestDb.Execute(gsCtrlDBFile, "UPDATE ClientDBs SET DBID = 40000")
+        Dim f = Open()
+        Ui.Click(f.btnEdi)
+        Assert.True(f.pnlSupMnt.Visible)
+        Assert.Equal("Anna", f.txtBride.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ExportQuotesANameHoldingAComma()
+        Session.OpenCompany()
+        AddRow("Smith, Anna", "Ben", "Live", "Y")
+        Dim file = Path.Combine(TestDb.Folder, "clients.csv")
+        Dim f = Open()
+        Ui.Click(f.btnExp)
+        ToDo.ChooseFile(f.SaveFileDialog1, file)
+        Ui.Click(f.btnExport)
+        Assert.StartsWith("""Smith, Anna & Ben"",""Smith, Anna"",Ben,""1 High St"",AB1 2CD,", IO.File.ReadAllLines(file)(1))
     End Sub
 
 End Class
