@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 
 Public Class frmDingDong
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         ' When unticked, nothing is written and the form just closes.
         If chkDontShow.Checked Then
             'Update Record

@@ -1082,7 +1082,7 @@ Public Class frmBudgetPlanner
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
         sbSaveData()
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
         ' sbSaveData already re-enables the navigation buttons; this also swaps Save back to

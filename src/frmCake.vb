@@ -693,7 +693,7 @@ Public Class frmCake
     ''' The picker is shown only while its box is ticked. Save reads the box, not the picker, to
     ''' decide whether a date is stored.
     ''' </summary>
-    Private Sub chkProv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkProvBkDat.CheckedChanged
+    Private Sub chkProvBkDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkProvBkDat.CheckedChanged
         If chkProvBkDat.Checked = True Then
             datProvBkDat.Visible = True
         Else
@@ -701,7 +701,7 @@ Public Class frmCake
         End If
     End Sub
 
-    Private Sub chkConf_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBkCon.CheckedChanged
+    Private Sub chkBkCon_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBkCon.CheckedChanged
         If chkBkCon.Checked = True Then
             datBkCon.Visible = True
         Else

@@ -454,7 +454,7 @@ Partial Public Class frmClients
         frmMainMenu.Height = Me.Height
         Me.Dispose()
     End Sub
-    Private Sub btnSaveNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveTimesheet.Click
+    Private Sub btnSaveTimesheet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveTimesheet.Click
         SaveTimesheetData()
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.None)
@@ -468,7 +468,7 @@ Partial Public Class frmClients
         btnSaveTimesheet.Visible = False
         btnBack3.Text = "Back"
     End Sub
-    Private Sub btnNot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCliFin.Click
+    Private Sub btnCliFin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCliFin.Click
 
         ' Stops CurrentRow being read when the grid is empty.
         If DataGridView1.RowCount < 1 Then

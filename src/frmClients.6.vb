@@ -81,7 +81,7 @@ Partial Public Class frmClients
     End Sub
 
 
-    Private Sub btnPrintNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintTimesheet.Click
+    Private Sub btnPrintTimesheet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintTimesheet.Click
         ' The timesheet is saved first so the report shows what is currently entered.
         SaveTimesheetData()  'Save Details
 

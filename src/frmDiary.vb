@@ -517,7 +517,7 @@ Public Class frmDiary
     ''' The three option handlers share this logic. Switching options raises CheckedChanged on both
     ''' the option being cleared and the one being set, so the diary is queried twice per switch.
     ''' </summary>
-    Private Sub optDatInv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optDatBet.CheckedChanged
+    Private Sub optDatBet_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optDatBet.CheckedChanged
         If optTodayOn.Checked = True Then
             datFromDat.Visible = False
             datFromDat.Enabled = False
@@ -540,7 +540,7 @@ Public Class frmDiary
         DisplayData()
     End Sub
 
-    Private Sub optAllInv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optAllTim.CheckedChanged
+    Private Sub optAllTim_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optAllTim.CheckedChanged
         If optTodayOn.Checked = True Then
             datFromDat.Visible = False
             datFromDat.Enabled = False
@@ -563,7 +563,7 @@ Public Class frmDiary
         DisplayData()
     End Sub
 
-    Private Sub optUnpInv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optTodayOn.CheckedChanged
+    Private Sub optTodayOn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optTodayOn.CheckedChanged
         If optTodayOn.Checked = True Then
             datFromDat.Visible = False
             datFromDat.Enabled = False

@@ -139,7 +139,7 @@ Partial Public Class frmDress
     ''' <summary>
     ''' The Handles clause ties this handler to chkOrdDat2, not the method name.
     ''' </summary>
-    Private Sub chkProv_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkOrdDat2.CheckedChanged
+    Private Sub chkOrdDat2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkOrdDat2.CheckedChanged
         If chkOrdDat2.Checked = True Then
             ' The picker is lifted 3 pixels to line up beside its checkbox, and it is shown only
             ' while the box is checked.
@@ -153,7 +153,7 @@ Partial Public Class frmDress
     ''' <summary>
     ''' The Handles clause ties this handler to chkFitDat, not the method name.
     ''' </summary>
-    Private Sub chkConf_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkFitDat.CheckedChanged
+    Private Sub chkFitDat_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkFitDat.CheckedChanged
         If chkFitDat.Checked = True Then
             datFitDat.Top = chkFitDat.Top - 3
             datFitDat.Visible = True
@@ -463,7 +463,7 @@ Partial Public Class frmDress
     ''' <summary>
     ''' The Handles clause ties this handler to chkOrdDat, not the method name.
     ''' </summary>
-    Private Sub chkConDat_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkOrdDat.CheckedChanged
+    Private Sub chkOrdDat_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkOrdDat.CheckedChanged
         If chkOrdDat.Checked = True Then
             datOrdDat.Top = chkOrdDat.Top - 3
             datOrdDat.Visible = True

@@ -290,7 +290,7 @@ Partial Public Class frmFinances
 
     End Sub
 
-    Private Sub btnPrintNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintTimesheet.Click
+    Private Sub btnPrintTimesheet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintTimesheet.Click
         ' The report globals are set before the preview form is created and shown. The formula
         ' selects rows whose client DBID is not 0.
         gsReportFile = "clitime.rpt"

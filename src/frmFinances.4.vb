@@ -216,7 +216,7 @@ Partial Public Class frmFinances
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBack.Click
+    Private Sub btnBack_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBack.Click
         'ver 2.2.13
         If gbReturnToMenu = False Then
             gFrmReturnTo.Show()

@@ -605,7 +605,7 @@ SaveFailed:
     ''' The picker is shown only while its box is ticked, the same rule DisplayData applies when
     ''' loading.
     ''' </summary>
-    Private Sub chkProv_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkProvBkDat.CheckedChanged
+    Private Sub chkProvBkDat_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkProvBkDat.CheckedChanged
         If chkProvBkDat.Checked = True Then
             datProvBkDat.Visible = True
         Else
@@ -613,7 +613,7 @@ SaveFailed:
         End If
     End Sub
 
-    Private Sub chkConf_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkBkCon.CheckedChanged
+    Private Sub chkBkCon_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkBkCon.CheckedChanged
         If chkBkCon.Checked = True Then
             datBkCon.Visible = True
         Else

@@ -705,7 +705,7 @@ SaveDocError:
 
     End Sub
 
-    Private Sub chkProv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkOrdDat.CheckedChanged
+    Private Sub chkOrdDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkOrdDat.CheckedChanged
         ' *********************
         '
         '   Ask for order date
@@ -719,7 +719,7 @@ SaveDocError:
 
     End Sub
 
-    Private Sub chkConf_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAvailDat.CheckedChanged
+    Private Sub chkAvailDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAvailDat.CheckedChanged
         ' *********************
         '
         '   Ask for available date

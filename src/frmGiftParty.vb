@@ -757,7 +757,7 @@ Public Class frmGiftParty
     ''' The date picker shows only while its box is checked. A hidden picker means Save stores an
     ''' empty string for that date.
     ''' </summary>
-    Private Sub chkProv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDelDat.CheckedChanged
+    Private Sub chkDelDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDelDat.CheckedChanged
         If chkDelDat.Checked = True Then
             datDelDat.Visible = True
         Else
@@ -893,7 +893,7 @@ Public Class frmGiftParty
 
     End Sub
 
-    Private Sub chkConDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPurDat.CheckedChanged
+    Private Sub chkPurDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPurDat.CheckedChanged
         If chkPurDat.Checked = True Then
             datPurDat.Visible = True
         Else

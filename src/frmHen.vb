@@ -601,7 +601,7 @@ Public Class frmHen
 
     End Sub
 
-    Private Sub chkProv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDepDat.CheckedChanged
+    Private Sub chkDepDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDepDat.CheckedChanged
         ' The picker is shown only while its box is ticked, which is also the condition btnSave
         ' reads when storing the date.
         If chkDepDat.Checked Then
@@ -612,7 +612,7 @@ Public Class frmHen
 
     End Sub
 
-    Private Sub chkConf_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRetDat.CheckedChanged
+    Private Sub chkRetDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRetDat.CheckedChanged
         If chkRetDat.Checked Then
             datRetDat.Visible = True
         Else

@@ -718,7 +718,7 @@ Public Class frmInsurance
     ''' The picker is shown only while its box is checked, and btnSave_Click uses the same check to
     ''' decide whether to store a date.
     ''' </summary>
-    Private Sub chkProv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkOrdDat.CheckedChanged
+    Private Sub chkOrdDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkOrdDat.CheckedChanged
 
         If chkOrdDat.Checked = True Then
             datOrdDat.Visible = True
@@ -728,7 +728,7 @@ Public Class frmInsurance
 
     End Sub
 
-    Private Sub chkConf_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkInsValid.CheckedChanged
+    Private Sub chkInsValid_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkInsValid.CheckedChanged
 
         If chkInsValid.Checked = True Then
             datInsValid.Visible = True

@@ -559,7 +559,7 @@ Public Class frmLicense
         End If
     End Sub
 
-    Private Sub chkConf_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPurDat.CheckedChanged
+    Private Sub chkPurDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPurDat.CheckedChanged
         'Display date picker as required
         If chkPurDat.Checked = True Then
             datPurDat.Visible = True

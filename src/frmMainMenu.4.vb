@@ -226,7 +226,7 @@ Partial Public Class frmMainMenu
     Private Sub btnCamMnt_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCamMnt.MouseHover
         btnCamMnt.ForeColor = Color.DarkOrchid
     End Sub
-    Private Sub btnCamMnt_MouseMove(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCamMnt.MouseLeave
+    Private Sub btnCamMnt_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCamMnt.MouseLeave
         btnCamMnt.ForeColor = Color.Black
     End Sub
 

@@ -583,7 +583,7 @@ SaveDocError:
 
     End Sub
 
-    Private Sub chkProv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDelDat.CheckedChanged
+    Private Sub chkDelDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDelDat.CheckedChanged
         ' The picker is shown only while its box is checked, matching how DisplayData treats an
         ' empty date.
         If chkDelDat.Checked = True Then
@@ -593,7 +593,7 @@ SaveDocError:
         End If
     End Sub
 
-    Private Sub chkConf_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRetDat.CheckedChanged
+    Private Sub chkRetDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRetDat.CheckedChanged
         If chkRetDat.Checked = True Then
             datRetDat.Visible = True
         Else

@@ -150,7 +150,7 @@ Partial Public Class frmMaleWear
 
     End Sub
 
-    Private Sub chkConDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkHireBkCon.CheckedChanged
+    Private Sub chkHireBkCon_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkHireBkCon.CheckedChanged
         If chkHireBkCon.Checked Then
             datHireBkCon.Visible = True
         Else

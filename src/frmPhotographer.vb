@@ -803,7 +803,7 @@ SaveDocFailed:
     ''' A date is only saved while its box is checked. An unchecked box saves "" and hides the
     ''' picker.
     ''' </summary>
-    Private Sub chkProv_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkProvBkDat.CheckedChanged
+    Private Sub chkProvBkDat_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkProvBkDat.CheckedChanged
 
         If chkProvBkDat.Checked Then
             datProvBkDat.Visible = True
@@ -815,7 +815,7 @@ SaveDocFailed:
 
     End Sub
 
-    Private Sub chkConf_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkBkCon.CheckedChanged
+    Private Sub chkBkCon_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkBkCon.CheckedChanged
 
         If chkBkCon.Checked Then
             datBkCon.Visible = True
@@ -1000,7 +1000,7 @@ SaveDocFailed:
 
     End Sub
 
-    Private Sub chk_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkOrdDat.CheckedChanged
+    Private Sub chkOrdDat_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkOrdDat.CheckedChanged
 
         If chkOrdDat.Checked Then
             datOrdDat.Visible = True

@@ -549,7 +549,7 @@ Public Class frmRings
     End Sub
 
     'Ring Data
-    Private Sub chkConf_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBkCon.CheckedChanged
+    Private Sub chkBkCon_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBkCon.CheckedChanged
         If chkBkCon.Checked = True Then
             datBkCon.Visible = True
         Else

@@ -545,14 +545,14 @@ Public Class frmStag
         End If
 
     End Sub
-    Private Sub chkProv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDepDat.CheckedChanged
+    Private Sub chkDepDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDepDat.CheckedChanged
         If chkDepDat.Checked = True Then
             datDepDat.Visible = True
         Else
             datDepDat.Visible = False
         End If
     End Sub
-    Private Sub chkConf_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRetDat.CheckedChanged
+    Private Sub chkRetDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRetDat.CheckedChanged
         If chkRetDat.Checked = True Then
             datRetDat.Visible = True
         Else

@@ -379,7 +379,7 @@ Partial Public Class frmStationery
     End Sub
 
 
-    Private Sub chkProv_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkProvBkDat.CheckedChanged
+    Private Sub chkProvBkDat_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkProvBkDat.CheckedChanged
         If chkProvBkDat.Checked Then
             datProvBkDat.Visible = True
         Else
@@ -387,7 +387,7 @@ Partial Public Class frmStationery
         End If
     End Sub
 
-    Private Sub chkConf_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkBkCon.CheckedChanged
+    Private Sub chkBkCon_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkBkCon.CheckedChanged
         If chkBkCon.Checked Then
             datBkCon.Visible = True
         Else

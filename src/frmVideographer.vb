@@ -883,7 +883,7 @@ Public Class frmVideographer
 
     End Sub
 
-    Private Sub chk_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkOrdDat.CheckedChanged
+    Private Sub chkOrdDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkOrdDat.CheckedChanged
 
         If chkOrdDat.Checked = True Then
             datOrdDat.Visible = True

@@ -554,7 +554,7 @@ Public Class frmWeddingMusic
         End If
     End Sub
 
-    Private Sub chkProv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkProvBkDat.CheckedChanged
+    Private Sub chkProvBkDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkProvBkDat.CheckedChanged
         If chkProvBkDat.Checked = True Then
             datProvBkDat.Visible = True
         Else
@@ -562,7 +562,7 @@ Public Class frmWeddingMusic
         End If
     End Sub
 
-    Private Sub chkConf_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBkCon.CheckedChanged
+    Private Sub chkBkCon_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBkCon.CheckedChanged
         If chkBkCon.Checked = True Then
             datBkCon.Visible = True
         Else

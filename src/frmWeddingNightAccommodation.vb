@@ -512,14 +512,14 @@ Public Class frmWeddingNightAccommodation
             sForm.Show()
         End If
     End Sub
-    Private Sub chkProv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkProvBkDat.CheckedChanged
+    Private Sub chkProvBkDat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkProvBkDat.CheckedChanged
         If chkProvBkDat.Checked = True Then
             datProvBkDat.Visible = True
         Else
             datProvBkDat.Visible = False
         End If
     End Sub
-    Private Sub chkConf_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBkCon.CheckedChanged
+    Private Sub chkBkCon_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBkCon.CheckedChanged
         If chkBkCon.Checked = True Then
             datBkCon.Visible = True
         Else
