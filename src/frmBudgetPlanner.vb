@@ -434,7 +434,7 @@ Public Class frmBudgetPlanner
 
     End Sub
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
 
         frmMainMenu.Show()
         frmMainMenu.Top = Me.Top
@@ -446,7 +446,7 @@ Public Class frmBudgetPlanner
 
     End Sub
 
-    Private Sub btnReports_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReports.Click
         ' Saving first makes the report data match what is on screen.
         sbSaveData()
         pnlBudgetReports.Visible = True

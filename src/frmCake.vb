@@ -286,7 +286,7 @@ Public Class frmCake
         Me.pnlReports.Visible = True
     End Sub
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
         frmToDoList.Show()
         frmToDoList.Top = Me.Top
         frmToDoList.Left = Me.Left
@@ -295,7 +295,7 @@ Public Class frmCake
         Me.Dispose()
     End Sub
 
-    Private Sub btnReports_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
         Me.pnlReports.Visible = True
         Me.pnlReports.BringToFront()
         Me.pnlToDoItem.Visible = False

@@ -141,7 +141,7 @@ Public Class frmCamMnt
         pnlSupplierReports.Visible = True
     End Sub
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
         'showing the form
         frmMainMenu.Show()
         frmMainMenu.Top = Me.Top
@@ -151,7 +151,7 @@ Public Class frmCamMnt
         Me.Dispose()
     End Sub
 
-    Private Sub btnReports_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
         ' AllowUserToAddRows is False, so there is no blank new row and RowCount is 0 exactly when
         ' there are no campaigns.
         If DataGridView1.RowCount < 1 Then

@@ -255,13 +255,13 @@ Public Class frmCatering
         pnlReports.Visible = True
     End Sub
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
         frmToDoList.Show()
         frmToDoList.Top = Me.Top : frmToDoList.Left = Me.Left : frmToDoList.Width = Me.Width : frmToDoList.Height = Me.Height
         Me.Dispose()
     End Sub
 
-    Private Sub btnReports_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
         'Purpose: Display reports sub screen
 
         'Display sub screen

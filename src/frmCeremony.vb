@@ -274,7 +274,7 @@ Public Class frmCeremony
     End Sub
 
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
         frmToDoList.Show()
         frmToDoList.Top = Me.Top
         frmToDoList.Left = Me.Left
@@ -289,7 +289,7 @@ Public Class frmCeremony
     ''' Visible is set on each panel as well as the z-order, because the help icon and FormClosing
     ''' decide by Visible.
     ''' </summary>
-    Private Sub btnReports_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
         pnlReports.Visible = True
         pnlReports.BringToFront()
         pnlToDoItem.Visible = False

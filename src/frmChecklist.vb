@@ -171,7 +171,7 @@ Public Class frmChecklist
         'The above code makes the DataGridView read only.
         DataGridView1.Font = New Font("Arial", 10)
     End Sub
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
 
         'Closes this form and shows the Main Menu when the Main Menu button is clicked.
         'Code ensures that the Main Menu opens at the same location as this one.

@@ -108,7 +108,7 @@ Public Class frmChecklistCompany
 
     End Sub
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
         ' The main menu takes this form's position and size, so the window appears to stay in
         ' place.
         frmMainMenu.Show()

@@ -280,7 +280,7 @@ Partial Public Class frmClients
 
     End Sub
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
 
         frmMainMenu.Show()
         frmMainMenu.Top = Me.Top
@@ -291,7 +291,7 @@ Partial Public Class frmClients
 
     End Sub
 
-    Private Sub btnReports_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
 
         ' With no rows there is no client to report on, so the reports panel is not opened.
         If DataGridView1.RowCount < 1 Then

@@ -154,7 +154,7 @@ Public Class frmCountdownCalendar
         pnlReports.Visible = True
     End Sub
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
         frmMainMenu.Show()
         frmMainMenu.Top = Me.Top
         frmMainMenu.Left = Me.Left

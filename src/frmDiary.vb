@@ -157,7 +157,7 @@ Public Class frmDiary
         pnlReminderReports.Visible = True
     End Sub
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
         frmMainMenu.Show()
         frmMainMenu.Top = Me.Top
         frmMainMenu.Left = Me.Left
@@ -166,7 +166,7 @@ Public Class frmDiary
         Me.Dispose()
     End Sub
 
-    Private Sub btnReports_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
         ' The check counts the rows currently in the grid, so it follows the active period filter.
         If Me.DataGridView1.RowCount < 1 Then
             MessageBox.Show("There are no Diary Entries.  Please add a Diary Entry first.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

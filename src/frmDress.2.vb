@@ -357,7 +357,7 @@ Partial Public Class frmDress
     End Sub
 
 #Region "Top Menu Tab"
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
         frmToDoList.Show()
         frmToDoList.Top = Me.Top
         frmToDoList.Left = Me.Left
@@ -366,7 +366,7 @@ Partial Public Class frmDress
         Me.Dispose()
     End Sub
 
-    Private Sub btnReports_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
         ' Every other panel is hidden so only one panel shows at a time.
         pnlReports.Visible = True
         pnlReports.BringToFront()

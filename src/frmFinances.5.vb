@@ -112,7 +112,7 @@ Partial Public Class frmFinances
     ''' Saves the notes the same way btnSaveNotes does, then previews finnotes.rpt, so the report
     ''' reads the text just typed.
     ''' </summary>
-    Private Sub btnPrintNotes_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintNotes.Click
+    Private Sub btnPrintNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintNotes.Click
         Dim oDatacommand As OleDbCommand
         Dim ODeleteCmd As OleDbCommand
         Dim oConnection As Object
@@ -165,7 +165,7 @@ Partial Public Class frmFinances
     ''' <summary>
     ''' Same delete-then-insert as printing, without the preview.
     ''' </summary>
-    Private Sub btnSaveNotes_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveNotes.Click
+    Private Sub btnSaveNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveNotes.Click
         ' save current notes
 
         Dim oDatacommand As OleDbCommand
@@ -212,7 +212,7 @@ Partial Public Class frmFinances
     ''' <summary>
     ''' Returns to the client panel and reloads the grids.
     ''' </summary>
-    Private Sub btnBack2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack2.Click
+    Private Sub btnBack2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack2.Click
         mMode = ""
 
 
@@ -649,7 +649,7 @@ Partial Public Class frmFinances
 
     End Sub
 
-    Private Sub btnTimesheet_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTimesheet.Click
+    Private Sub btnTimesheet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTimesheet.Click
         GetTimesheetData()
 
         pnlTimesheet.Visible = True
@@ -750,7 +750,7 @@ Partial Public Class frmFinances
         DisplayData()
     End Sub
 
-    Private Sub grdInv_CellFormatting1(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles grdInv.CellFormatting
+    Private Sub grdInv_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles grdInv.CellFormatting
         If e.ColumnIndex = 0 Then
             If Convert.IsDBNull(e.Value) Then
                 e.Value = "Company Expense"

@@ -200,7 +200,7 @@ Partial Public Class frmFlowers
         pnlReports.Visible = True
     End Sub
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
         frmToDoList.Show()
         frmToDoList.Top = Me.Top
         frmToDoList.Left = Me.Left
@@ -209,7 +209,7 @@ Partial Public Class frmFlowers
         Me.Dispose()
     End Sub
 
-    Private Sub btnReports_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReports.Click
         pnlReports.Visible = True
         pnlReports.BringToFront()
         pnlToDoItem.Visible = False

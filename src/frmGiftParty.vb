@@ -314,7 +314,7 @@ Public Class frmGiftParty
 
     End Sub
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
         
         frmToDoList.Show()
         frmToDoList.Top = Me.Top
@@ -326,7 +326,7 @@ Public Class frmGiftParty
 
     End Sub
 
-    Private Sub btnReports_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
 
         pnlReports.Visible = True
         pnlReports.BringToFront()

@@ -223,7 +223,7 @@ Partial Public Class frmGuests
     End Sub
 
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
         frmMainMenu.Show()
         frmMainMenu.Top = Me.Top
         frmMainMenu.Left = Me.Left
@@ -233,7 +233,7 @@ Partial Public Class frmGuests
     End Sub
 
 
-    Private Sub btnReports_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
         If DataGridView1.RowCount < 1 Then
             MessageBox.Show("There are no Guests.  Please add a Guest first.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub

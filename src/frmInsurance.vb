@@ -274,7 +274,7 @@ Public Class frmInsurance
 
     End Sub
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
 
         'Show the to do list, and close this form
         frmToDoList.Show()
@@ -286,7 +286,7 @@ Public Class frmInsurance
 
     End Sub
 
-    Private Sub btnReports_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
 
         pnlReports.Visible = True
         pnlReports.BringToFront()

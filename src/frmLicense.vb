@@ -205,7 +205,7 @@ Public Class frmLicense
         pnlReports.Visible = True
     End Sub
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
         'Go to main menu form
         frmToDoList.Show()
         frmToDoList.Top = Me.Top
@@ -215,7 +215,7 @@ Public Class frmLicense
         Me.Dispose()
     End Sub
 
-    Private Sub btnReports_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
         pnlReports.Visible = True
         pnlReports.BringToFront()
         pnlToDoItem.Visible = False

@@ -81,7 +81,7 @@ Partial Public Class frmMainMenu
 
     End Sub
 
-    Private Sub btnCpyDet_MouseHover1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCpyDet.MouseHover
+    Private Sub btnCpyDet_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCpyDet.MouseHover
         btnCpyDet.ForeColor = Color.DarkOrchid
     End Sub
     Private Sub btnCpyDet_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCpyDet.MouseLeave

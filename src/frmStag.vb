@@ -195,7 +195,7 @@ Public Class frmStag
         pnlReports.Visible = True
     End Sub
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
         frmToDoList.Show()
         frmToDoList.Top = Me.Top
         frmToDoList.Left = Me.Left
@@ -204,7 +204,7 @@ Public Class frmStag
 
         Me.Dispose()
     End Sub
-    Private Sub btnReports_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
         pnlReports.Visible = True
         pnlReports.BringToFront()
         pnlToDoItem.Visible = False

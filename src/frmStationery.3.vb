@@ -28,7 +28,7 @@ Partial Public Class frmStationery
     ''' The to-do list is placed before this form is disposed, because it copies this form's
     ''' position and size.
     ''' </summary>
-    Private Sub btnMainMenu_Click_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnMainMenu.Click
         frmToDoList.Show()
         frmToDoList.Top = Me.Top
         frmToDoList.Left = Me.Left
@@ -38,7 +38,7 @@ Partial Public Class frmStationery
         Me.Dispose()
     End Sub
 
-    Private Sub btnReports_Click_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnReports.Click
         pnlReports.Visible = True
         pnlReports.BringToFront()
         pnlToDoItem.Visible = False

@@ -255,7 +255,7 @@ Partial Public Class frmSupplierDirectory
         pnlSupplierReports.Visible = True
     End Sub
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
         'btnMainMenu
         frmMainMenu.Show()
         frmMainMenu.Top = Me.Top 'set previous screens location and size
@@ -267,7 +267,7 @@ Partial Public Class frmSupplierDirectory
 
     End Sub
 
-    Private Sub btnReports_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
 
         'btnReports
         If DataGridView1.RowCount < 1 Then

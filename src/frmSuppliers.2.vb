@@ -208,7 +208,7 @@ Private Sub frmSuppliers_Load(ByVal sender As System.Object, _
         pnlSupplierReports.Visible = True
     End Sub
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
         frmMainMenu.Show()
         frmMainMenu.Top = Me.Top
         frmMainMenu.Left = Me.Left
@@ -217,7 +217,7 @@ Private Sub frmSuppliers_Load(ByVal sender As System.Object, _
         Me.Dispose()
     End Sub
 
-    Private Sub btnReports_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
 
         ' RowCount is 0 only when DisplayData found no suppliers, since the grid is left unbound
         ' in that case.

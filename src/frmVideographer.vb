@@ -290,7 +290,7 @@ Public Class frmVideographer
 
     End Sub
 
-    Private Sub btnMainMenu_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
+    Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click
 
         frmToDoList.Show()
         ' Position new form top left of this one
@@ -302,7 +302,7 @@ Public Class frmVideographer
 
     End Sub
 
-    Private Sub btnReports_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
+    Private Sub btnReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
 
         Me.pnlReports.Visible = True
         Me.pnlReports.BringToFront()
