@@ -10,7 +10,7 @@ Public Class frmDingDong
             Dim objCon As Object
             Dim Qry As String
 
-            Dim iSrcCB_Add As New OleDbCommand
+            Dim cmdStopReminder As New OleDbCommand
             Dim FileName As String
 
             ' Any report type other than "Client", including an empty one, switches the reminder
@@ -32,11 +32,11 @@ Public Class frmDingDong
 
             Try
                 objCon.Open()
-                iSrcCB_Add = New OleDbCommand(Qry, objCon)
+                cmdStopReminder = New OleDbCommand(Qry, objCon)
                 ' OLE DB binds "?" placeholders by position, so the name "@ID" is ignored; the
                 ' parameter order must match the query.
-                iSrcCB_Add.Parameters.AddWithValue("@ID", glReminderID)
-                iSrcCB_Add.ExecuteNonQuery()
+                cmdStopReminder.Parameters.AddWithValue("@ID", glReminderID)
+                cmdStopReminder.ExecuteNonQuery()
             Finally
                 objCon.Close()
             End Try
