@@ -33,7 +33,7 @@ Public Module TestDb
     End Sub
 
     ''' <summary>
-    ''' A client with its own database, made as the clients screen makes one (frmClients.5.vb): a
+    ''' A client with its own database, made as the clients screen makes one (frmClients.SaveClient.vb): a
     ''' ClientDBs row in the control database, a copy of the base database named
     ''' "bride &amp; groom.mdb" in gsAppPath, its Details row and the wedding date's countdown
     ''' entry. Sets gsDBFile to that file, and gsBride and gsGroom; returns the client's DBID.

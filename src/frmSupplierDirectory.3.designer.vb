@@ -1,4 +1,0 @@
-Partial Class frmSupplierDirectory
-    Inherits System.Windows.Forms.Form
-
-End Class
