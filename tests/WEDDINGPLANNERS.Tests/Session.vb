@@ -157,10 +157,7 @@ Public Module Session
                 'Mono's file and folder dialogs: the path is picked and the dialog closes with OK (a file
                 'dialog by its own Open/Save button, as only that makes its ShowDialog give OK)
                 Dim owner = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-                If TypeOf owner Is FileDialog Then
-                    CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), ComboBox).Text = Picks.Dequeue()
-                    CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), Button).PerformClick()
-                End If
+                If TypeOf owner Is FileDialog Then ToDo.TypeAndOpen(DirectCast(owner, FileDialog), Picks.Dequeue())
                 If TypeOf owner Is FolderBrowserDialog Then
                     DirectCast(owner, FolderBrowserDialog).SelectedPath = Picks.Dequeue()
                     f.DialogResult = DialogResult.OK

@@ -104,6 +104,11 @@ Public Module ToDo
         If form Is Nothing OrElse Not form.Visible Then Exit Sub
         Dim path = mAnswer.Item2
         mAnswer = Nothing
+        TypeAndOpen(dialog, path)
+    End Sub
+
+    ''' <summary>Type the path into an open file dialog's file name box and press its Open (or Save) button.</summary>
+    Public Sub TypeAndOpen(dialog As FileDialog, path As String)
         CType(Field(dialog, "fileNameComboBox"), ComboBox).Text = path
         CType(Field(dialog, "openSaveButton"), Button).PerformClick()
     End Sub
