@@ -786,28 +786,24 @@ Public Class frmCake
         sSQL = "DELETE * FROM Cake"
         oOSInsertCommand = New OleDb.OleDbCommand(sSQL, conn)
 
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         'Open connection
         conn.Open()
+        Dim oTrans As OleDb.OleDbTransaction = conn.BeginTransaction()
 
         Try
             'Run command
-            oOSInsertCommand = New OleDb.OleDbCommand(sSQL, conn)
+            oOSInsertCommand = New OleDb.OleDbCommand(sSQL, conn, oTrans)
             oOSInsertCommand.ExecuteNonQuery()
-        Finally
-            conn.Close()
-        End Try
 
-        'Form SQL string
-        sSQL = "INSERT INTO Cake (SupID, TierNum, Tier1, Tier2, Tier3, Tier4, Tier5, CakeSt, CakeBox, CakeBoxNum, ConDat, ProvBkDat, BkCon, DelDat, DelCol, DelWho, DelInfo, CakeNotes) "
-        sSQL = sSQL & "VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
-        oOSInsertCommand = New OleDb.OleDbCommand(sSQL, conn)
-
-        'Open connection
-        conn.Open()
-
-        Try
-            'Run command
+            'Form SQL string
+            sSQL = "INSERT INTO Cake (SupID, TierNum, Tier1, Tier2, Tier3, Tier4, Tier5, CakeSt, CakeBox, CakeBoxNum, ConDat, ProvBkDat, BkCon, DelDat, DelCol, DelWho, DelInfo, CakeNotes) "
+            sSQL = sSQL & "VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
             oOSInsertCommand = New OleDb.OleDbCommand(sSQL, conn)
+
+            'Run command
+            oOSInsertCommand = New OleDb.OleDbCommand(sSQL, conn, oTrans)
             ' OleDb binds parameters by position, not by name. These calls must stay in the same order
             ' as the columns in the INSERT list above.
             oOSInsertCommand.Parameters.AddWithValue("@SupID", cboSupplier.SelectedValue)
@@ -829,6 +825,7 @@ Public Class frmCake
             oOSInsertCommand.Parameters.AddWithValue("@DelInfo", txtDelInfo.Text)
             oOSInsertCommand.Parameters.AddWithValue("@CakeNotes", txtNotes.Text)
             oOSInsertCommand.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             conn.Close()
         End Try

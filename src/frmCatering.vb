@@ -755,8 +755,8 @@ Public Class frmCatering
     End Sub
     ''' <summary>
     ''' Saves the booking by emptying Cater and inserting one new row, so the table never holds more
-    ''' than one catering row. The delete and the insert use separate connections with no
-    ''' transaction. If the insert fails, the delete has already run and the table is left empty.
+    ''' than one catering row. The delete and the insert run in one transaction on one connection.
+    ''' If the insert fails, the delete is rolled back and the saved row stays.
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         'Purpose: Save catering details
@@ -824,39 +824,38 @@ Public Class frmCatering
         'Empty table
         sSQL = "DELETE * FROM Cater"
         X = New OleDbCommand(sSQL, cnn)
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         cnn.Open()
-        cmd = New OleDbCommand(sSQL, cnn)
+        Dim oTrans As OleDbTransaction = cnn.BeginTransaction()
+        cmd = New OleDbCommand(sSQL, cnn, oTrans)
         Try
             cmd.ExecuteNonQuery()
-        Finally
-            cnn.Close()
-        End Try
 
-        'Add data, including memo fields for notes
-        sSQL = "INSERT INTO Cater (SupID, Venue, WRMenu, WRDrink, WBMenu, WBDrink, RecMenu, RecDrink, CatNotes, ConDat, ProvBkDat, BkCon, DelDat, DelCol, DelWho, DelInfo) "
-        sSQL = sSQL & "VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
+            'Add data, including memo fields for notes
+            sSQL = "INSERT INTO Cater (SupID, Venue, WRMenu, WRDrink, WBMenu, WBDrink, RecMenu, RecDrink, CatNotes, ConDat, ProvBkDat, BkCon, DelDat, DelCol, DelWho, DelInfo) "
+            sSQL = sSQL & "VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
 
-        X = New OleDbCommand(sSQL, cnn)
-        cnn.Open()
-        cmd = New OleDbCommand(sSQL, cnn)
-        cmd.Parameters.AddWithValue("?", cboSupplier.SelectedValue)
-        cmd.Parameters.AddWithValue("?", sVenue)
-        cmd.Parameters.AddWithValue("?", txtWRMenu.Text)
-        cmd.Parameters.AddWithValue("?", txtWRDrink.Text)
-        cmd.Parameters.AddWithValue("?", txtWBMenu.Text)
-        cmd.Parameters.AddWithValue("?", txtWBDrink.Text)
-        cmd.Parameters.AddWithValue("?", txtRecMenu.Text)
-        cmd.Parameters.AddWithValue("?", txtRecDrink.Text)
-        cmd.Parameters.AddWithValue("?", txtNotes.Text)
-        cmd.Parameters.AddWithValue("?", sConsultationDate)
-        cmd.Parameters.AddWithValue("?", sBookProvDate)
-        cmd.Parameters.AddWithValue("?", sBookConfDate)
-        cmd.Parameters.AddWithValue("?", sDDate)
-        cmd.Parameters.AddWithValue("?", cboDelCol.Text)
-        cmd.Parameters.AddWithValue("?", txtDelWho.Text)
-        cmd.Parameters.AddWithValue("?", txtDelInfo.Text)
-        Try
+            X = New OleDbCommand(sSQL, cnn)
+            cmd = New OleDbCommand(sSQL, cnn, oTrans)
+            cmd.Parameters.AddWithValue("?", cboSupplier.SelectedValue)
+            cmd.Parameters.AddWithValue("?", sVenue)
+            cmd.Parameters.AddWithValue("?", txtWRMenu.Text)
+            cmd.Parameters.AddWithValue("?", txtWRDrink.Text)
+            cmd.Parameters.AddWithValue("?", txtWBMenu.Text)
+            cmd.Parameters.AddWithValue("?", txtWBDrink.Text)
+            cmd.Parameters.AddWithValue("?", txtRecMenu.Text)
+            cmd.Parameters.AddWithValue("?", txtRecDrink.Text)
+            cmd.Parameters.AddWithValue("?", txtNotes.Text)
+            cmd.Parameters.AddWithValue("?", sConsultationDate)
+            cmd.Parameters.AddWithValue("?", sBookProvDate)
+            cmd.Parameters.AddWithValue("?", sBookConfDate)
+            cmd.Parameters.AddWithValue("?", sDDate)
+            cmd.Parameters.AddWithValue("?", cboDelCol.Text)
+            cmd.Parameters.AddWithValue("?", txtDelWho.Text)
+            cmd.Parameters.AddWithValue("?", txtDelInfo.Text)
             cmd.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             cnn.Close()
         End Try

@@ -736,38 +736,37 @@ Public Class frmCeremony
         ' as row 0.
         sqlCom = "DELETE * FROM Ceremony"
         cmd = New OleDbCommand(sqlCom, objConnection)
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         objConnection.Open()
+        Dim oTrans As OleDbTransaction = objConnection.BeginTransaction()
 
-        cmdUpdate = New OleDbCommand(sqlCom, objConnection)
+        cmdUpdate = New OleDbCommand(sqlCom, objConnection, oTrans)
         Try
             cmdUpdate.ExecuteNonQuery()
-        Finally
-            objConnection.Close()
-        End Try
 
-        ' SupID is written into the SQL text, so a supplier must be chosen. With no selection the
-        ' value list starts with an empty slot and the statement cannot run.
-        sqlCom = "INSERT INTO Ceremony " & _
-            "(SupID, CerLoc, CerTim, RegNam, Vow, WitNam, CeremNotes, ConDat, ProvBkDat, BkCon) VALUES (" & _
-            cboSupplier.SelectedValue & ",?,?,?,?,?,?,?,?,?)"
-        cmd = New OleDbCommand(sqlCom, objConnection)
-        objConnection.Open()
+            ' SupID is written into the SQL text, so a supplier must be chosen. With no selection the
+            ' value list starts with an empty slot and the statement cannot run.
+            sqlCom = "INSERT INTO Ceremony " & _
+                "(SupID, CerLoc, CerTim, RegNam, Vow, WitNam, CeremNotes, ConDat, ProvBkDat, BkCon) VALUES (" & _
+                cboSupplier.SelectedValue & ",?,?,?,?,?,?,?,?,?)"
+            cmd = New OleDbCommand(sqlCom, objConnection)
 
-        cmdUpdate = New OleDbCommand(sqlCom, objConnection)
-        ' The Add order must match the column list: CerLoc, CerTim, RegNam, Vow, WitNam,
-        ' CeremNotes, ConDat, ProvBkDat, BkCon. Notes are written here too, so the delete above
-        ' does not lose them.
-        cmdUpdate.Parameters.AddWithValue("?", txtLocation.Text)
-        cmdUpdate.Parameters.AddWithValue("?", txtTime.Text)
-        cmdUpdate.Parameters.AddWithValue("?", txtRegNam.Text)
-        cmdUpdate.Parameters.AddWithValue("?", txtVow.Text)
-        cmdUpdate.Parameters.AddWithValue("?", txtWitNam.Text)
-        cmdUpdate.Parameters.AddWithValue("?", txtNotes.Text)
-        cmdUpdate.Parameters.AddWithValue("?", sCon)
-        cmdUpdate.Parameters.AddWithValue("?", sProv)
-        cmdUpdate.Parameters.AddWithValue("?", sConf)
-        Try
+            cmdUpdate = New OleDbCommand(sqlCom, objConnection, oTrans)
+            ' The Add order must match the column list: CerLoc, CerTim, RegNam, Vow, WitNam,
+            ' CeremNotes, ConDat, ProvBkDat, BkCon. Notes are written here too, so the delete above
+            ' does not lose them.
+            cmdUpdate.Parameters.AddWithValue("?", txtLocation.Text)
+            cmdUpdate.Parameters.AddWithValue("?", txtTime.Text)
+            cmdUpdate.Parameters.AddWithValue("?", txtRegNam.Text)
+            cmdUpdate.Parameters.AddWithValue("?", txtVow.Text)
+            cmdUpdate.Parameters.AddWithValue("?", txtWitNam.Text)
+            cmdUpdate.Parameters.AddWithValue("?", txtNotes.Text)
+            cmdUpdate.Parameters.AddWithValue("?", sCon)
+            cmdUpdate.Parameters.AddWithValue("?", sProv)
+            cmdUpdate.Parameters.AddWithValue("?", sConf)
             cmdUpdate.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             objConnection.Close()
         End Try

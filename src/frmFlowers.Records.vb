@@ -88,27 +88,26 @@ Partial Public Class frmFlowers
         Dim cmdDelete As New OleDb.OleDbCommand(sData, conx)
         ' Flowers is treated as a single-row table: every row is deleted and the current screen is
         ' inserted fresh, so there is no key or WHERE clause.
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         conx.Open()
+        Dim oTrans As OleDb.OleDbTransaction = conx.BeginTransaction()
         Try
-            cmdInsert = New OleDb.OleDbCommand(sData, conx)
+            cmdInsert = New OleDb.OleDbCommand(sData, conx, oTrans)
             cmdInsert.ExecuteNonQuery()
-        Finally
-            conx.Close()
-        End Try
 
-        sData = "INSERT INTO Flowers (SupID, BBouNum, BBouDes, BMBouNum, BMBouDes, FGPosNum, FGPosDes, ButNum, ButDes, RegNum, RegDes, RecNum, RecDes, TableNum, TableDes, CakeNum, CakeDes, AltarNum, AltarDes, PewNum, PewDes, ConDat, ProvBkDat, BkCon, DelDat, DelCol, DelWho, DelInfo, FlowerNotes) "
-        sData = sData & "VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
+            sData = "INSERT INTO Flowers (SupID, BBouNum, BBouDes, BMBouNum, BMBouDes, FGPosNum, FGPosDes, ButNum, ButDes, RegNum, RegDes, RecNum, RecDes, TableNum, TableDes, CakeNum, CakeDes, AltarNum, AltarDes, PewNum, PewDes, ConDat, ProvBkDat, BkCon, DelDat, DelCol, DelWho, DelInfo, FlowerNotes) "
+            sData = sData & "VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
 
-        cmdDelete = New OleDb.OleDbCommand(sData, conx)
-        conx.Open()
-        Try
-            cmdInsert = New OleDb.OleDbCommand(sData, conx)
+            cmdDelete = New OleDb.OleDbCommand(sData, conx)
+            cmdInsert = New OleDb.OleDbCommand(sData, conx, oTrans)
             ' Values bind by position, not by name: this list must keep the same order and count (29)
             ' as the column list and the ? placeholders above.
             For Each oValue As Object In New Object() {cboSupplier.SelectedValue, txtBBouNum.Text, txtBBouDes.Text, txtBMBouNum.Text, txtBMBouDes.Text, txtFGPosNum.Text, txtFGPosDes.Text, txtButNum.Text, txtButDes.Text, txtRegNum.Text, txtRegDes.Text, txtRecNum.Text, txtRecDes.Text, txtTableNum.Text, txtTableDes.Text, txtCakeNum.Text, txtCakeDes.Text, txtAltarNum.Text, txtAltarDes.Text, txtPewNum.Text, txtPewDes.Text, sConDat, sProvBkDat, sBkCon, sDelDat, cboDelCol.Text, txtDelWho.Text, txtDelInfo.Text, txtNotes.Text}
                 cmdInsert.Parameters.AddWithValue("?", oValue)
             Next
             cmdInsert.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             conx.Close()
         End Try

@@ -785,32 +785,31 @@ SaveDocError:
         ' First, delete entry if it's already in table
         loadToDoCmdStr = "DELETE * FROM GiftList"
         loadToDoCmd = New OleDb.OleDbCommand(loadToDoCmdStr, loadToDoCon)
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         loadToDoCon.Open()
+        Dim oTrans As OleDb.OleDbTransaction = loadToDoCon.BeginTransaction()
         Try
-            loadToDoCmd1 = New OleDb.OleDbCommand(loadToDoCmdStr, loadToDoCon)
+            loadToDoCmd1 = New OleDb.OleDbCommand(loadToDoCmdStr, loadToDoCon, oTrans)
             loadToDoCmd1.ExecuteNonQuery()
-        Finally
-            loadToDoCon.Close()
-        End Try
 
-        ' Second, add entry to table
-        loadToDoCmdStr = "INSERT INTO GiftList (SupID, ListComp, MonVou, VouComp, ConDat, OrdDat, AvailDat, DelDat, GiftListNotes, ListRef) "
-        loadToDoCmdStr = loadToDoCmdStr & _
-            "VALUES (" & cboSupplier.SelectedValue & ",""" & "" & _
-            """,""" & MonVou & "" & _
-            """,""" & "" & "" & _
-            """,""" & ConDat & "" & _
-            """,""" & OrdDat & "" & _
-            """,""" & AvailDat & "" & _
-            """,""" & DelDat & "" & _
-            """,?,?)"
-        loadToDoCmd = New OleDb.OleDbCommand(loadToDoCmdStr, loadToDoCon)
-        loadToDoCon.Open()
-        loadToDoCmd1 = New OleDb.OleDbCommand(loadToDoCmdStr, loadToDoCon)
-        loadToDoCmd1.Parameters.AddWithValue("@GiftListNotes", txtNotes.Text)
-        loadToDoCmd1.Parameters.AddWithValue("@ListRef", txtListRef.Text)
-        Try
+            ' Second, add entry to table
+            loadToDoCmdStr = "INSERT INTO GiftList (SupID, ListComp, MonVou, VouComp, ConDat, OrdDat, AvailDat, DelDat, GiftListNotes, ListRef) "
+            loadToDoCmdStr = loadToDoCmdStr & _
+                "VALUES (" & cboSupplier.SelectedValue & ",""" & "" & _
+                """,""" & MonVou & "" & _
+                """,""" & "" & "" & _
+                """,""" & ConDat & "" & _
+                """,""" & OrdDat & "" & _
+                """,""" & AvailDat & "" & _
+                """,""" & DelDat & "" & _
+                """,?,?)"
+            loadToDoCmd = New OleDb.OleDbCommand(loadToDoCmdStr, loadToDoCon)
+            loadToDoCmd1 = New OleDb.OleDbCommand(loadToDoCmdStr, loadToDoCon, oTrans)
+            loadToDoCmd1.Parameters.AddWithValue("@GiftListNotes", txtNotes.Text)
+            loadToDoCmd1.Parameters.AddWithValue("@ListRef", txtListRef.Text)
             loadToDoCmd1.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             loadToDoCon.Close()
         End Try

@@ -807,68 +807,66 @@ Public Class frmGiftParty
 
         Dim objSQLCommand As New OleDbCommand(sqlCommand, conn)
 
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         conn.Open()
+        Dim oTrans As OleDbTransaction = conn.BeginTransaction()
 
-        cmdInsert = New OleDbCommand(sqlCommand, conn)
+        cmdInsert = New OleDbCommand(sqlCommand, conn, oTrans)
 
         Try
             cmdInsert.ExecuteNonQuery()
-        Finally
-            conn.Close()
-        End Try
 
-        ' OLE DB binds the ? placeholders by position, not by name. The AddWithValue calls below
-        ' must stay in exactly this column order, and the "@..." names are only labels.
-        sqlCommand = "INSERT INTO GiftParty (SupID, " & _
-                                         "BMGiftNam, " & _
-                                         "BMGiftNum, " & _
-                                         "BestGiftNam, " & _
-                                         "BestGiftNum, " & _
-                                         "UshGiftNam, " & _
-                                         "UshGiftNum, " & _
-                                         "MotBGiftNam, " & _
-                                         "MotBGiftNum, " & _
-                                         "MotGGiftNam, " & _
-                                         "MotGGiftNum, " & _
-                                         "OtherGiftNam, " & _
-                                         "OtherGiftNum, " & _
-                                         "PurDat, " & _
-                                         "DelDat, " & _
-                                         "DelCol, " & _
-                                         "DelWho, " & _
-                                         "DelInfo, " & _
-                                         "GiftPartyNotes) " & _
-                                         "VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
+            ' OLE DB binds the ? placeholders by position, not by name. The AddWithValue calls below
+            ' must stay in exactly this column order, and the "@..." names are only labels.
+            sqlCommand = "INSERT INTO GiftParty (SupID, " & _
+                                             "BMGiftNam, " & _
+                                             "BMGiftNum, " & _
+                                             "BestGiftNam, " & _
+                                             "BestGiftNum, " & _
+                                             "UshGiftNam, " & _
+                                             "UshGiftNum, " & _
+                                             "MotBGiftNam, " & _
+                                             "MotBGiftNum, " & _
+                                             "MotGGiftNam, " & _
+                                             "MotGGiftNum, " & _
+                                             "OtherGiftNam, " & _
+                                             "OtherGiftNum, " & _
+                                             "PurDat, " & _
+                                             "DelDat, " & _
+                                             "DelCol, " & _
+                                             "DelWho, " & _
+                                             "DelInfo, " & _
+                                             "GiftPartyNotes) " & _
+                                             "VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
 
-        objSQLCommand = New OleDbCommand(sqlCommand, conn)
+            objSQLCommand = New OleDbCommand(sqlCommand, conn)
 
-        conn.Open()
+            cmdInsert = New OleDbCommand(sqlCommand, conn, oTrans)
+            cmdInsert.Parameters.AddWithValue("@SupID", cboSupplier.SelectedValue)
+            cmdInsert.Parameters.AddWithValue("@BMGiftNam", txtBMGiftNam.Text)
+            ' Val turns text that is not a number into 0 and stops at the first non-digit: "12abc"
+            ' saves 12, and "" saves 0.
+            cmdInsert.Parameters.AddWithValue("@BMGiftNum", Val(txtBMGiftNum.Text))
+            cmdInsert.Parameters.AddWithValue("@BestGiftNam", txtBestGiftNam.Text)
+            cmdInsert.Parameters.AddWithValue("@BestGiftNum", Val(txtBestGiftNum.Text))
+            cmdInsert.Parameters.AddWithValue("@UshGiftNam", txtUshGiftNam.Text)
+            cmdInsert.Parameters.AddWithValue("@UshGiftNum", Val(txtUshGiftNum.Text))
+            cmdInsert.Parameters.AddWithValue("@MotBGiftNam", txtMotBGiftNam.Text)
+            cmdInsert.Parameters.AddWithValue("@MotBGiftNum", Val(txtMotBGiftNum.Text))
+            cmdInsert.Parameters.AddWithValue("@MotGGiftNam", txtMotGGiftNam.Text)
+            cmdInsert.Parameters.AddWithValue("@MotGGiftNum", Val(txtMotGGiftNum.Text))
+            cmdInsert.Parameters.AddWithValue("@OtherGiftNam", txtOtherGiftNam.Text)
+            cmdInsert.Parameters.AddWithValue("@OtherGiftNum", Val(txtOtherGiftNum.Text))
+            cmdInsert.Parameters.AddWithValue("@PurDat", PurDat)
+            cmdInsert.Parameters.AddWithValue("@DelDat", DelDat)
+            cmdInsert.Parameters.AddWithValue("@DelCol", cboDelCol.Text)
+            cmdInsert.Parameters.AddWithValue("@DelWho", txtDelWho.Text)
+            cmdInsert.Parameters.AddWithValue("@DelInfo", txtDelInfo.Text)
+            cmdInsert.Parameters.AddWithValue("@GiftPartyNotes", txtNotes.Text)
 
-        cmdInsert = New OleDbCommand(sqlCommand, conn)
-        cmdInsert.Parameters.AddWithValue("@SupID", cboSupplier.SelectedValue)
-        cmdInsert.Parameters.AddWithValue("@BMGiftNam", txtBMGiftNam.Text)
-        ' Val turns text that is not a number into 0 and stops at the first non-digit: "12abc"
-        ' saves 12, and "" saves 0.
-        cmdInsert.Parameters.AddWithValue("@BMGiftNum", Val(txtBMGiftNum.Text))
-        cmdInsert.Parameters.AddWithValue("@BestGiftNam", txtBestGiftNam.Text)
-        cmdInsert.Parameters.AddWithValue("@BestGiftNum", Val(txtBestGiftNum.Text))
-        cmdInsert.Parameters.AddWithValue("@UshGiftNam", txtUshGiftNam.Text)
-        cmdInsert.Parameters.AddWithValue("@UshGiftNum", Val(txtUshGiftNum.Text))
-        cmdInsert.Parameters.AddWithValue("@MotBGiftNam", txtMotBGiftNam.Text)
-        cmdInsert.Parameters.AddWithValue("@MotBGiftNum", Val(txtMotBGiftNum.Text))
-        cmdInsert.Parameters.AddWithValue("@MotGGiftNam", txtMotGGiftNam.Text)
-        cmdInsert.Parameters.AddWithValue("@MotGGiftNum", Val(txtMotGGiftNum.Text))
-        cmdInsert.Parameters.AddWithValue("@OtherGiftNam", txtOtherGiftNam.Text)
-        cmdInsert.Parameters.AddWithValue("@OtherGiftNum", Val(txtOtherGiftNum.Text))
-        cmdInsert.Parameters.AddWithValue("@PurDat", PurDat)
-        cmdInsert.Parameters.AddWithValue("@DelDat", DelDat)
-        cmdInsert.Parameters.AddWithValue("@DelCol", cboDelCol.Text)
-        cmdInsert.Parameters.AddWithValue("@DelWho", txtDelWho.Text)
-        cmdInsert.Parameters.AddWithValue("@DelInfo", txtDelInfo.Text)
-        cmdInsert.Parameters.AddWithValue("@GiftPartyNotes", txtNotes.Text)
-
-        Try
             cmdInsert.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             conn.Close()
         End Try

@@ -671,33 +671,32 @@ Public Class frmHen
         ' Delete the existing data first
         sSQL = "DELETE * FROM Hen"
         Dim MyCommand2 As OleDbCommand = New OleDbCommand(sSQL, MyConn)
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         MyConn.Open()
-        MyCommand = New OleDbCommand(sSQL, MyConn)
+        Dim oTrans As OleDbTransaction = MyConn.BeginTransaction()
+        MyCommand = New OleDbCommand(sSQL, MyConn, oTrans)
         Try
             MyCommand.ExecuteNonQuery()
-        Finally
-            MyConn.Close()
-        End Try
 
-        ' And the insert
-        sSQL = "INSERT INTO Hen(SupID, Chosen, Dest, Guests, Organiser, PartyNotes, BkDat, DepDat, RetDat) "
-        ' OLE DB placeholders are positional, so the AddWithValue calls below must stay in the
-        ' same order as this column list.
-        sSQL = sSQL & "VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?)"
-        Dim MyCommand3 As OleDbCommand = New OleDbCommand(sSQL, MyConn)
-        MyConn.Open()
-        MyCommand = New OleDbCommand(sSQL, MyConn)
-        MyCommand.Parameters.AddWithValue("?", cboSupplier.SelectedValue)
-        MyCommand.Parameters.AddWithValue("?", txtChosen.Text)
-        MyCommand.Parameters.AddWithValue("?", txtDest.Text)
-        MyCommand.Parameters.AddWithValue("?", txtGuests.Text)
-        MyCommand.Parameters.AddWithValue("?", txtOrganiser.Text)
-        MyCommand.Parameters.AddWithValue("?", txtNotes.Text)
-        MyCommand.Parameters.AddWithValue("?", sBkdat)
-        MyCommand.Parameters.AddWithValue("?", sDepdat)
-        MyCommand.Parameters.AddWithValue("?", sRetdat)
-        Try
+            ' And the insert
+            sSQL = "INSERT INTO Hen(SupID, Chosen, Dest, Guests, Organiser, PartyNotes, BkDat, DepDat, RetDat) "
+            ' OLE DB placeholders are positional, so the AddWithValue calls below must stay in the
+            ' same order as this column list.
+            sSQL = sSQL & "VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?)"
+            Dim MyCommand3 As OleDbCommand = New OleDbCommand(sSQL, MyConn)
+            MyCommand = New OleDbCommand(sSQL, MyConn, oTrans)
+            MyCommand.Parameters.AddWithValue("?", cboSupplier.SelectedValue)
+            MyCommand.Parameters.AddWithValue("?", txtChosen.Text)
+            MyCommand.Parameters.AddWithValue("?", txtDest.Text)
+            MyCommand.Parameters.AddWithValue("?", txtGuests.Text)
+            MyCommand.Parameters.AddWithValue("?", txtOrganiser.Text)
+            MyCommand.Parameters.AddWithValue("?", txtNotes.Text)
+            MyCommand.Parameters.AddWithValue("?", sBkdat)
+            MyCommand.Parameters.AddWithValue("?", sDepdat)
+            MyCommand.Parameters.AddWithValue("?", sRetdat)
             MyCommand.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             MyConn.Close()
         End Try

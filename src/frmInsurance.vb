@@ -777,38 +777,37 @@ Public Class frmInsurance
         sSQL = "DELETE * FROM Insurance"
 
         adoCommand = New OleDbCommand(sSQL, adoConnection)
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         adoConnection.Open()
+        Dim oTrans As OleDbTransaction = adoConnection.BeginTransaction()
 
-        adoCommand = New OleDbCommand(sSQL, adoConnection)
+        adoCommand = New OleDbCommand(sSQL, adoConnection, oTrans)
         Try
             adoCommand.ExecuteNonQuery()
-        Finally
-            adoConnection.Close()
-        End Try
 
-        'Save details
-        sSQL = "INSERT INTO Insurance (SupID, InsComp, InsPol, InsCov, OrdDat, InsValid, InsuranceNotes) "
+            'Save details
+            sSQL = "INSERT INTO Insurance (SupID, InsComp, InsPol, InsCov, OrdDat, InsValid, InsuranceNotes) "
 
-        ' OLE DB ignores parameter names and binds by position, so the Parameters.AddWithValue
-        ' calls below must stay in the same order as the ? marks: InsPol, InsCov, OrdDat,
-        ' InsValid, InsuranceNotes. The supplier ID and an empty InsComp are written straight into
-        ' the SQL text.
-        sSQL = sSQL & "VALUES (" & cboSupplier.SelectedValue & ",""" & _
-            "" & _
-            """,?,?,?,?,?)"
+            ' OLE DB ignores parameter names and binds by position, so the Parameters.AddWithValue
+            ' calls below must stay in the same order as the ? marks: InsPol, InsCov, OrdDat,
+            ' InsValid, InsuranceNotes. The supplier ID and an empty InsComp are written straight into
+            ' the SQL text.
+            sSQL = sSQL & "VALUES (" & cboSupplier.SelectedValue & ",""" & _
+                "" & _
+                """,?,?,?,?,?)"
 
 
-        adoCommand = New OleDbCommand(sSQL, adoConnection)
-        adoConnection.Open()
+            adoCommand = New OleDbCommand(sSQL, adoConnection)
 
-        adoCommand = New OleDbCommand(sSQL, adoConnection)
-        Try
+            adoCommand = New OleDbCommand(sSQL, adoConnection, oTrans)
             adoCommand.Parameters.AddWithValue("@InsPol", txtInsPol.Text)
             adoCommand.Parameters.AddWithValue("@InsCov", txtInsCov.Text)
             adoCommand.Parameters.AddWithValue("@OrdDat", sOrdDat)
             adoCommand.Parameters.AddWithValue("@InsValid", sValidDat)
             adoCommand.Parameters.AddWithValue("@InsuranceNotes", txtNotes.Text)
             adoCommand.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             adoConnection.Close()
         End Try

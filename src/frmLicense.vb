@@ -597,31 +597,30 @@ Public Class frmLicense
         'Delete all records
         sql = "DELETE * FROM License"
         SQLdataObj = New OleDbCommand(sql, SQLconnObj)
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         SQLconnObj.Open()
+        Dim oTrans As OleDbTransaction = SQLconnObj.BeginTransaction()
 
-        SQLcmd = New OleDbCommand(sql, SQLconnObj)
+        SQLcmd = New OleDbCommand(sql, SQLconnObj, oTrans)
         Try
             SQLcmd.ExecuteNonQuery()
-        Finally
-            SQLconnObj.Close()
-        End Try
 
-        sql = "INSERT INTO License (SupID, LicDoc, PurDat,LicenseNotes) "
-        ' OLE DB ignores parameter names and fills each ? by position. The AddWithValue calls
-        ' below must stay in the same order as LicDoc, PurDat and LicenseNotes in the column list.
-        sql = sql & "VALUES (" & cboSupplier.SelectedValue & ",?,?,?)"
+            sql = "INSERT INTO License (SupID, LicDoc, PurDat,LicenseNotes) "
+            ' OLE DB ignores parameter names and fills each ? by position. The AddWithValue calls
+            ' below must stay in the same order as LicDoc, PurDat and LicenseNotes in the column list.
+            sql = sql & "VALUES (" & cboSupplier.SelectedValue & ",?,?,?)"
 
-        SQLdataObj = New OleDbCommand(sql, SQLconnObj)
-        SQLconnObj.Open()
+            SQLdataObj = New OleDbCommand(sql, SQLconnObj)
 
-        SQLcmd = New OleDbCommand(sql, SQLconnObj)
-        SQLcmd.Parameters.AddWithValue("@LicDoc", txtLicDoc.Text)
-        SQLcmd.Parameters.AddWithValue("@PurDat", PurDat)
-        ' The notes go into the same row. Without this, the delete-all above would wipe notes
-        ' saved from the notes panel.
-        SQLcmd.Parameters.AddWithValue("@LicenseNotes", txtNotes.Text)
-        Try
+            SQLcmd = New OleDbCommand(sql, SQLconnObj, oTrans)
+            SQLcmd.Parameters.AddWithValue("@LicDoc", txtLicDoc.Text)
+            SQLcmd.Parameters.AddWithValue("@PurDat", PurDat)
+            ' The notes go into the same row. Without this, the delete-all above would wipe notes
+            ' saved from the notes panel.
+            SQLcmd.Parameters.AddWithValue("@LicenseNotes", txtNotes.Text)
             SQLcmd.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             SQLconnObj.Close()
         End Try

@@ -906,37 +906,35 @@ SaveDocFailed:
         'First delete existing records.
         mstrCommand = "DELETE * FROM Photo"
         mCmd = New OleDb.OleDbCommand(mstrCommand, mstrConnection)
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         mstrConnection.Open()
+        Dim oTrans As OleDb.OleDbTransaction = mstrConnection.BeginTransaction()
         Try
-            mCmdLocal = New OleDb.OleDbCommand(mstrCommand, mstrConnection)
+            mCmdLocal = New OleDb.OleDbCommand(mstrCommand, mstrConnection, oTrans)
             mCmdLocal.ExecuteNonQuery()
-        Finally
-            mstrConnection.Close()
-        End Try
 
-        'Insert a single record.
+            'Insert a single record.
 
-        mstrCommand = "INSERT INTO Photo (" & _
-                        "SupID, " & _
-                        "Package, " & _
-                        "PhotoTime, " & _
-                        "PhotoNotes, " & _
-                        "ConDat, " & _
-                        "ProvBkDat, " & _
-                        "BkCon, " & _
-                        "ProfDat, " & _
-                        "OrdDat, " & _
-                        "DelDat, " & _
-                        "DelCol, " & _
-                        "DelWho, " & _
-                        "DelInfo) "
-        ' A supplier must be selected, because SupID is concatenated into the SQL text rather than
-        ' passed as a parameter.
-        mstrCommand = mstrCommand & "VALUES (" & cboSupplier.SelectedValue & ",?,?,?,?,?,?,?,?,?,?,?,?)"
-        mCmd = New OleDb.OleDbCommand(mstrCommand, mstrConnection)
-        mstrConnection.Open()
-        Try
-            mCmdLocal = New OleDb.OleDbCommand(mstrCommand, mstrConnection)
+            mstrCommand = "INSERT INTO Photo (" & _
+                            "SupID, " & _
+                            "Package, " & _
+                            "PhotoTime, " & _
+                            "PhotoNotes, " & _
+                            "ConDat, " & _
+                            "ProvBkDat, " & _
+                            "BkCon, " & _
+                            "ProfDat, " & _
+                            "OrdDat, " & _
+                            "DelDat, " & _
+                            "DelCol, " & _
+                            "DelWho, " & _
+                            "DelInfo) "
+            ' A supplier must be selected, because SupID is concatenated into the SQL text rather than
+            ' passed as a parameter.
+            mstrCommand = mstrCommand & "VALUES (" & cboSupplier.SelectedValue & ",?,?,?,?,?,?,?,?,?,?,?,?)"
+            mCmd = New OleDb.OleDbCommand(mstrCommand, mstrConnection)
+            mCmdLocal = New OleDb.OleDbCommand(mstrCommand, mstrConnection, oTrans)
             ' Jet OLE DB placeholders are positional and the names given to AddWithValue are ignored.
             ' These twelve parameters must be added in the same order as the twelve ? marks, which
             ' follow the column list above.
@@ -953,6 +951,7 @@ SaveDocFailed:
             mCmdLocal.Parameters.AddWithValue("@DelWho", txtDelWho.Text)
             mCmdLocal.Parameters.AddWithValue("@DelInfo", txtDelInfo.Text)
             mCmdLocal.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             mstrConnection.Close()
         End Try

@@ -595,26 +595,24 @@ Public Class frmRings
         'Delete
         strSQL = "DELETE * FROM Rings"
         cmdU1 = New OleDbCommand(strSQL, sndConnection)
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         sndConnection.Open()
+        Dim oTrans As OleDbTransaction = sndConnection.BeginTransaction()
         Try
-            cmdCommand = New OleDbCommand(strSQL, sndConnection)
+            cmdCommand = New OleDbCommand(strSQL, sndConnection, oTrans)
             cmdCommand.ExecuteNonQuery()
-        Finally
-            sndConnection.Close()
-        End Try
 
-        'Insert
+            'Insert
 
-        'Records the info from the text boxes.
-        strSQL = "INSERT INTO Rings (SupID, BRingSiz, BRingTyp, GRingSiz, GRingTyp, BkCon, DelDat, DelCol, DelWho, DelInfo, RingNotes) "
-        ' OLE DB binds "?" placeholders by position and ignores the parameter names. The
-        ' AddWithValue calls below must follow this column order exactly.
-        strSQL = strSQL & "VALUES (?,?,?,?,?,?,?,?,?,?,?)"
+            'Records the info from the text boxes.
+            strSQL = "INSERT INTO Rings (SupID, BRingSiz, BRingTyp, GRingSiz, GRingTyp, BkCon, DelDat, DelCol, DelWho, DelInfo, RingNotes) "
+            ' OLE DB binds "?" placeholders by position and ignores the parameter names. The
+            ' AddWithValue calls below must follow this column order exactly.
+            strSQL = strSQL & "VALUES (?,?,?,?,?,?,?,?,?,?,?)"
 
-        cmdU1 = New OleDbCommand(strSQL, sndConnection)
-        sndConnection.Open()
-        Try
-            cmdCommand = New OleDbCommand(strSQL, sndConnection)
+            cmdU1 = New OleDbCommand(strSQL, sndConnection)
+            cmdCommand = New OleDbCommand(strSQL, sndConnection, oTrans)
             cmdCommand.Parameters.AddWithValue("@SupID", cboSupplier.SelectedValue)
             cmdCommand.Parameters.AddWithValue("@BRingSiz", txtBRingSize.Text)
             cmdCommand.Parameters.AddWithValue("@BRingTyp", txtBRingTyp.Text)
@@ -627,6 +625,7 @@ Public Class frmRings
             cmdCommand.Parameters.AddWithValue("@DelInfo", txtDelInfo.Text)
             cmdCommand.Parameters.AddWithValue("@RingNotes", txtNotes.Text)
             cmdCommand.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             sndConnection.Close()
         End Try

@@ -611,33 +611,32 @@ Public Class frmStag
         SQL = "DELETE * FROM Stag"
 
         command2 = New System.Data.OleDb.OleDbCommand(SQL, connection)
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         connection.Open()
-        cmd = New System.Data.OleDb.OleDbCommand(SQL, connection)
+        Dim oTrans As System.Data.OleDb.OleDbTransaction = connection.BeginTransaction()
+        cmd = New System.Data.OleDb.OleDbCommand(SQL, connection, oTrans)
         Try
             cmd.ExecuteNonQuery()
-        Finally
-            connection.Close()
-        End Try
 
-        SQL = "INSERT INTO Stag(SupID, Chosen, Dest, Guests, Organiser, PartyNotes, BkDat, DepDat, RetDat) "
-        SQL = SQL & "VALUES (" & Me.cboSupplier.SelectedValue & ",?,?,?,?,?,?,?,?)"
+            SQL = "INSERT INTO Stag(SupID, Chosen, Dest, Guests, Organiser, PartyNotes, BkDat, DepDat, RetDat) "
+            SQL = SQL & "VALUES (" & Me.cboSupplier.SelectedValue & ",?,?,?,?,?,?,?,?)"
 
-        command2 = New System.Data.OleDb.OleDbCommand(SQL, connection)
-        connection.Open()
-        ' OleDb binds "?" placeholders by position, not by name, so the AddWithValue calls below
-        ' must stay in the same order as the columns in the INSERT list. The supplier key is not a
-        ' placeholder; it is written into the SQL text.
-        cmd = New System.Data.OleDb.OleDbCommand(SQL, connection)
-        cmd.Parameters.AddWithValue("@Chosen", Me.txtChosen.Text)
-        cmd.Parameters.AddWithValue("@Dest", Me.txtDest.Text)
-        cmd.Parameters.AddWithValue("@Guests", Me.txtGuests.Text)
-        cmd.Parameters.AddWithValue("@Organiser", Me.txtOrganiser.Text)
-        cmd.Parameters.AddWithValue("@PartyNotes", Me.txtNotes.Text)
-        cmd.Parameters.AddWithValue("@BkDat", sBkDat)
-        cmd.Parameters.AddWithValue("@DepDat", sDepDat)
-        cmd.Parameters.AddWithValue("@RetDat", sRetDat)
-        Try
+            command2 = New System.Data.OleDb.OleDbCommand(SQL, connection)
+            ' OleDb binds "?" placeholders by position, not by name, so the AddWithValue calls below
+            ' must stay in the same order as the columns in the INSERT list. The supplier key is not a
+            ' placeholder; it is written into the SQL text.
+            cmd = New System.Data.OleDb.OleDbCommand(SQL, connection, oTrans)
+            cmd.Parameters.AddWithValue("@Chosen", Me.txtChosen.Text)
+            cmd.Parameters.AddWithValue("@Dest", Me.txtDest.Text)
+            cmd.Parameters.AddWithValue("@Guests", Me.txtGuests.Text)
+            cmd.Parameters.AddWithValue("@Organiser", Me.txtOrganiser.Text)
+            cmd.Parameters.AddWithValue("@PartyNotes", Me.txtNotes.Text)
+            cmd.Parameters.AddWithValue("@BkDat", sBkDat)
+            cmd.Parameters.AddWithValue("@DepDat", sDepDat)
+            cmd.Parameters.AddWithValue("@RetDat", sRetDat)
             cmd.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             connection.Close()
         End Try

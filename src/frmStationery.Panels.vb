@@ -457,55 +457,53 @@ Partial Public Class frmStationery
         ' The notes UPDATE relies on this.
         SQL = "DELETE * FROM Stationery"
         Command = New System.Data.OleDb.OleDbCommand(SQL, MyConnection)
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         MyConnection.Open()
-        Command = New System.Data.OleDb.OleDbCommand(SQL, MyConnection)
+        Dim oTrans As System.Data.OleDb.OleDbTransaction = MyConnection.BeginTransaction()
+        Command = New System.Data.OleDb.OleDbCommand(SQL, MyConnection, oTrans)
         Try
             Command.ExecuteNonQuery()
-        Finally
-            MyConnection.Close()
-        End Try
 
-        SQL = "INSERT INTO Stationery (SupID, KeepDatNum, KeepDatDes, InvNum, InvDes, EInvNum, EInvDes, ThankNum, ThankDes, PlaceNum, PlaceDes, TableNum, TableDes, MenuNum, MenuDes, OOSNum, OOSDes, OtherNum, OtherDes, ConDat, ProvBkDat, BkCon, DelDat, DelCol, DelWho, DelInfo, StationeryNotes) "
+            SQL = "INSERT INTO Stationery (SupID, KeepDatNum, KeepDatDes, InvNum, InvDes, EInvNum, EInvDes, ThankNum, ThankDes, PlaceNum, PlaceDes, TableNum, TableDes, MenuNum, MenuDes, OOSNum, OOSDes, OtherNum, OtherDes, ConDat, ProvBkDat, BkCon, DelDat, DelCol, DelWho, DelInfo, StationeryNotes) "
 
-        ' There are 27 placeholders, one for each column listed above.
-        SQL = SQL & "VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
+            ' There are 27 placeholders, one for each column listed above.
+            SQL = SQL & "VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
 
-        Command = New System.Data.OleDb.OleDbCommand(SQL, MyConnection)
-        MyConnection.Open()
-
-        Command = New System.Data.OleDb.OleDbCommand(SQL, MyConnection)
-        ' OLE DB binds parameters by position, not name, so these calls must stay in the same
-        ' order as the column list. If no supplier is selected, SelectedValue is Nothing.
-        Command.Parameters.AddWithValue("?", cboSupplier.SelectedValue)
-        Command.Parameters.AddWithValue("?", txtKeepDatNum.Text)
-        Command.Parameters.AddWithValue("?", txtKeepDatDes.Text)
-        Command.Parameters.AddWithValue("?", txtInvNum.Text)
-        Command.Parameters.AddWithValue("?", txtInvDes.Text)
-        Command.Parameters.AddWithValue("?", txtEInvNum.Text)
-        Command.Parameters.AddWithValue("?", txtEInvDes.Text)
-        Command.Parameters.AddWithValue("?", txtThankNum.Text)
-        Command.Parameters.AddWithValue("?", txtThankDes.Text)
-        Command.Parameters.AddWithValue("?", txtPlaceNum.Text)
-        Command.Parameters.AddWithValue("?", txtPlaceDes.Text)
-        Command.Parameters.AddWithValue("?", txtTableNum.Text)
-        Command.Parameters.AddWithValue("?", txtTableDes.Text)
-        Command.Parameters.AddWithValue("?", txtMenuNum.Text)
-        Command.Parameters.AddWithValue("?", txtMenuDes.Text)
-        Command.Parameters.AddWithValue("?", txtOOSNum.Text)
-        Command.Parameters.AddWithValue("?", txtOOSDes.Text)
-        Command.Parameters.AddWithValue("?", txtOtherNum.Text)
-        Command.Parameters.AddWithValue("?", txtOtherDes.Text)
-        Command.Parameters.AddWithValue("?", ConDat)
-        Command.Parameters.AddWithValue("?", ProvBkDat)
-        Command.Parameters.AddWithValue("?", BkCon)
-        Command.Parameters.AddWithValue("?", DelDat)
-        Command.Parameters.AddWithValue("?", cboDelCol.Text)
-        Command.Parameters.AddWithValue("?", txtDelWho.Text)
-        Command.Parameters.AddWithValue("?", txtDelInfo.Text)
-        ' The notes are saved here as well, so this save also writes the notes text box.
-        Command.Parameters.AddWithValue("?", txtNotes.Text)
-        Try
+            Command = New System.Data.OleDb.OleDbCommand(SQL, MyConnection)
+            Command = New System.Data.OleDb.OleDbCommand(SQL, MyConnection, oTrans)
+            ' OLE DB binds parameters by position, not name, so these calls must stay in the same
+            ' order as the column list. If no supplier is selected, SelectedValue is Nothing.
+            Command.Parameters.AddWithValue("?", cboSupplier.SelectedValue)
+            Command.Parameters.AddWithValue("?", txtKeepDatNum.Text)
+            Command.Parameters.AddWithValue("?", txtKeepDatDes.Text)
+            Command.Parameters.AddWithValue("?", txtInvNum.Text)
+            Command.Parameters.AddWithValue("?", txtInvDes.Text)
+            Command.Parameters.AddWithValue("?", txtEInvNum.Text)
+            Command.Parameters.AddWithValue("?", txtEInvDes.Text)
+            Command.Parameters.AddWithValue("?", txtThankNum.Text)
+            Command.Parameters.AddWithValue("?", txtThankDes.Text)
+            Command.Parameters.AddWithValue("?", txtPlaceNum.Text)
+            Command.Parameters.AddWithValue("?", txtPlaceDes.Text)
+            Command.Parameters.AddWithValue("?", txtTableNum.Text)
+            Command.Parameters.AddWithValue("?", txtTableDes.Text)
+            Command.Parameters.AddWithValue("?", txtMenuNum.Text)
+            Command.Parameters.AddWithValue("?", txtMenuDes.Text)
+            Command.Parameters.AddWithValue("?", txtOOSNum.Text)
+            Command.Parameters.AddWithValue("?", txtOOSDes.Text)
+            Command.Parameters.AddWithValue("?", txtOtherNum.Text)
+            Command.Parameters.AddWithValue("?", txtOtherDes.Text)
+            Command.Parameters.AddWithValue("?", ConDat)
+            Command.Parameters.AddWithValue("?", ProvBkDat)
+            Command.Parameters.AddWithValue("?", BkCon)
+            Command.Parameters.AddWithValue("?", DelDat)
+            Command.Parameters.AddWithValue("?", cboDelCol.Text)
+            Command.Parameters.AddWithValue("?", txtDelWho.Text)
+            Command.Parameters.AddWithValue("?", txtDelInfo.Text)
+            ' The notes are saved here as well, so this save also writes the notes text box.
+            Command.Parameters.AddWithValue("?", txtNotes.Text)
             Command.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             MyConnection.Close()
         End Try

@@ -117,14 +117,21 @@ Public Class frmToDoItem
 
         'Save Changes - Delete then Add
         sndConnection = New OleDbConnection(ConnectionString())
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         sndConnection.Open()
-        cmdCommand = New OleDbCommand("DELETE * FROM " & msTable, sndConnection)
-        cmdCommand.ExecuteNonQuery()
-        cmdCommand = New OleDbCommand("INSERT INTO " & msTable & " (SupID, " & msTable & "Notes) VALUES (?,?)", sndConnection)
-        cmdCommand.Parameters.AddWithValue("@SupID", cboSupplier.SelectedValue)
-        cmdCommand.Parameters.AddWithValue("@Notes", txtNotes.Text)
-        cmdCommand.ExecuteNonQuery()
-        sndConnection.Close()
+        Dim oTrans As OleDbTransaction = sndConnection.BeginTransaction()
+        Try
+            cmdCommand = New OleDbCommand("DELETE * FROM " & msTable, sndConnection, oTrans)
+            cmdCommand.ExecuteNonQuery()
+            cmdCommand = New OleDbCommand("INSERT INTO " & msTable & " (SupID, " & msTable & "Notes) VALUES (?,?)", sndConnection, oTrans)
+            cmdCommand.Parameters.AddWithValue("@SupID", cboSupplier.SelectedValue)
+            cmdCommand.Parameters.AddWithValue("@Notes", txtNotes.Text)
+            cmdCommand.ExecuteNonQuery()
+            oTrans.Commit()
+        Finally
+            sndConnection.Close()
+        End Try
 
         MessageBox.Show("Data saved successfully", "Confetti and Cake Professional")
         Call DisplayData()

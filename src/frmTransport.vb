@@ -609,26 +609,23 @@ Public Class frmTransport
 
         ' Transport is kept to a single row: every Save wipes the table and inserts one fresh row.
         ' That is why DisplayData reads only Rows(0) and why the notes update below needs no WHERE
-        ' clause. The delete is committed on its own connection before the insert runs, so an
-        ' exception from the insert leaves the table empty.
+        ' clause.
         strUpdate = "DELETE * FROM Transport"
         cmd = New OleDb.OleDbCommand(strUpdate, myConnection)
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         myConnection.Open()
+        Dim oTrans As OleDb.OleDbTransaction = myConnection.BeginTransaction()
         Try
-            myCommand = New OleDb.OleDbCommand(strUpdate, myConnection)
+            myCommand = New OleDb.OleDbCommand(strUpdate, myConnection, oTrans)
             myCommand.ExecuteNonQuery()
-        Finally
-            myConnection.Close()
-        End Try
 
-        ' Jet column names are case-insensitive, so AccBGTrans here and ACCBGTrans in DisplayData
-        ' name the same column.
-        strUpdate = "INSERT INTO Transport (SupID, CerBridTrans, CerGroTrans, CerOthTrans, RecBGTrans, RecOthTrans, AccBGTrans, AccOthTrans, TransportNotes, TransTime, TransLoc, ProvBkDat, BkCon) "
-        strUpdate = strUpdate & " VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
-        cmd = New OleDb.OleDbCommand(strUpdate, myConnection)
-        myConnection.Open()
-        Try
-            myCommand = New OleDb.OleDbCommand(strUpdate, myConnection)
+            ' Jet column names are case-insensitive, so AccBGTrans here and ACCBGTrans in DisplayData
+            ' name the same column.
+            strUpdate = "INSERT INTO Transport (SupID, CerBridTrans, CerGroTrans, CerOthTrans, RecBGTrans, RecOthTrans, AccBGTrans, AccOthTrans, TransportNotes, TransTime, TransLoc, ProvBkDat, BkCon) "
+            strUpdate = strUpdate & " VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
+            cmd = New OleDb.OleDbCommand(strUpdate, myConnection)
+            myCommand = New OleDb.OleDbCommand(strUpdate, myConnection, oTrans)
             ' OleDb binds "?" markers by position, not by name, so these thirteen AddWithValue calls
             ' must stay in the same order as the column list above.
             myCommand.Parameters.AddWithValue("?", cboSupplier.SelectedValue)
@@ -645,6 +642,7 @@ Public Class frmTransport
             myCommand.Parameters.AddWithValue("?", dProv)
             myCommand.Parameters.AddWithValue("?", dConf)
             myCommand.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             myConnection.Close()
         End Try

@@ -694,35 +694,34 @@ Public Partial Class frmVenue
 
         myAdapter = New OleDbCommand(StrSql, myConnection)
 
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         myConnection.Open()
-        myCommand = New OleDbCommand(StrSql, myConnection)
+        Dim oTrans As OleDbTransaction = myConnection.BeginTransaction()
+        myCommand = New OleDbCommand(StrSql, myConnection, oTrans)
         Try
             myCommand.ExecuteNonQuery()
-        Finally
-            myConnection.Close()
-        End Try
 
-        ' The placeholders in this statement are positional. The AddWithValue calls below must add
-        ' their values in this same column order, because the parameter names are ignored.
-        StrSql = "INSERT INTO Venue (SupID, Accom, AccomNot, Con, ConNot, Mar, MarNot, VenueNotes, " & _
-            "ConDat, ProvBkDat, BkCon) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
+            ' The placeholders in this statement are positional. The AddWithValue calls below must add
+            ' their values in this same column order, because the parameter names are ignored.
+            StrSql = "INSERT INTO Venue (SupID, Accom, AccomNot, Con, ConNot, Mar, MarNot, VenueNotes, " & _
+                "ConDat, ProvBkDat, BkCon) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
 
-        myAdapter = New OleDbCommand(StrSql, myConnection)
-        myConnection.Open()
-        myCommand = New OleDbCommand(StrSql, myConnection)
-        myCommand.Parameters.AddWithValue("@SupID", cboSupplier.SelectedValue)
-        myCommand.Parameters.AddWithValue("@Accom", strAcc)
-        myCommand.Parameters.AddWithValue("@AccomNot", txtOver.Text)
-        myCommand.Parameters.AddWithValue("@Con", strCon)
-        myCommand.Parameters.AddWithValue("@ConNot", txtConfetti.Text)
-        myCommand.Parameters.AddWithValue("@Mar", strMar)
-        myCommand.Parameters.AddWithValue("@MarNot", txtMarquee.Text)
-        myCommand.Parameters.AddWithValue("@VenueNotes", txtNotes.Text)
-        myCommand.Parameters.AddWithValue("@ConDat", strCD)
-        myCommand.Parameters.AddWithValue("@ProvBkDat", strPBD)
-        myCommand.Parameters.AddWithValue("@BkCon", strBC)
-        Try
+            myAdapter = New OleDbCommand(StrSql, myConnection)
+            myCommand = New OleDbCommand(StrSql, myConnection, oTrans)
+            myCommand.Parameters.AddWithValue("@SupID", cboSupplier.SelectedValue)
+            myCommand.Parameters.AddWithValue("@Accom", strAcc)
+            myCommand.Parameters.AddWithValue("@AccomNot", txtOver.Text)
+            myCommand.Parameters.AddWithValue("@Con", strCon)
+            myCommand.Parameters.AddWithValue("@ConNot", txtConfetti.Text)
+            myCommand.Parameters.AddWithValue("@Mar", strMar)
+            myCommand.Parameters.AddWithValue("@MarNot", txtMarquee.Text)
+            myCommand.Parameters.AddWithValue("@VenueNotes", txtNotes.Text)
+            myCommand.Parameters.AddWithValue("@ConDat", strCD)
+            myCommand.Parameters.AddWithValue("@ProvBkDat", strPBD)
+            myCommand.Parameters.AddWithValue("@BkCon", strBC)
             myCommand.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             myConnection.Close()
         End Try

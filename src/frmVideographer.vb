@@ -794,46 +794,43 @@ Public Class frmVideographer
 
         End If
         ' The whole Video table is emptied before the single row is inserted, so the table never
-        ' holds more than one row. The connection is closed between the delete and the insert, so
-        ' if the insert fails, the table is left empty.
+        ' holds more than one row.
         s = "DELETE * " & _
             "FROM Video"
 
         cmd2 = New OleDb.OleDbCommand(s, m)
 
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         m.Open()
+        Dim oTrans As OleDb.OleDbTransaction = m.BeginTransaction()
         Try
-            cmd = New OleDb.OleDbCommand(s, m)
+            cmd = New OleDb.OleDbCommand(s, m, oTrans)
             cmd.ExecuteNonQuery()
-        Finally
-            m.Close()
-        End Try
 
-        ' There are twelve ? markers for twelve columns. OLE DB binds them by position, not by
-        ' name, so the AddWithValue calls below must stay in exactly this column order.
-        s = "INSERT INTO Video (" & _
-            "SupID, " & _
-            "Package, " & _
-            "PhotoTime, " & _
-            "PhotoNotes, " & _
-            "ConDat, " & _
-            "ProvBkDat, " & _
-            "BkCon, " & _
-            "OrdDat, " & _
-            "DelDat, " & _
-            "DelCol, " & _
-            "DelWho, " & _
-            "DelInfo" & _
-            ") "
-        s = s & _
-            "VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
+            ' There are twelve ? markers for twelve columns. OLE DB binds them by position, not by
+            ' name, so the AddWithValue calls below must stay in exactly this column order.
+            s = "INSERT INTO Video (" & _
+                "SupID, " & _
+                "Package, " & _
+                "PhotoTime, " & _
+                "PhotoNotes, " & _
+                "ConDat, " & _
+                "ProvBkDat, " & _
+                "BkCon, " & _
+                "OrdDat, " & _
+                "DelDat, " & _
+                "DelCol, " & _
+                "DelWho, " & _
+                "DelInfo" & _
+                ") "
+            s = s & _
+                "VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
 
 
-        cmd2 = New OleDb.OleDbCommand(s, m)
+            cmd2 = New OleDb.OleDbCommand(s, m)
 
-        m.Open()
-        Try
-            cmd = New OleDb.OleDbCommand(s, m)
+            cmd = New OleDb.OleDbCommand(s, m, oTrans)
             cmd.Parameters.AddWithValue("SupID", Me.cboSupplier.SelectedValue)
             cmd.Parameters.AddWithValue("Package", Me.txtPackage.Text)
             cmd.Parameters.AddWithValue("PhotoTime", Me.txtPhotoTime.Text)
@@ -849,6 +846,7 @@ Public Class frmVideographer
             cmd.Parameters.AddWithValue("DelWho", Me.txtDelWho.Text)
             cmd.Parameters.AddWithValue("DelInfo", Me.txtDelInfo.Text)
             cmd.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             m.Close()
         End Try

@@ -581,6 +581,9 @@ Public Class frmWeddingMusic
         Dim mConnectString As String
         Dim mSQLCommand As String
         Dim mCommand As OleDb.OleDbCommand
+        Dim mConDat As String
+        Dim mProvBkDat As String
+        Dim mBkCon As String
 
         mConnectString = "Provider=Microsoft.Jet.OLEDB.4.0;" & _
                             "Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
@@ -588,56 +591,51 @@ Public Class frmWeddingMusic
         'Delete existing music set
         mSQLCommand = "DELETE * FROM Music"
         mCommand = New OleDb.OleDbCommand(mSQLCommand, cn)
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         cn.Open()
+        Dim oTrans As OleDb.OleDbTransaction = cn.BeginTransaction()
         Try
-            mDBCommand = New OleDb.OleDbCommand(mSQLCommand, cn)
+            mDBCommand = New OleDb.OleDbCommand(mSQLCommand, cn, oTrans)
             mDBCommand.ExecuteNonQuery()
-        Finally
-            cn.Close()
-        End Try
 
-        'Check dates
-        Dim mConDat As String
-        Dim mProvBkDat As String
-        Dim mBkCon As String
+            'Check dates
 
-        If chkConDat.Checked = True Then
-            ' ToShortDateString gives the date in the current culture's short format without the
-            ' time. Left keeps at most the first ten characters. The value is stored as text.
-            mConDat = datConDat.Value.ToShortDateString()
-            mConDat = Microsoft.VisualBasic.Left(mConDat, 10)
-        Else
-            ' An empty string is how an unset date is stored. DisplayData tests for "" to decide
-            ' whether to tick the box and show the picker.
-            mConDat = ""
-        End If
+            If chkConDat.Checked = True Then
+                ' ToShortDateString gives the date in the current culture's short format without the
+                ' time. Left keeps at most the first ten characters. The value is stored as text.
+                mConDat = datConDat.Value.ToShortDateString()
+                mConDat = Microsoft.VisualBasic.Left(mConDat, 10)
+            Else
+                ' An empty string is how an unset date is stored. DisplayData tests for "" to decide
+                ' whether to tick the box and show the picker.
+                mConDat = ""
+            End If
 
 
-        If chkProvBkDat.Checked = True Then
-            mProvBkDat = datProvBkDat.Value.ToShortDateString()
-            mProvBkDat = Microsoft.VisualBasic.Left(mProvBkDat, 10)
-        Else
-            mProvBkDat = ""
-        End If
+            If chkProvBkDat.Checked = True Then
+                mProvBkDat = datProvBkDat.Value.ToShortDateString()
+                mProvBkDat = Microsoft.VisualBasic.Left(mProvBkDat, 10)
+            Else
+                mProvBkDat = ""
+            End If
 
-        If chkBkCon.Checked = True Then
-            mBkCon = datBkCon.Value.ToShortDateString()
-            mBkCon = Microsoft.VisualBasic.Left(mBkCon, 10)
-        Else
-            mBkCon = ""
-        End If
+            If chkBkCon.Checked = True Then
+                mBkCon = datBkCon.Value.ToShortDateString()
+                mBkCon = Microsoft.VisualBasic.Left(mBkCon, 10)
+            Else
+                mBkCon = ""
+            End If
 
-        'Insert new set
+            'Insert new set
 
-        mSQLCommand = "INSERT INTO Music (SupID, CerMusic, CerMusicNam, WBMusic, WBMusicNam, RecMusic, RecMusicNam, MusicNotes, ConDat, ProvBkDat, BkCon) "
-        ' The OLE DB placeholders are positional. The parameters below must be added in the same
-        ' order as the column list; their names are not used to match them.
-        mSQLCommand = mSQLCommand & "VALUES (" & cboSupplier.SelectedValue & _
-                                    ",?,?,?,?,?,?,?,?,?,?)"
-        mCommand = New OleDb.OleDbCommand(mSQLCommand, cn)
-        cn.Open()
-        Try
-            mDBCommand = New OleDb.OleDbCommand(mSQLCommand, cn)
+            mSQLCommand = "INSERT INTO Music (SupID, CerMusic, CerMusicNam, WBMusic, WBMusicNam, RecMusic, RecMusicNam, MusicNotes, ConDat, ProvBkDat, BkCon) "
+            ' The OLE DB placeholders are positional. The parameters below must be added in the same
+            ' order as the column list; their names are not used to match them.
+            mSQLCommand = mSQLCommand & "VALUES (" & cboSupplier.SelectedValue & _
+                                        ",?,?,?,?,?,?,?,?,?,?)"
+            mCommand = New OleDb.OleDbCommand(mSQLCommand, cn)
+            mDBCommand = New OleDb.OleDbCommand(mSQLCommand, cn, oTrans)
             mDBCommand.Parameters.AddWithValue("@CerMusic", txtCerMusic.Text)
             mDBCommand.Parameters.AddWithValue("@CerMusicNam", txtCerMusNam.Text)
             mDBCommand.Parameters.AddWithValue("@WBMusic", txtWBMusic.Text)
@@ -649,6 +647,7 @@ Public Class frmWeddingMusic
             mDBCommand.Parameters.AddWithValue("@ProvBkDat", mProvBkDat)
             mDBCommand.Parameters.AddWithValue("@BkCon", mBkCon)
             mDBCommand.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             cn.Close()
         End Try

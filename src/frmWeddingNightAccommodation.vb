@@ -563,34 +563,33 @@ Public Class frmWeddingNightAccommodation
         ' older row that could be shown instead.
         sSQL = "DELETE * FROM Accom"
         Dim dbcommand As New OleDbCommand(sSQL, dbConnection)
+        ' The delete and the insert commit together: if the insert fails, Close rolls the delete
+        ' back and the saved row stays.
         dbConnection.Open()
-        cmd = New OleDbCommand(sSQL, dbConnection)
+        Dim oTrans As OleDbTransaction = dbConnection.BeginTransaction()
+        cmd = New OleDbCommand(sSQL, dbConnection, oTrans)
         Try
             cmd.ExecuteNonQuery()
-        Finally
-            dbConnection.Close()
-        End Try
 
-        ' OleDb matches ? placeholders by position, not name, so the parameters below must be
-        ' added in exactly this column order.
-        sSQL = "INSERT INTO Accom (SupID, HotNam, BkRef, CheckIn, CheckOut, Brek, NightNotes, ProvBkDat, BkCon) "
-        sSQL &= "VALUES (?,?,?,?,?,?,?,?,?)"
-        dbcommand = New OleDbCommand(sSQL, dbConnection)
-        dbConnection.Open()
-        cmd = New OleDbCommand(sSQL, dbConnection)
-        cmd.Parameters.AddWithValue("?", cboSupplier.SelectedValue)
-        cmd.Parameters.AddWithValue("?", txtHotNam.Text)
-        cmd.Parameters.AddWithValue("?", txtBkRef.Text)
-        cmd.Parameters.AddWithValue("?", txtCheckIn.Text)
-        cmd.Parameters.AddWithValue("?", txtCheckOut.Text)
-        cmd.Parameters.AddWithValue("?", sBrek)
-        ' The notes text is written here too, so saving the record also stores whatever is in the
-        ' notes box.
-        cmd.Parameters.Add("?", OleDbType.LongVarWChar).Value = txtNotes.Text
-        cmd.Parameters.AddWithValue("?", sProvBkDat)
-        cmd.Parameters.AddWithValue("?", sBkCon)
-        Try
+            ' OleDb matches ? placeholders by position, not name, so the parameters below must be
+            ' added in exactly this column order.
+            sSQL = "INSERT INTO Accom (SupID, HotNam, BkRef, CheckIn, CheckOut, Brek, NightNotes, ProvBkDat, BkCon) "
+            sSQL &= "VALUES (?,?,?,?,?,?,?,?,?)"
+            dbcommand = New OleDbCommand(sSQL, dbConnection)
+            cmd = New OleDbCommand(sSQL, dbConnection, oTrans)
+            cmd.Parameters.AddWithValue("?", cboSupplier.SelectedValue)
+            cmd.Parameters.AddWithValue("?", txtHotNam.Text)
+            cmd.Parameters.AddWithValue("?", txtBkRef.Text)
+            cmd.Parameters.AddWithValue("?", txtCheckIn.Text)
+            cmd.Parameters.AddWithValue("?", txtCheckOut.Text)
+            cmd.Parameters.AddWithValue("?", sBrek)
+            ' The notes text is written here too, so saving the record also stores whatever is in the
+            ' notes box.
+            cmd.Parameters.Add("?", OleDbType.LongVarWChar).Value = txtNotes.Text
+            cmd.Parameters.AddWithValue("?", sProvBkDat)
+            cmd.Parameters.AddWithValue("?", sBkCon)
             cmd.ExecuteNonQuery()
+            oTrans.Commit()
         Finally
             dbConnection.Close()
         End Try

@@ -64,6 +64,20 @@ Public Class ToDoItemTests
     End Sub
 
     <Fact>
+    Public Sub ASaveThatFailsKeepsTheSavedRecord()
+        Dim item = CType(ToDo.OpenScreen(ToDo.OpenList(), "lblHair", "frmHair"), frmToDoItem)
+        Ui.Click(item.btnUpdate)
+        item.cboSupplier.SelectedIndex = 1
+        Ui.Click(item.btnSave)
+
+        'the database refuses the new row, as a locked one does
+        Ui.Click(item.btnUpdate)
+        TestDb.Execute(gsDBFile, "CREATE TRIGGER Refuse BEFORE INSERT ON Hair BEGIN SELECT RAISE(ABORT, 'Could not update; currently locked.'); END")
+        Assert.ThrowsAny(Of Exception)(Sub() Ui.Click(item.btnSave))
+        Assert.Equal(1, TestDb.Query(gsDBFile, "SELECT * FROM Hair").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub ASupplierSavedOnTheScreenCannotBeDeletedOnTheSuppliersScreen()
         'the suppliers screen lists suppliers that have a category
         Dim list = ToDo.OpenList(Sub() TestDb.Execute(gsDBFile, "UPDATE Suppliers SET CatID = 18"))

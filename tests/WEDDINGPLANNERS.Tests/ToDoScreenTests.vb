@@ -174,7 +174,7 @@ Public Class ToDoScreenTests
 
     <Theory>
     <MemberData(NameOf(Screens))>
-    Public Sub SavingWithNoSupplierKeepsTheSavedRecord(name As String)
+    Public Sub ASaveRefusedOrFailedKeepsTheSavedRecord(name As String)
         Dim item = Open(name)
         Enter(item)
         Click(item, "btnSave")
@@ -185,6 +185,18 @@ Public Class ToDoScreenTests
         supplier.SelectedIndex = -1
         Ui.Messages.Clear()
         Click(item, "btnSave")
+        Assert.False(Ui.Said("Data saved successfully"))
+        Assert.Equal(1, TestDb.Query(gsDBFile, "SELECT * FROM " & Items(name).Table).Rows.Count)
+
+        'the database refuses the new row, as a locked one does
+        supplier.SelectedIndex = 0
+        TestDb.Execute(gsDBFile, "CREATE TRIGGER Refuse BEFORE INSERT ON " & Items(name).Table & " BEGIN SELECT RAISE(ABORT, 'Could not update; currently locked.'); END")
+        Ui.Messages.Clear()
+        Try
+            Click(item, "btnSave")
+        Catch ex As Exception
+            'left to the program's error handler (frmReception shows its own message)
+        End Try
         Assert.False(Ui.Said("Data saved successfully"))
         Assert.Equal(1, TestDb.Query(gsDBFile, "SELECT * FROM " & Items(name).Table).Rows.Count)
     End Sub
