@@ -5,9 +5,8 @@ Partial Public Class frmFinances
 
     ''' <summary>
     ''' Replaces this client's timesheet. Every Timesheet row with DBID = miDBID is deleted, then
-    ''' each grid row is inserted again. The delete commits first, so rows removed from the grid
-    ''' stay removed. If an insert fails, the rows already written remain and the rest are not
-    ''' saved.
+    ''' each grid row is inserted again, all in one transaction: if a row fails, nothing is
+    ''' changed.
     ''' </summary>
     Public Sub SaveTimesheetData()
 
@@ -27,11 +26,10 @@ Partial Public Class frmFinances
         ISaveCmd = New OleDbCommand(lstrSQLCmd, oTimConnection)
 
         oTimConnection.Open()
-
-        oTimCommand = New OleDbCommand(lstrSQLCmd, oTimConnection)
+        Dim oTrans As OleDbTransaction = oTimConnection.BeginTransaction()
+        Try
+        oTimCommand = New OleDbCommand(lstrSQLCmd, oTimConnection, oTrans)
         oTimCommand.ExecuteNonQuery()
-
-        oTimConnection.Close()
 
         nRecIndex = 0
         Dim loCommand As OleDbCommand
@@ -91,7 +89,7 @@ Partial Public Class frmFinances
                 oTimCommand = New OleDbCommand(lstrSQLCmd, oConnection)
                 oConnection.Open()
 
-                loTimCommand = New OleDbCommand(lstrSQLCmd, oConnection)
+                loTimCommand = New OleDbCommand(lstrSQLCmd, oTimConnection, oTrans)
                 ' OleDb matches parameters by position, not by name, so these must stay in the
                 ' order of the ? marks: date, note, name.
                 loTimCommand.Parameters.AddWithValue("@TimDat", If(lstrTimDat, ""))
@@ -105,6 +103,10 @@ Partial Public Class frmFinances
 
             nRecIndex = nRecIndex + 1
         Next
+        oTrans.Commit()
+        Finally
+        oTimConnection.Close()
+        End Try
     End Sub
 
 #Region "Financial Notes"

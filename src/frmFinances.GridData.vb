@@ -254,9 +254,10 @@ Partial Public Class frmFinances
         strSQLAttach = "DELETE * FROM(Invoices) WHERE DBID = " & miDBID
         cmdAttachInsert = New OleDbCommand(strSQLAttach, myConnectionAttach)
         myConnectionAttach.Open()
-        cmdAttach = New OleDbCommand(strSQLAttach, myConnectionAttach)
+        Dim oTrans As OleDbTransaction = myConnectionAttach.BeginTransaction()
+        Try
+        cmdAttach = New OleDbCommand(strSQLAttach, myConnectionAttach, oTrans)
         cmdAttach.ExecuteNonQuery()
-        myConnectionAttach.Close()
 
         Dim cmdADS As OleDbCommand
         Dim cmdADSInsert As OleDbCommand
@@ -306,7 +307,7 @@ Partial Public Class frmFinances
                 strSQLADS = "INSERT INTO Invoices (DBID, InvExpDat, InvExpVal, InvExpNot) VALUES (?, ?, ?, ?);"
                 cmdADSInsert = New OleDbCommand(strSQLADS, myConnectionADS)
                 myConnectionADS.Open()
-                cmdADS = New OleDbCommand(strSQLADS, myConnectionADS)
+                cmdADS = New OleDbCommand(strSQLADS, myConnectionAttach, oTrans)
                 cmdADS.Parameters.AddWithValue("@DBID", miDBID)
                 cmdADS.Parameters.AddWithValue("@InvExpDat", mDat)
                 cmdADS.Parameters.AddWithValue("@InvExpVal", mVal)
@@ -317,6 +318,10 @@ Partial Public Class frmFinances
 
             lInd = lInd + 1
         Next
+        oTrans.Commit()
+        Finally
+        myConnectionAttach.Close()
+        End Try
 
     End Sub
 
@@ -337,9 +342,10 @@ Partial Public Class frmFinances
         strSQLAttach = "DELETE * FROM(Expenses) WHERE DBID = " & miDBID
         cmdAttachInsert = New OleDbCommand(strSQLAttach, myConnectionAttach)
         myConnectionAttach.Open()
-        cmdAttach = New OleDbCommand(strSQLAttach, myConnectionAttach)
+        Dim oTrans As OleDbTransaction = myConnectionAttach.BeginTransaction()
+        Try
+        cmdAttach = New OleDbCommand(strSQLAttach, myConnectionAttach, oTrans)
         cmdAttach.ExecuteNonQuery()
-        myConnectionAttach.Close()
 
         Dim cmdADS As OleDbCommand
         Dim cmdADSInsert As OleDbCommand
@@ -383,7 +389,7 @@ Partial Public Class frmFinances
                 strSQLADS = "INSERT INTO Expenses (DBID, InvExpDat, InvExpVal, InvExpNot) VALUES (?, ?, ?, ?);"
                 cmdADSInsert = New OleDbCommand(strSQLADS, myConnectionADS)
                 myConnectionADS.Open()
-                cmdADS = New OleDbCommand(strSQLADS, myConnectionADS)
+                cmdADS = New OleDbCommand(strSQLADS, myConnectionAttach, oTrans)
                 cmdADS.Parameters.AddWithValue("@DBID", miDBID)
                 cmdADS.Parameters.AddWithValue("@InvExpDat", mDat)
                 cmdADS.Parameters.AddWithValue("@InvExpVal", mVal)
@@ -394,6 +400,10 @@ Partial Public Class frmFinances
 
             lInd = lInd + 1
         Next
+        oTrans.Commit()
+        Finally
+        myConnectionAttach.Close()
+        End Try
 
     End Sub
 

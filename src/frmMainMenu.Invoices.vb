@@ -255,9 +255,10 @@ Partial Public Class frmMainMenu
         sqlCmd = "DELETE * FROM(Invoices)"
         command1 = New OleDbCommand(sqlCmd, dbCon)
         dbCon.Open()
-        dbAdapter = New OleDbCommand(sqlCmd, dbCon)
+        Dim oTrans As OleDbTransaction = dbCon.BeginTransaction()
+        Try
+        dbAdapter = New OleDbCommand(sqlCmd, dbCon, oTrans)
         dbAdapter.ExecuteNonQuery()
-        dbCon.Close()
 
         wkRow = 0
         Dim dbCommand1 As New OleDb.OleDbCommand
@@ -287,13 +288,13 @@ Partial Public Class frmMainMenu
             ' A row is skipped only when its value is zero and its date is empty, such as the
             ' grid's blank new row. A row with a date but no value is stored with value 0.
             If wkVal <> 0.0 Or wkDat <> "" Then
-                ' A date text that cannot be converted throws here. By this point the table has
-                ' already been emptied, so rows not yet reached are not written.
+                ' A date text that cannot be converted throws here, and the delete above is rolled
+                ' back with the rows already written.
                 wkDate = Convert.ToDateTime(wkDat)
                 sqlCmd = "INSERT INTO Invoices (InvExpDat, InvExpVal, InvExpNot) VALUES (?, ?, ?);"
                 dbCommand = New OleDbCommand(sqlCmd, dbCon1)
                 dbCon1.Open()
-                dbCommand1 = New OleDbCommand(sqlCmd, dbCon1)
+                dbCommand1 = New OleDbCommand(sqlCmd, dbCon, oTrans)
                 dbCommand1.Parameters.AddWithValue("@InvExpDat", wkDat)
                 dbCommand1.Parameters.AddWithValue("@InvExpVal", wkVal)
                 dbCommand1.Parameters.AddWithValue("@InvExpNot", wkNotes)
@@ -303,6 +304,10 @@ Partial Public Class frmMainMenu
 
             wkRow = wkRow + 1
         Next
+        oTrans.Commit()
+        Finally
+        dbCon.Close()
+        End Try
 
     End Sub
     Public Sub SaveExpData()
@@ -325,9 +330,10 @@ Partial Public Class frmMainMenu
         sqlCmd = "DELETE * FROM(Expenses)"
         command1 = New OleDbCommand(sqlCmd, dbCon)
         dbCon.Open()
-        dbAdapter = New OleDbCommand(sqlCmd, dbCon)
+        Dim oTrans As OleDbTransaction = dbCon.BeginTransaction()
+        Try
+        dbAdapter = New OleDbCommand(sqlCmd, dbCon, oTrans)
         dbAdapter.ExecuteNonQuery()
-        dbCon.Close()
 
         wkRow = 0
         Dim dbCommand1 As New OleDb.OleDbCommand
@@ -349,13 +355,13 @@ Partial Public Class frmMainMenu
             End If
 
             ' Rows with a zero value and an empty date are skipped. A date that cannot be
-            ' converted throws after the table has already been cleared.
+            ' converted throws, and the table is left as it was.
             If wkVal <> 0.0 Or wkDat <> "" Then
                 wkDate = Convert.ToDateTime(wkDat)
                 sqlCmd = "INSERT INTO Expenses (InvExpDat, InvExpVal, InvExpNot) VALUES (?, ?, ?);"
                 dbCommand = New OleDbCommand(sqlCmd, dbCon1)
                 dbCon1.Open()
-                dbCommand1 = New OleDbCommand(sqlCmd, dbCon1)
+                dbCommand1 = New OleDbCommand(sqlCmd, dbCon, oTrans)
                 dbCommand1.Parameters.AddWithValue("@InvExpDat", wkDat)
                 dbCommand1.Parameters.AddWithValue("@InvExpVal", wkVal)
                 dbCommand1.Parameters.AddWithValue("@InvExpNot", wkNotes)
@@ -365,6 +371,10 @@ Partial Public Class frmMainMenu
 
             wkRow = wkRow + 1
         Next
+        oTrans.Commit()
+        Finally
+        dbCon.Close()
+        End Try
 
     End Sub
 
