@@ -390,6 +390,7 @@ Public Class frmChecklistCompany
         btnDeleteLine.Enabled = True
         btnDeleteLine.Visible = True
         btnPrint.Visible = False
+        cboPlan.Enabled = False
         ' btnBack's text doubles as the mode flag read in btnBack_Click; changing either string
         ' breaks that check.
         btnBack.Text = "Cancel"
@@ -416,6 +417,7 @@ Public Class frmChecklistCompany
         btnDeleteLine.Enabled = False
         btnDeleteLine.Visible = False
         btnPrint.Visible = True
+        cboPlan.Enabled = True
         btnBack.Text = "Back"
     End Sub
 
@@ -497,6 +499,7 @@ Public Class frmChecklistCompany
             btnDeleteLine.Enabled = False
             btnDeleteLine.Visible = False
             btnPrint.Visible = True
+            cboPlan.Enabled = True
             btnBack.Text = "Back"
         End If
     End Sub

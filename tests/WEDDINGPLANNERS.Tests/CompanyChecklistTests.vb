@@ -46,8 +46,10 @@ Public Class CompanyChecklistTests
         Company.Choose(f.cboPlan, "Summer")
         Assert.Equal({"Book the venue", "Order flowers"}, f.DataGridView1.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(1).Value)))
         Ui.Click(f.btnUpdate)
+        Assert.False(f.cboPlan.Enabled)    'no other checklist is picked mid-edit
         Line(f.DataGridView1, 1, "Order the flowers", "5 months")
         Ui.Click(f.btnSaver)
+        Assert.True(f.cboPlan.Enabled)
         Assert.Equal({"Summer|Book the venue|12 months", "Summer|Order the flowers|5 months", "Winter|Buy gloves|1 month"}, Lines(gsCtrlDBFile))
 
         Company.Choose(f.cboPlan, "Summer")
