@@ -781,8 +781,9 @@ Public Class frmChecklist
             frmMainMenu.Height = Me.Height
             Me.Dispose()
         ElseIf btnBack.Text = "Cancel" Then
-            ' Restores the buttons and read-only state only. The grid is not reloaded, so edits
-            ' made before Cancel remain on screen.
+            ' Reloads the grid, so edits made before Cancel are dropped and Print, which saves the
+            ' grid, does not save them; then restores the buttons and read-only state.
+            DisplayData()
             btnSaver.Enabled = False
             btnSaver.Visible = False
             btnUpdate.Visible = True

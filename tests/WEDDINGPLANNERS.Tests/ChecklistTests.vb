@@ -60,13 +60,16 @@ Public Class ChecklistTests
     Public Sub PrintSavesAndPreviewsTheChosenChecklist()
         Dim checklist = ClientScreens.Open(Of frmChecklist)(AddressOf OurList)
         checklist.cboPlan.SelectedIndex = 0
+        ClientScreens.ClickAt(checklist.btnUpdate)
+        ClientScreens.Type(checklist.DataGridView1, 0, 1, "Book the church")
+        ClientScreens.ClickAt(checklist.btnBack)    'Cancel
         Ui.Click(checklist.btnPrint)
 
         Dim shown = ToDo.Previews().Single()
         Assert.Contains("Report: " & gsReportPath & "\checklist.rpt", shown)
         Assert.Contains("Selection formula: {Checklist.PlanNam} = ""Our list""", shown)
         Assert.Contains("Database: " & gsDBFile, shown)
-        Assert.Equal(3, Lines().Length)
+        Assert.Equal({"Book the venue", "Collect the dress", "Order the cake"}, Lines().Select(Function(l) l.Split("|"c)(1)))
     End Sub
 
 End Class
