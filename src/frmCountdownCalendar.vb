@@ -74,10 +74,10 @@ Public Class frmCountdownCalendar
             If Mid(strTo, 9, 1) = " " Then strTo = Strings.Left(strTo, 8) 'Incase it is wrong
 
             If strIncomp = "Y" Then
-                sqlCD = "SELECT * FROM(CountdownCalendar) WHERE (((CountdownCalendar.[CCDate]) Between format ('" & strFrom & "', 'dd/mm/yyyy') AND format ('" & strTo & "', 'dd/mm/yy')) AND ((CountdownCalendar.CCInclude)='Y')) " & _
+                sqlCD = "SELECT * FROM(CountdownCalendar) WHERE (((CountdownCalendar.[CCDate]) Between format ('" & strFrom & "', 'dd/mm/yyyy') AND format ('" & strTo & "', 'dd/mm/yyyy')) AND ((CountdownCalendar.CCInclude)='Y')) " & _
                     " AND CCComFlg <> 'Y' ORDER BY CountdownCalendar.CCDate;"
             Else
-                sqlCD = "SELECT * FROM(CountdownCalendar) WHERE (((CountdownCalendar.[CCDate]) Between format ('" & strFrom & "', 'dd/mm/yyyy') AND format ('" & strTo & "', 'dd/mm/yy')) AND ((CountdownCalendar.CCInclude)='Y')) ORDER BY CountdownCalendar.CCDate;"
+                sqlCD = "SELECT * FROM(CountdownCalendar) WHERE (((CountdownCalendar.[CCDate]) Between format ('" & strFrom & "', 'dd/mm/yyyy') AND format ('" & strTo & "', 'dd/mm/yyyy')) AND ((CountdownCalendar.CCInclude)='Y')) ORDER BY CountdownCalendar.CCDate;"
             End If
 
         Else 'optall.checked

@@ -27,6 +27,8 @@ Public Class CountdownCalendarTests
         calendar.datFromDat.Value = New Date(2029, 1, 1)
         calendar.datToDat.Value = New Date(2029, 1, 31)
         Assert.Equal({"Book the band"}, Tasks(calendar))
+        calendar.datToDat.Value = New Date(2030, 1, 31)
+        Assert.Equal({"Book the band", "Wedding Date"}, Tasks(calendar))
     End Sub
 
     <Fact>
