@@ -263,9 +263,8 @@ Partial Public Class frmGuests
                 Exit Sub
             End If
 
-            ' Convert.ToInt16 limits GuestID to 32767, and a larger ID throws OverflowException
-            ' even though anID is a Long. The ID comes from CurrentRow, not from e.RowIndex.
-            Dim anID As Long = Convert.ToInt16(DataGridView1.CurrentRow.Cells(12).Value)
+            ' The ID comes from CurrentRow, not from e.RowIndex.
+            Dim anID As Long = Convert.ToInt32(DataGridView1.CurrentRow.Cells(12).Value)
 
             Dim myAdapter2 As OleDb.OleDbDataAdapter
             Dim myAdapter3 As OleDb.OleDbDataAdapter
@@ -455,10 +454,9 @@ Partial Public Class frmGuests
         End If
 
         Dim anID As Long
-        ' A GuestID of 0 is treated as no selection. The same 32767 limit applies as in the
-        ' double-click path.
-        If Convert.ToInt16(DataGridView1.CurrentRow.Cells(12).Value) <> 0 Then
-            anID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(12).Value)
+        ' A GuestID of 0 is treated as no selection.
+        If Convert.ToInt32(DataGridView1.CurrentRow.Cells(12).Value) <> 0 Then
+            anID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(12).Value)
         Else
             MessageBox.Show("Please select the Guest you wish to edit.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub

@@ -124,9 +124,9 @@ Partial Public Class frmGuests
                 ' When the guest attends nothing, their table number is cleared in the same
                 ' update. TblNo is set as a literal, not a placeholder, so both UPDATE texts still
                 ' take the same 29 values in the same order.
-                InputString = "Update Guests SET Title = ?, GstNam = ?, GstAdd = ?, Tel = ?, Mob = ?, Mail = ?, Friend = ?, Gen = ?, Head = ?, Adult = ?, Child = ?, Baby = ?, Accom = ?, Invite = ?, RSVP = ?, Attending = ?, AttHen = ?, AttStag = ?, AttReh = ?, AttRehDin = ?, AttCer = ?, AttBrek = ?, AttRec = ?, DietVeg = ?, DietVegan = ?, DietOth = ?, GstKey = ?, TblNo = '', AltTel = ?, GstRole = ? WHERE GuestID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(12).Value) & ";"
+                InputString = "Update Guests SET Title = ?, GstNam = ?, GstAdd = ?, Tel = ?, Mob = ?, Mail = ?, Friend = ?, Gen = ?, Head = ?, Adult = ?, Child = ?, Baby = ?, Accom = ?, Invite = ?, RSVP = ?, Attending = ?, AttHen = ?, AttStag = ?, AttReh = ?, AttRehDin = ?, AttCer = ?, AttBrek = ?, AttRec = ?, DietVeg = ?, DietVegan = ?, DietOth = ?, GstKey = ?, TblNo = '', AltTel = ?, GstRole = ? WHERE GuestID = " & Convert.ToInt32(DataGridView1.CurrentRow.Cells(12).Value) & ";"
             Else
-                InputString = "Update Guests SET Title = ?, GstNam = ?, GstAdd = ?, Tel = ?, Mob = ?, Mail = ?, Friend = ?, Gen = ?, Head = ?, Adult = ?, Child = ?, Baby = ?, Accom = ?, Invite = ?, RSVP = ?, Attending = ?, AttHen = ?, AttStag = ?, AttReh = ?, AttRehDin = ?, AttCer = ?, AttBrek = ?, AttRec = ?, DietVeg = ?, DietVegan = ?, DietOth = ?, GstKey = ?, AltTel = ?, GstRole = ?  WHERE GuestID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(12).Value) & ";"
+                InputString = "Update Guests SET Title = ?, GstNam = ?, GstAdd = ?, Tel = ?, Mob = ?, Mail = ?, Friend = ?, Gen = ?, Head = ?, Adult = ?, Child = ?, Baby = ?, Accom = ?, Invite = ?, RSVP = ?, Attending = ?, AttHen = ?, AttStag = ?, AttReh = ?, AttRehDin = ?, AttCer = ?, AttBrek = ?, AttRec = ?, DietVeg = ?, DietVegan = ?, DietOth = ?, GstKey = ?, AltTel = ?, GstRole = ?  WHERE GuestID = " & Convert.ToInt32(DataGridView1.CurrentRow.Cells(12).Value) & ";"
             End If
 
             Dim command As OleDbCommand = New OleDbCommand(InputString, con)
@@ -197,7 +197,7 @@ Partial Public Class frmGuests
 
         ' Existing notes are deleted first, so each guest keeps a single notes row. Saving an
         ' empty text box still inserts a row with empty notes.
-        Dim InputString As String = "DELETE * FROM GuestNotes WHERE GuestID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(12).Value)
+        Dim InputString As String = "DELETE * FROM GuestNotes WHERE GuestID = " & Convert.ToInt32(DataGridView1.CurrentRow.Cells(12).Value)
         Dim command As OleDbCommand = New OleDbCommand(InputString, con)
 
         con.Open()
@@ -205,8 +205,8 @@ Partial Public Class frmGuests
         cmd.ExecuteNonQuery()
         con.Close()
 
-        ' Cell 12 of the grid holds GuestID. Convert.ToInt16 throws for an ID above 32767.
-        InputString = "INSERT INTO GuestNotes (GuestID, Notes) VALUES (" & Convert.ToInt16(DataGridView1.CurrentRow.Cells(12).Value) & ",?)"
+        ' Cell 12 of the grid holds GuestID.
+        InputString = "INSERT INTO GuestNotes (GuestID, Notes) VALUES (" & Convert.ToInt32(DataGridView1.CurrentRow.Cells(12).Value) & ",?)"
         command = New OleDbCommand(InputString, con)
 
         con.Open()
@@ -227,8 +227,8 @@ Partial Public Class frmGuests
         Dim choice As DialogResult
         Dim delFromID As Long
 
-        If Convert.ToInt16(DataGridView1.CurrentRow.Cells(12).Value) <> vbNullString Then
-            delFromID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(12).Value)
+        If Convert.ToInt32(DataGridView1.CurrentRow.Cells(12).Value) <> vbNullString Then
+            delFromID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(12).Value)
         Else
             MessageBox.Show("Please select the Guest you wish to edit.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
@@ -254,12 +254,12 @@ Partial Public Class frmGuests
         ' From here on, an error in any statement is ignored and the next one runs. A failed
         ' Seating delete still lets the Guests delete go ahead.
         On Error Resume Next
-        InputString = "DELETE * FROM Seating WHERE GuestID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(12).Value)
+        InputString = "DELETE * FROM Seating WHERE GuestID = " & Convert.ToInt32(DataGridView1.CurrentRow.Cells(12).Value)
         command = New OleDbCommand(InputString, con)
         cmd = New OleDbCommand(InputString, con) 'WRITES DATA TO DB'
         cmd.ExecuteNonQuery()
 
-        InputString = "DELETE * FROM Guests WHERE GuestID = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(12).Value)
+        InputString = "DELETE * FROM Guests WHERE GuestID = " & Convert.ToInt32(DataGridView1.CurrentRow.Cells(12).Value)
         command = New OleDbCommand(InputString, con)
         cmd = New OleDbCommand(InputString, con) 'WRITES DATA TO DB'
         cmd.ExecuteNonQuery()
@@ -275,7 +275,7 @@ Partial Public Class frmGuests
 
         gsReportFile = "guestnotes.rpt"
         ' This Crystal selection formula limits the report to the selected guest.
-        gsFormula = "{Guests.GuestID} = " & Convert.ToInt16(DataGridView1.CurrentRow.Cells(12).Value)
+        gsFormula = "{Guests.GuestID} = " & Convert.ToInt32(DataGridView1.CurrentRow.Cells(12).Value)
         Dim aa As New frmPreview
         aa.Show()
 

@@ -422,7 +422,7 @@ Partial Public Class frmGuests
 
     Private Sub btnPrintSeatNotes_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrintSeatNotes.Click
         Dim GstID As Long
-        GstID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(12).Value)
+        GstID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(12).Value)
         gsReportFile = "seatnotes.rpt"
         gsFormula = ""
         ' Display the report on the screen

@@ -59,8 +59,8 @@ Partial Public Class frmGuests
 
             Dim glGuestID As Long
             'Retrieve GuestID
-            If Convert.ToInt16(DataGridView1.CurrentRow.Cells(12).Value) <> 0 Then
-                glGuestID = Convert.ToInt16(DataGridView1.CurrentRow.Cells(12).Value)
+            If Convert.ToInt32(DataGridView1.CurrentRow.Cells(12).Value) <> 0 Then
+                glGuestID = Convert.ToInt32(DataGridView1.CurrentRow.Cells(12).Value)
             Else
                 MessageBox.Show("Please select the Guest you wish to edit.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
