@@ -61,7 +61,11 @@ Partial Public Class frmClients
             ' UIOption.AllDialogs the shell shows its own confirmation, and cancelling it throws
             ' OperationCanceledException, so the record is then left in place.
             ' (Mono's My.Computer.FileSystem.DeleteFile with these options deletes a folder instead.)
-            FileIO.FileSystem.DeleteFile(gsAppPath & "\" & dr1.Item("DBName"), UIOption.AllDialogs, RecycleOption.SendToRecycleBin)
+            Try
+                FileIO.FileSystem.DeleteFile(gsAppPath & "\" & dr1.Item("DBName"), UIOption.AllDialogs, RecycleOption.SendToRecycleBin)
+            Catch ex As OperationCanceledException
+                Exit Sub
+            End Try
 
         End If
 
