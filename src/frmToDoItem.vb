@@ -157,7 +157,10 @@ Public Class frmToDoItem
 
     Private Sub cboSupplier_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboSupplier.DropDown
         ' Reloaded each time it drops down, so suppliers added on the suppliers screen appear.
+        ' Re-binding selects the first supplier, so the one shown before is put back after it.
+        Dim oSupID As Object = cboSupplier.SelectedValue
         Call LoadSuppliers()
+        cboSupplier.SelectedValue = If(oSupID, -1)
     End Sub
 
     Private Sub btnMainMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainMenu.Click

@@ -78,6 +78,16 @@ Public Class ToDoItemTests
     End Sub
 
     <Fact>
+    Public Sub OpeningTheSupplierListWithoutChoosingKeepsTheSupplier()
+        Dim item = CType(ToDo.OpenScreen(ToDo.OpenList(), "lblWedBrek", "frmBreakfast"), frmToDoItem)
+        Ui.Click(item.btnUpdate)
+        item.cboSupplier.SelectedIndex = 1
+        ToDo.DropDown(item.cboSupplier)
+        Ui.Click(item.btnSave)
+        Assert.Equal(SupID(ToDo.SupplierNames(1)), CInt(TestDb.Query(gsDBFile, "SELECT SupID FROM Breakfast").Rows(0)("SupID")))
+    End Sub
+
+    <Fact>
     Public Sub ASupplierSavedOnTheScreenCannotBeDeletedOnTheSuppliersScreen()
         'the suppliers screen lists suppliers that have a category
         Dim list = ToDo.OpenList(Sub() TestDb.Execute(gsDBFile, "UPDATE Suppliers SET CatID = 18"))
