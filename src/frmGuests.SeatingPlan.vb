@@ -29,9 +29,10 @@ Partial Public Class frmGuests
                     tbl(0) = tbl(0) + 1
                 End If
                 If IsNumeric(grdSeatingPlan.Rows(i).Cells(6).Value) Then
-                    ' A number above glTables counts as neither seated nor unseated. The Int16
-                    ' conversion is reached only after IsNumeric has passed.
-                    If Convert.ToInt16(grdSeatingPlan.Rows(i).Cells(6).Value) <= glTables Then
+                    ' A number above glTables counts as neither seated nor unseated. The Double
+                    ' conversion is reached only after IsNumeric has passed, so a fraction or a
+                    ' large number converts too.
+                    If CDbl(grdSeatingPlan.Rows(i).Cells(6).Value) <= glTables Then
                         If grdSeatingPlan.Rows(i).Cells(6).Value = "1" Then
                             tbl(1) = tbl(1) + 1
                         End If
@@ -319,6 +320,7 @@ Partial Public Class frmGuests
         Dim i As Decimal
         Dim mGuest As Long
         Dim s2 As String
+        Dim nTbl As Short
 
         mConn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & gsDBFile & ";Jet OLEDB:Database Password=<DATABASE_PASSWORD>;")
 
@@ -340,8 +342,9 @@ Partial Public Class frmGuests
                     End If
                 Else
                     ' Numbered tables are stored as text, for example "3". The report filter below
-                    ' therefore compares TblNo with a quoted string.
-                    If Convert.ToInt16(s2) > glTables Then
+                    ' therefore compares TblNo with a quoted string. Zero, a negative number and a
+                    ' fraction are refused like a number above glTables.
+                    If Not Short.TryParse(s2, nTbl) OrElse nTbl < 1 OrElse nTbl > glTables Then
                         MessageBox.Show("Table number must be either 'Top Table' or between 1 and " & CStr(glTables) & ".", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Exit Sub
                     End If

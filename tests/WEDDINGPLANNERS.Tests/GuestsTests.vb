@@ -277,6 +277,27 @@ Public Class GuestsTests
     End Sub
 
     <Fact>
+    Public Sub ATableNumberThatIsNotAWholeNumberFromOneIsRefused()
+        Dim f = OpenGuests(Sub()
+                               TestDb.Execute(gsDBFile, "INSERT INTO TabSetup (TabNum, MaxGuest) VALUES (3, 8)")
+                               AddGuest("Carol", "Attending=Y", "AttBrek=Y")
+                               AddGuest("Dan", "Attending=Y", "AttBrek=Y")
+                           End Sub)
+        Ui.Click(f.btnSeatingPlan)
+        ClientScreens.Type(f.grdSeatingPlan, 0, 6, "2.5")
+        'clearing a non-number recounts the tables, past the fraction
+        ClientScreens.Type(f.grdSeatingPlan, 1, 6, "two")
+        Assert.Equal("Unseated guests: 1", f.lblUnseatedGuests.Text)
+        For Each entry In {"2.5", "0"}
+            ClientScreens.Type(f.grdSeatingPlan, 0, 6, entry)
+            Ui.Messages.Clear()
+            Ui.Click(f.btnSaveSeatingPlan)
+            Assert.True(Ui.Said("Table number must be either 'Top Table' or between 1 and 3."))
+        Next
+        Assert.Equal("", Convert.ToString(Guest("Carol")("TblNo")) & Convert.ToString(Guest("Dan")("TblNo")))
+    End Sub
+
+    <Fact>
     Public Sub SeatingNotesAreSavedAndSeatingReportsPrinted()
         Dim f = OpenGuests(Sub()
                                TestDb.Execute(gsDBFile, "INSERT INTO TabSetup (TabNum, MaxGuest) VALUES (3, 8)")
