@@ -355,9 +355,10 @@ Partial Public Class frmGuests
             My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, headerline, True)
 
             For Each Ds As DataRow In dtsGuests.Rows
-                ' Only the address is wrapped in quotes, because it may contain commas. The 27
-                ' values follow the order of the header line above.
-                guestline = "" & Ds.Item("Title").ToString & "," & Ds.Item("GstNam").ToString & ",""" & Ds.Item("GstAdd").ToString & """," & Ds.Item("Tel").ToString & "," & Ds.Item("Mob").ToString & "," & Ds.Item("Mail").ToString & "," & Ds.Item("Friend").ToString & "," & Ds.Item("Gen").ToString & "," & Ds.Item("Head").ToString & "," & Ds.Item("Adult").ToString & "," & Ds.Item("Child").ToString & "," & Ds.Item("Baby").ToString & "," & Ds.Item("Accom").ToString & "," & Ds.Item("Invite").ToString & "," & Ds.Item("RSVP").ToString & "," & Ds.Item("Attending").ToString & "," & Ds.Item("AttHen").ToString & "," & Ds.Item("AttStag").ToString & "," & Ds.Item("AttReh").ToString & "," & Ds.Item("AttRehDin").ToString & "," & Ds.Item("AttCer").ToString & "," & Ds.Item("AttBrek").ToString & "," & Ds.Item("AttRec").ToString & "," & Ds.Item("DietVeg").ToString & "," & Ds.Item("DietVegan").ToString & "," & Ds.Item("DietOth").ToString & "," & Ds.Item("GstKey").ToString & vbNewLine
+                ' The address is always wrapped in quotes, because it may contain commas; any other
+                ' value is quoted only when it holds a comma, quote or line break. The 27 values
+                ' follow the order of the header line above.
+                guestline = "" & CsvField(Ds.Item("Title")) & "," & CsvField(Ds.Item("GstNam")) & ",""" & Ds.Item("GstAdd").ToString.Replace("""", """""") & """," & CsvField(Ds.Item("Tel")) & "," & CsvField(Ds.Item("Mob")) & "," & CsvField(Ds.Item("Mail")) & "," & CsvField(Ds.Item("Friend")) & "," & CsvField(Ds.Item("Gen")) & "," & CsvField(Ds.Item("Head")) & "," & CsvField(Ds.Item("Adult")) & "," & CsvField(Ds.Item("Child")) & "," & CsvField(Ds.Item("Baby")) & "," & CsvField(Ds.Item("Accom")) & "," & CsvField(Ds.Item("Invite")) & "," & CsvField(Ds.Item("RSVP")) & "," & CsvField(Ds.Item("Attending")) & "," & CsvField(Ds.Item("AttHen")) & "," & CsvField(Ds.Item("AttStag")) & "," & CsvField(Ds.Item("AttReh")) & "," & CsvField(Ds.Item("AttRehDin")) & "," & CsvField(Ds.Item("AttCer")) & "," & CsvField(Ds.Item("AttBrek")) & "," & CsvField(Ds.Item("AttRec")) & "," & CsvField(Ds.Item("DietVeg")) & "," & CsvField(Ds.Item("DietVegan")) & "," & CsvField(Ds.Item("DietOth")) & "," & CsvField(Ds.Item("GstKey")) & vbNewLine
                 My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, guestline, True)
             Next
         ElseIf radExpNam.Checked Then
@@ -365,13 +366,25 @@ Partial Public Class frmGuests
             My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, headerline, True)
 
             For Each Ds As DataRow In dtsGuests.Rows
-                guestline = "" & Ds.Item("Title").ToString & "," & Ds.Item("GstNam").ToString & ",""" & Ds.Item("GstAdd").ToString & """" & vbNewLine
+                guestline = "" & CsvField(Ds.Item("Title")) & "," & CsvField(Ds.Item("GstNam")) & ",""" & Ds.Item("GstAdd").ToString.Replace("""", """""") & """" & vbNewLine
                 My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, guestline, True)
             Next
         End If
 
         MessageBox.Show(SaveFileDialog1.FileName & " created successfully.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
     End Sub
+
+    ''' <summary>
+    ''' One value of an exported line: a value holding a comma, quote or line break is wrapped in
+    ''' quotes, with each quote doubled, so it stays one field.
+    ''' </summary>
+    Private Function CsvField(ByVal oValue As Object) As String
+        Dim sValue As String = oValue.ToString
+        If sValue.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then
+            Return """" & sValue.Replace("""", """""") & """"
+        End If
+        Return sValue
+    End Function
 
 #End Region
 

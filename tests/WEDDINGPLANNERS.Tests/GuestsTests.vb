@@ -181,7 +181,7 @@ Public Class GuestsTests
     Public Sub GuestNamesAndAddressesAreExportedToTheChosenFile()
         Dim f = OpenGuests(Sub()
                                AddGuest("Carol", "GstAdd=1 High St, Leeds")
-                               AddGuest("Dan")
+                               AddGuest("Smith, Dan", "GstAdd=The ""Old"" Mill", "DietOth=No nuts, no dairy")
                            End Sub)
         Dim file = Path.Combine(TestDb.Folder, "guests-" & Guid.NewGuid().ToString("N") & ".csv")
         Try
@@ -191,7 +191,13 @@ Public Class GuestsTests
             ToDo.ChooseFile(f.SaveFileDialog1, file)
             Ui.Click(f.btnExport)
             Assert.True(Ui.Said("created successfully"))
-            Assert.Equal({"Title, Name, Address", ",Carol,""1 High St, Leeds""", ",Dan,"""""}, System.IO.File.ReadAllLines(file))
+            Assert.Equal({"Title, Name, Address", ",Carol,""1 High St, Leeds""", ",""Smith, Dan"",""The """"Old"""" Mill"""}, System.IO.File.ReadAllLines(file))
+
+            System.IO.File.Delete(file)
+            f.radExpAll.Checked = True
+            ToDo.ChooseFile(f.SaveFileDialog1, file)
+            Ui.Click(f.btnExport)
+            Assert.EndsWith(",""No nuts, no dairy"",F", System.IO.File.ReadAllLines(file)(2))
         Finally
             System.IO.File.Delete(file)
         End Try
