@@ -358,7 +358,7 @@ Partial Public Class frmGuests
                 ' The address is always wrapped in quotes, because it may contain commas; any other
                 ' value is quoted only when it holds a comma, quote or line break. The 27 values
                 ' follow the order of the header line above.
-                guestline = "" & CsvField(Ds.Item("Title")) & "," & CsvField(Ds.Item("GstNam")) & ",""" & Ds.Item("GstAdd").ToString.Replace("""", """""") & """," & CsvField(Ds.Item("Tel")) & "," & CsvField(Ds.Item("Mob")) & "," & CsvField(Ds.Item("Mail")) & "," & CsvField(Ds.Item("Friend")) & "," & CsvField(Ds.Item("Gen")) & "," & CsvField(Ds.Item("Head")) & "," & CsvField(Ds.Item("Adult")) & "," & CsvField(Ds.Item("Child")) & "," & CsvField(Ds.Item("Baby")) & "," & CsvField(Ds.Item("Accom")) & "," & CsvField(Ds.Item("Invite")) & "," & CsvField(Ds.Item("RSVP")) & "," & CsvField(Ds.Item("Attending")) & "," & CsvField(Ds.Item("AttHen")) & "," & CsvField(Ds.Item("AttStag")) & "," & CsvField(Ds.Item("AttReh")) & "," & CsvField(Ds.Item("AttRehDin")) & "," & CsvField(Ds.Item("AttCer")) & "," & CsvField(Ds.Item("AttBrek")) & "," & CsvField(Ds.Item("AttRec")) & "," & CsvField(Ds.Item("DietVeg")) & "," & CsvField(Ds.Item("DietVegan")) & "," & CsvField(Ds.Item("DietOth")) & "," & CsvField(Ds.Item("GstKey")) & vbNewLine
+                guestline = "" & CsvField(Ds.Item("Title").ToString) & "," & CsvField(Ds.Item("GstNam").ToString) & ",""" & Ds.Item("GstAdd").ToString.Replace("""", """""") & """," & CsvField(Ds.Item("Tel").ToString) & "," & CsvField(Ds.Item("Mob").ToString) & "," & CsvField(Ds.Item("Mail").ToString) & "," & CsvField(Ds.Item("Friend").ToString) & "," & CsvField(Ds.Item("Gen").ToString) & "," & CsvField(Ds.Item("Head").ToString) & "," & CsvField(Ds.Item("Adult").ToString) & "," & CsvField(Ds.Item("Child").ToString) & "," & CsvField(Ds.Item("Baby").ToString) & "," & CsvField(Ds.Item("Accom").ToString) & "," & CsvField(Ds.Item("Invite").ToString) & "," & CsvField(Ds.Item("RSVP").ToString) & "," & CsvField(Ds.Item("Attending").ToString) & "," & CsvField(Ds.Item("AttHen").ToString) & "," & CsvField(Ds.Item("AttStag").ToString) & "," & CsvField(Ds.Item("AttReh").ToString) & "," & CsvField(Ds.Item("AttRehDin").ToString) & "," & CsvField(Ds.Item("AttCer").ToString) & "," & CsvField(Ds.Item("AttBrek").ToString) & "," & CsvField(Ds.Item("AttRec").ToString) & "," & CsvField(Ds.Item("DietVeg").ToString) & "," & CsvField(Ds.Item("DietVegan").ToString) & "," & CsvField(Ds.Item("DietOth").ToString) & "," & CsvField(Ds.Item("GstKey").ToString) & vbNewLine
                 My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, guestline, True)
             Next
         ElseIf radExpNam.Checked Then
@@ -366,25 +366,13 @@ Partial Public Class frmGuests
             My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, headerline, True)
 
             For Each Ds As DataRow In dtsGuests.Rows
-                guestline = "" & CsvField(Ds.Item("Title")) & "," & CsvField(Ds.Item("GstNam")) & ",""" & Ds.Item("GstAdd").ToString.Replace("""", """""") & """" & vbNewLine
+                guestline = "" & CsvField(Ds.Item("Title").ToString) & "," & CsvField(Ds.Item("GstNam").ToString) & ",""" & Ds.Item("GstAdd").ToString.Replace("""", """""") & """" & vbNewLine
                 My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, guestline, True)
             Next
         End If
 
         MessageBox.Show(SaveFileDialog1.FileName & " created successfully.", "Confetti and Cake Professional", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
     End Sub
-
-    ''' <summary>
-    ''' One value of an exported line: a value holding a comma, quote or line break is wrapped in
-    ''' quotes, with each quote doubled, so it stays one field.
-    ''' </summary>
-    Private Function CsvField(ByVal oValue As Object) As String
-        Dim sValue As String = oValue.ToString
-        If sValue.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then
-            Return """" & sValue.Replace("""", """""") & """"
-        End If
-        Return sValue
-    End Function
 
 #End Region
 
